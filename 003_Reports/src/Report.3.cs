@@ -1,0 +1,146 @@
+#region StiReport Designer generated code - do not modify
+#pragma warning disable 1591
+
+namespace Reports
+{
+	using System;
+	using System.Windows.Forms;
+	using System.ComponentModel;
+	using Stimulsoft.Controls;
+	using Stimulsoft.Base.Drawing;
+	using Stimulsoft.Report;
+	using Stimulsoft.Report.Dialogs;
+	
+	/// <summary>
+	/// Summary description for Report.
+	/// </summary>
+	public partial class Report : Stimulsoft.Report.StiReport
+	{
+		/// <summary>
+		/// This handler fires each time the group header renders, so each accumulator takes one
+		/// value per group: the current row's. The two calls feed separate accumulators, so their
+		/// order does not matter.
+		/// </summary>
+		public void GroupHeaderBand1__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text9_Sum1)).CalcItem(this.sp_lannevex_1.acumulado);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text10_Sum1)).CalcItem(this.sp_lannevex_1.saldo);
+		}
+		
+		public void GroupHeaderBand2__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text15_Sum)).CalcItem(this.sp_lannevex_2.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text16_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+		}
+		
+		/// <summary>
+		/// This handler fires once per data row, so these totals add every row's saldo and
+		/// acumulado. The group-header handlers add only one value per group.
+		/// </summary>
+		public void Datasp_lannevex_2__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text21_Sum)).CalcItem(this.sp_lannevex_2.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text24_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+		}
+		
+		public void GroupHeaderBand3__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text52_Sum)).CalcItem(this.sp_lannevex_3.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text53_Sum)).CalcItem(this.sp_lannevex_3.ACUMULADO);
+		}
+		
+		/// <summary>
+		/// This handler feeds the same source fields as GroupHeaderBand2, but into different
+		/// accumulators. The two sets of totals only match if both headers render for the same
+		/// rows.
+		/// </summary>
+		public void GroupHeaderBand4__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text30_Sum)).CalcItem(this.sp_lannevex_2.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text31_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+		}
+		
+		/// <summary>
+		/// This handler fires once per rendered row of this band, yet the values it adds come from
+		/// sp_lannevex_2. Moving or re-binding this band changes how often those totals grow.
+		/// </summary>
+		public void Datasp_lannevex_3__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text26_Sum)).CalcItem(this.sp_lannevex_2.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text28_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+		}
+		
+		public void GroupHeaderBand5__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text41_Sum)).CalcItem(this.sp_lannevex_4.ACUMULADO);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text40_Sum)).CalcItem(this.sp_lannevex_4.saldo);
+		}
+		
+		/// <summary>
+		/// This handler fires once per rendered row of this band but reads fields from other
+		/// sources as well. Each of those accumulators takes whatever row those sources are on at
+		/// that moment, not a row of its own source.
+		/// </summary>
+		public void Datasp_lannevex_4__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text43_Sum)).CalcItem(this.sp_lannevex_2.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text46_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text50_Sum)).CalcItem(this.sp_lannevex_5.saldo);
+		}
+		
+		/// <summary>
+		/// The two accumulators fed by ACUMULADO here each take the same value once per row, so
+		/// they stay equal unless another handler also feeds one of them.
+		/// </summary>
+		public void Datasp_lannevex_5__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text56_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text55_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text84_Sum)).CalcItem(this.sp_lannevex_2.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text89_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+		}
+		
+		public void GroupHeaderBand6__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text57_Sum)).CalcItem(this.sp_lannevex_5.saldo);
+		}
+		
+		public void GroupHeaderBand8__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text147_Sum)).CalcItem(this.sp_lannevex_6.monto);
+		}
+		
+		public void GroupHeaderBand9__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text171_Sum)).CalcItem(this.sp_lannevex_7.monto);
+		}
+		
+		public void GroupHeaderBand10__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text200_Sum)).CalcItem(this.sp_lannevex_8.monto);
+		}
+		
+		/// <summary>
+		/// Debits and credits go into separate accumulators, so each total can be shown without the
+		/// other.
+		/// </summary>
+		public void GroupHeaderBand17__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text273_Sum)).CalcItem(this.sp_lannevex_9.debe);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text274_Sum)).CalcItem(this.sp_lannevex_9.haber);
+		}
+		
+		public void GroupHeaderBand13__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text216_Sum)).CalcItem(this.sp_lannevex_12.debe);
+		}
+		
+		public void GroupHeaderBand16__Rendering(object sender, System.EventArgs e)
+		{
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text245_Sum)).CalcItem(this.sp_lannevex_13.debe);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text251_Sum)).CalcItem(this.sp_lannevex_13.haber);
+		}
+		
+	}
+}
+#endregion StiReport Designer generated code - do not modify
