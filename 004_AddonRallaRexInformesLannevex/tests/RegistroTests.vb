@@ -1,0 +1,63 @@
+Imports Addon_RallaRex_Informes_Lannevex
+
+''' <summary>
+''' The error log of MdlVariables: one file a day in the folder it is given, the system header on
+''' the day's first entry only.
+''' </summary>
+Public Class RegistroTests
+
+    Private Shared Function CarpetaNueva() As String
+        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "lannevex-log-" & Guid.NewGuid().ToString("N"))
+        Return carpeta
+    End Function
+
+    <Fact>
+    Public Sub ErrorLog_CreaElArchivoDelDiaConCabeceraSoloEnLaPrimeraEntrada()
+        Dim carpeta As String = CarpetaNueva()
+        ErrorLog(carpeta, "primera entrada", "detalle que la cabecera reemplaza")
+        ErrorLog(carpeta, "segunda entrada", "detalle de la segunda")
+
+        Dim archivos() As String = Directory.GetFiles(carpeta)
+        Assert.Single(archivos)
+        Assert.Equal("Lannevex_Log_" & Date.Now.ToShortDateString().Replace("/", "-") & ".log", Path.GetFileName(archivos(0)))
+        Assert.Equal(archivos(0), logfile)
+        Dim texto As String = File.ReadAllText(archivos(0))
+        Assert.Equal(1, CountOf(texto, "SISTEMA:"))
+        Assert.DoesNotContain("detalle que la cabecera reemplaza", texto)
+        Assert.Contains("==> primera entrada", texto)
+        Assert.Contains("==> segunda entrada", texto)
+        Assert.Contains("detalle de la segunda", texto)
+        Assert.True(texto.IndexOf("primera entrada") < texto.IndexOf("segunda entrada"))
+    End Sub
+
+    <Fact>
+    Public Sub Log_EscribeLaEntradaSinMostrarMensaje()
+        Dim carpeta As String = CarpetaNueva()
+        Log(carpeta, "ERROR – ‘prueba’", "detalle", False)
+        Dim texto As String = File.ReadAllText(logfile)
+        Assert.StartsWith(carpeta, logfile)
+        Assert.Contains("ERROR – ‘prueba’", texto)
+    End Sub
+
+    <Fact>
+    Public Sub ErrorLog_SiNoPuedeEscribirApagaElRegistro()
+        Dim archivo As String = Path.GetTempFileName()
+        log_activo = True
+        ' A file where the folder should be: the folder can't be created, nothing reaches the caller.
+        ErrorLog(archivo, "no se escribe")
+        Assert.False(log_activo)
+        log_activo = True
+    End Sub
+
+    <Fact>
+    Public Sub GetMemoriaRam_MuestraGigasRedondeadosConDosCerosDecimales()
+        Dim bytes As Decimal = My.Computer.Info.TotalPhysicalMemory
+        Assert.True(bytes >= 1000000000D, "this machine has more than a gigabyte")
+        Dim gigas As Integer = Convert.ToInt32(bytes / 1024 / 1024 / 1024)
+        Assert.Equal(Format(gigas, "#,###") & ".00 GB", GetMemoriaRam())
+    End Sub
+
+    Private Shared Function CountOf(ByVal texto As String, ByVal buscado As String) As Integer
+        Return (texto.Length - texto.Replace(buscado, "").Length) \ buscado.Length
+    End Function
+End Class
