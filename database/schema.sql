@@ -1,0 +1,400 @@
+-- Tables, procedures and functions the add-on and its reports use, in their plainest working form.
+-- T-SQL; batches are separated by GO. Databases: PRIXUS (sessions log) and the company database
+-- Prixus_76543210 (the demo company, RUT 76543210).
+-- sysfiles, read in Master by the connection check, is the server's own system view.
+
+CREATE DATABASE PRIXUS
+GO
+USE PRIXUS
+GO
+-- One row per session of a program (Insertar_Log).
+CREATE TABLE [dbo].[Log] (
+    id_log int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    empresa varchar(20) NULL,
+    sistema varchar(50) NULL,
+    hostname varchar(100) NULL,
+    hostprocess int NULL,
+    login_id varchar(50) NULL
+)
+GO
+
+CREATE DATABASE Prixus_76543210
+GO
+USE Prixus_76543210
+GO
+
+-- The company (sp_Registro_Sel).
+CREATE TABLE Registro (
+    rutemp int NOT NULL PRIMARY KEY,
+    digemp char(1) NULL,
+    empresa varchar(100) NULL,
+    nombre_fantasia varchar(100) NULL,
+    diremp varchar(100) NULL,
+    idcomuna int NULL,
+    regemp int NULL,
+    ciudad varchar(50) NULL,
+    fonemp1 varchar(20) NULL,
+    faxemp1 varchar(20) NULL,
+    emaemp varchar(100) NULL,
+    giremp varchar(100) NULL,
+    imagen1 varbinary(max) NULL,
+    codigo_postal varchar(10) NULL,
+    codigo_actividad int NULL,
+    nombre_rep varchar(100) NULL,
+    rut_rep int NULL,
+    dv_rep char(1) NULL,
+    giro varchar(100) NULL,
+    oficina_sii varchar(50) NULL,
+    fecha_resol datetime NULL,
+    numero_resol int NULL,
+    observaciones varchar(255) NULL,
+    rut_firmante varchar(12) NULL,
+    fecha_resol_bol datetime NULL,
+    numero_resol_bol int NULL
+)
+GO
+
+CREATE TABLE priregion (
+    IdRegion int NOT NULL PRIMARY KEY,
+    Descripcion varchar(50) NULL
+)
+GO
+
+CREATE TABLE pricomuna (
+    IdComuna int NOT NULL PRIMARY KEY,
+    Descripcion varchar(50) NULL,
+    IdRegion int NULL
+)
+GO
+
+-- Customers and suppliers (tipo 1 customer, 2 supplier, 9 both; status 2 blocked).
+CREATE TABLE conCtacte (
+    rutcte int NOT NULL PRIMARY KEY,
+    digcte char(1) NULL,
+    codcte varchar(20) NULL,
+    nomcte varchar(100) NULL,
+    fantasia varchar(100) NULL,
+    tipo int NULL,
+    status int NULL,
+    fecsta datetime NULL,
+    motivo varchar(255) NULL,
+    dircte varchar(100) NULL,
+    gircte varchar(100) NULL,
+    comcte int NULL,
+    ciucte int NULL,
+    regcte int NULL,
+    ciudad varchar(50) NULL,
+    foncte1 varchar(20) NULL,
+    foncte2 varchar(20) NULL,
+    faxcte1 varchar(20) NULL,
+    emacte varchar(100) NULL,
+    codpag int NULL,
+    plapag int NULL,
+    coment varchar(255) NULL,
+    maxcred decimal(18,2) NULL,
+    uticred decimal(18,2) NULL,
+    discred decimal(18,2) NULL,
+    ingcte datetime NULL,
+    codlis int NULL,
+    codven int NULL,
+    codcen int NULL,
+    cobrador int NULL,
+    medpag int NULL,
+    cuentapago varchar(30) NULL,
+    cuentaclientes varchar(30) NULL,
+    ctacontable varchar(20) NULL,
+    loging varchar(20) NULL,
+    fecing datetime NULL,
+    logmod varchar(20) NULL,
+    fecmod datetime NULL
+)
+GO
+
+CREATE TABLE ConSucursales (
+    rutcte int NOT NULL,
+    codsuc int NOT NULL,
+    nomsuc varchar(100) NULL,
+    dirdes varchar(100) NULL,
+    dirsuc varchar(100) NULL,
+    comsuc int NULL,
+    ciusuc int NULL,
+    regsuc int NULL,
+    fonsuc varchar(20) NULL,
+    faxsuc varchar(20) NULL,
+    ciudad varchar(50) NULL,
+    loging varchar(20) NULL,
+    fecing datetime NULL,
+    logmod varchar(20) NULL,
+    fecmod datetime NULL,
+    PRIMARY KEY (rutcte, codsuc)
+)
+GO
+
+-- Delivery addresses.
+CREATE TABLE condirecciones (
+    coddes int IDENTITY(1,1) NOT NULL PRIMARY KEY,
+    rutcte int NOT NULL,
+    dirdes varchar(100) NULL,
+    comdes varchar(50) NULL,
+    ciudes varchar(50) NULL,
+    regdes varchar(50) NULL
+)
+GO
+
+CREATE TABLE ConContactos (
+    rutcte int NOT NULL,
+    codsuc int NOT NULL,
+    codcon int NOT NULL,
+    nomcon varchar(100) NULL,
+    PRIMARY KEY (rutcte, codsuc, codcon)
+)
+GO
+
+-- Accounting parameters: code lengths of class, subclass and account (the nature is one digit),
+-- the working period and month, and the default accounts.
+CREATE TABLE conParametros (
+    largo_Cla int NULL,
+    largo_Sub int NULL,
+    largo_Cta int NULL,
+    largo_Cla_IFRS int NULL,
+    largo_Sub_IFRS int NULL,
+    largo_Cta_IFRS int NULL,
+    foliacion int NULL,
+    fecha datetime NULL,
+    fechaFija int NULL,
+    periodo int NULL,
+    mes int NULL,
+    version varchar(20) NULL,
+    Afedefcompra varchar(20) NULL,
+    exedefcompra varchar(20) NULL,
+    ivadefcompra varchar(20) NULL,
+    adidefcompra varchar(20) NULL,
+    espdefcompra varchar(20) NULL,
+    retdefcompra varchar(20) NULL,
+    recdefcompra varchar(20) NULL,
+    totdefcompra varchar(20) NULL,
+    Afedefventa varchar(20) NULL,
+    exedefventa varchar(20) NULL,
+    ivadefventa varchar(20) NULL,
+    adidefventa varchar(20) NULL,
+    espdefventa varchar(20) NULL,
+    retdefventa varchar(20) NULL,
+    recdefventa varchar(20) NULL,
+    totdefventa varchar(20) NULL,
+    cyvconiva varchar(20) NULL,
+    ctacentralizacion varchar(20) NULL,
+    cred_proporcional varchar(20) NULL,
+    sinderechocreditocheck varchar(20) NULL,
+    cyvCentporDocumento varchar(20) NULL,
+    honctabruto varchar(20) NULL,
+    honctaretencion varchar(20) NULL,
+    honctaliquido varchar(20) NULL
+)
+GO
+
+-- Open months of each year.
+CREATE TABLE ConPeriodos (
+    año varchar(4) NOT NULL PRIMARY KEY,
+    mes01 bit NULL, mes02 bit NULL, mes03 bit NULL, mes04 bit NULL, mes05 bit NULL, mes06 bit NULL,
+    mes07 bit NULL, mes08 bit NULL, mes09 bit NULL, mes10 bit NULL, mes11 bit NULL, mes12 bit NULL,
+    loging varchar(20) NULL,
+    fecing datetime NULL,
+    logmod varchar(20) NULL,
+    fecmod datetime NULL
+)
+GO
+
+-- Chart of accounts of each period. A nature, class or subclass is a row whose lower segments are
+-- 0 (Imputacion 0); the accounts that take entries have Imputacion <> 0. cuenta is the code
+-- without dashes (1-01-02-0003 is 101020003).
+CREATE TABLE conPlanCuentas (
+    periodo int NOT NULL,
+    cuenta varchar(20) NOT NULL,
+    descripcion varchar(100) NULL,
+    Naturaleza int NULL,
+    Clase int NULL,
+    Subclase int NULL,
+    Imputacion int NULL,
+    marcaCtacte int NULL,
+    marcaDocumento int NULL,
+    marcaItem int NULL,
+    marcaMoneda int NULL,
+    marcaNegocio int NULL,
+    marcaFlujo int NULL,
+    tipoAnalisis int NULL,
+    Ifrs varchar(20) NULL,
+    ClasForm1847 varchar(20) NULL,
+    CodForm22 varchar(20) NULL,
+    loging varchar(20) NULL,
+    fecing datetime NULL,
+    logmod varchar(20) NULL,
+    fecmod datetime NULL,
+    PRIMARY KEY (periodo, cuenta)
+)
+GO
+
+-- The IFRS chart, the same without marcaFlujo.
+CREATE TABLE conPlanIFRS (
+    periodo int NOT NULL,
+    cuenta varchar(20) NOT NULL,
+    descripcion varchar(100) NULL,
+    Naturaleza int NULL,
+    Clase int NULL,
+    Subclase int NULL,
+    Imputacion int NULL,
+    marcaCtacte int NULL,
+    marcaDocumento int NULL,
+    marcaItem int NULL,
+    marcaMoneda int NULL,
+    marcaNegocio int NULL,
+    tipoAnalisis int NULL,
+    Ifrs varchar(20) NULL,
+    ClasForm1847 varchar(20) NULL,
+    CodForm22 varchar(20) NULL,
+    loging varchar(20) NULL,
+    fecing datetime NULL,
+    logmod varchar(20) NULL,
+    fecmod datetime NULL,
+    PRIMARY KEY (periodo, cuenta)
+)
+GO
+
+-- Business units.
+CREATE TABLE conUnidadNegocio (
+    uni_negocio int NOT NULL PRIMARY KEY,
+    descripcion varchar(50) NULL
+)
+GO
+
+-- Voucher lines: tipo 1 ingreso, 2 egreso, 3 traspaso; one voucher is (tipo, numero).
+CREATE TABLE conComprobantes (
+    tipo int NOT NULL,
+    numero int NOT NULL,
+    linea int NOT NULL,
+    fecha datetime NOT NULL,
+    cuenta varchar(20) NOT NULL,
+    debe decimal(18,2) NOT NULL DEFAULT 0,
+    haber decimal(18,2) NOT NULL DEFAULT 0,
+    glosa_linea varchar(100) NULL,
+    uni_negocio int NULL,
+    ctacte int NULL,
+    tipo_docto int NULL,
+    num_docto int NULL,
+    PRIMARY KEY (tipo, numero, linea)
+)
+GO
+
+-- Payroll: the computed results of each employee (ficha) and month, and the fixed data of each.
+CREATE TABLE remResultados (
+    periodo int NOT NULL,
+    mes int NOT NULL,
+    ficha int NOT NULL,
+    resultado int NOT NULL,
+    valor bigint NULL,
+    PRIMARY KEY (periodo, mes, ficha, resultado)
+)
+GO
+
+CREATE TABLE remDatosFijosFicha (
+    PERIODO int NOT NULL,
+    Mes int NOT NULL,
+    ficha int NOT NULL,
+    idconcepto int NOT NULL,
+    valor bigint NULL,
+    PRIMARY KEY (PERIODO, Mes, ficha, idconcepto)
+)
+GO
+
+CREATE FUNCTION dbo.remvalorresultado2 (@periodo int, @mes int, @ficha int, @resultado int)
+RETURNS bigint
+AS
+BEGIN
+    RETURN (SELECT valor FROM remResultados
+            WHERE periodo = @periodo AND mes = @mes AND ficha = @ficha AND resultado = @resultado)
+END
+GO
+
+-- The chart of accounts of a period as four result sets: natures, classes, subclasses, accounts.
+-- With tipo 1 the accounts are filtered by their item and business-unit marks (3 = any).
+CREATE PROCEDURE sp_conPlandeCuenta
+    @periodo int,
+    @tipo int,
+    @marcaItem int = 3,
+    @marcaNegocio int = 3
+AS
+BEGIN
+    SELECT descripcion, Naturaleza, Clase, Subclase FROM conPlanCuentas
+    WHERE periodo = @periodo AND Clase = 0 AND Subclase = 0 AND Imputacion = 0
+    ORDER BY Naturaleza
+
+    SELECT descripcion, Naturaleza, Clase, Subclase FROM conPlanCuentas
+    WHERE periodo = @periodo AND Clase <> 0 AND Subclase = 0 AND Imputacion = 0
+    ORDER BY Naturaleza, Clase
+
+    SELECT Naturaleza, Clase, Subclase, descripcion FROM conPlanCuentas
+    WHERE periodo = @periodo AND Subclase <> 0 AND Imputacion = 0
+    ORDER BY Naturaleza, Clase, Subclase
+
+    SELECT Naturaleza, Clase, SubClase, Imputacion AS imputacion, descripcion FROM conPlanCuentas
+    WHERE periodo = @periodo AND Imputacion <> 0
+      AND (@tipo <> 1 OR @marcaItem = 3 OR marcaItem = @marcaItem)
+      AND (@tipo <> 1 OR @marcaNegocio = 3 OR marcaNegocio = @marcaNegocio)
+    ORDER BY Naturaleza, Clase, SubClase, Imputacion
+END
+GO
+
+-- The company row, with the name of its comuna.
+CREATE PROCEDURE sp_Registro_Sel
+    @rut varchar(20)
+AS
+BEGIN
+    SELECT r.idcomuna, r.empresa, r.rutemp, r.digemp, r.diremp, r.regemp, r.ciudad, r.fonemp1, r.faxemp1,
+           r.emaemp, r.giremp, c.Descripcion AS Comuna, r.imagen1, r.codigo_postal, r.codigo_actividad,
+           r.nombre_rep, r.rut_rep, r.dv_rep, r.giro, r.oficina_sii, r.fecha_resol, r.numero_resol,
+           r.observaciones, r.nombre_fantasia, r.rut_firmante, r.fecha_resol_bol, r.numero_resol_bol
+    FROM Registro r LEFT JOIN pricomuna c ON c.IdComuna = r.idcomuna
+    WHERE r.rutemp = @rut
+END
+GO
+
+-- Trial balance of the accounts that take entries, months mesi to mesf of periodo: debits,
+-- credits, debtor or creditor balance, and that balance as asset/liability (natures 1 and 2) or
+-- loss/gain (natures 3 and 4). Business unit -2 means all units.
+CREATE PROCEDURE sp_ConBalanceGeneralLannevex
+    @mesi int,
+    @mesf int,
+    @periodo int,
+    @soloconsaldo int,
+    @soloconmov int,
+    @ctaini bigint,
+    @ctafin bigint,
+    @unineg int
+AS
+BEGIN
+    SELECT t.cuenta, t.descripcion, t.Debitos, t.Creditos,
+           CASE WHEN t.Debitos > t.Creditos THEN t.Debitos - t.Creditos ELSE 0 END AS Deudor,
+           CASE WHEN t.Creditos > t.Debitos THEN t.Creditos - t.Debitos ELSE 0 END AS Acreedor,
+           CASE WHEN t.naturaleza IN (1, 2) AND t.Debitos > t.Creditos THEN t.Debitos - t.Creditos ELSE 0 END AS Activo,
+           CASE WHEN t.naturaleza IN (1, 2) AND t.Creditos > t.Debitos THEN t.Creditos - t.Debitos ELSE 0 END AS Pasivo,
+           CASE WHEN t.naturaleza IN (3, 4) AND t.Debitos > t.Creditos THEN t.Debitos - t.Creditos ELSE 0 END AS Perdida,
+           CASE WHEN t.naturaleza IN (3, 4) AND t.Creditos > t.Debitos THEN t.Creditos - t.Debitos ELSE 0 END AS Ganancia,
+           CASE WHEN t.naturaleza IN (1, 2) THEN 1 ELSE 2 END AS TipoNaturaleza,
+           t.naturaleza, t.clase, t.subclase, t.imputacion, t.NombreNaturaleza
+    FROM (SELECT p.cuenta, p.descripcion, p.Naturaleza AS naturaleza, p.Clase AS clase,
+                 p.Subclase AS subclase, p.Imputacion AS imputacion, n.descripcion AS NombreNaturaleza,
+                 COALESCE(m.Debitos, 0) AS Debitos, COALESCE(m.Creditos, 0) AS Creditos
+          FROM conPlanCuentas p
+          LEFT JOIN conPlanCuentas n ON n.periodo = p.periodo AND n.Naturaleza = p.Naturaleza
+                                    AND n.Clase = 0 AND n.Subclase = 0 AND n.Imputacion = 0
+          LEFT JOIN (SELECT cuenta, SUM(debe) AS Debitos, SUM(haber) AS Creditos
+                     FROM conComprobantes
+                     WHERE YEAR(fecha) = @periodo AND MONTH(fecha) BETWEEN @mesi AND @mesf
+                       AND (@unineg = -2 OR uni_negocio = @unineg)
+                     GROUP BY cuenta) m ON m.cuenta = p.cuenta
+          WHERE p.periodo = @periodo AND p.Imputacion <> 0
+            AND CAST(p.cuenta AS bigint) BETWEEN @ctaini AND @ctafin) t
+    WHERE (@soloconmov = 0 OR t.Debitos <> 0 OR t.Creditos <> 0)
+      AND (@soloconsaldo = 0 OR t.Debitos <> t.Creditos)
+    ORDER BY t.naturaleza, t.cuenta
+END
+GO
