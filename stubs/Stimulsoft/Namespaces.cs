@@ -1,0 +1,31 @@
+// Stand-in for the Stimulsoft report library (a plain engine, not the real product).
+// The reports import these namespaces without using anything from them; each gets one internal type so the imports resolve.
+namespace Stimulsoft.Base { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Base.Context { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Base.Json { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Base.Json.Converters { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Base.Json.Linq { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Base.Localization { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Base.Serializing { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.Controls { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.Docking { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.Layout { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.Metro { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.Rendering { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.SuperGrid { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.SuperGrid.Style { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Controls.Win.DotNetBar.Tree { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Editor { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Barcode { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Chart { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.CrossTab { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Design { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Dialogs { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Engine { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Export { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Gauge { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Maps { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Painters { internal static class NamespaceMarker { } }
+namespace Stimulsoft.Report.Units { internal static class NamespaceMarker { } }
