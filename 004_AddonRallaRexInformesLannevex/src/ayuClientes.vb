@@ -48,7 +48,7 @@ Public Class ayuClientes
                 .Visible = False
             End With
 
-            With Me.dgvAyuda.Columns("rut")
+            With Me.dgvAyuda.Columns("RUT")
                 .Width = 210
                 .Visible = False
                 .HeaderText = "Rut"

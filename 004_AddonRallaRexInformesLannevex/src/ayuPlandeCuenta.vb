@@ -135,7 +135,7 @@ Public Class ayuPlandeCuenta
                                     nodo3.Name = row3.Item("descripcion").ToString()
                                     nodo3.Text = arma_codigo(row3.Item("Naturaleza"), row3.Item("Clase"), row3.Item("Subclase"), row3.Item("imputacion"))
                                     'formato Imputacion
-                                    nodo3.Tag = row2.Item("imputacion").ToString.PadLeft(lcue, "0")
+                                    nodo3.Tag = row3.Item("imputacion").ToString.PadLeft(lcue, "0")
                                     nodo2.Nodes.Add(nodo3)
                                 End If
                             Next
