@@ -1,5 +1,5 @@
 // Stand-in for Microsoft SQL Server: command line, start-up scripts and the TCP listener. This is a small
-// TDS server over SQLite that serves this program's tests; it is not the real product.
+// TDS server over SQLite that serves this program; it is not the real product.
 using System.Net;
 using System.Net.Sockets;
 using System.Text;
