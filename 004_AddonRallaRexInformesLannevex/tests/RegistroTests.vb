@@ -1,3 +1,5 @@
+Imports System.Drawing
+Imports System.Windows.Forms
 Imports Addon_RallaRex_Informes_Lannevex
 
 ''' <summary>
@@ -37,6 +39,33 @@ Public Class RegistroTests
         Dim texto As String = File.ReadAllText(logfile)
         Assert.StartsWith(carpeta, logfile)
         Assert.Contains("ERROR – ‘prueba’", texto)
+    End Sub
+
+    <Fact>
+    Public Sub trace_EscribeEstadoYLineaEnElRegistroDelPrograma()
+        Dim anterior As String = dirdellog
+        dirdellog = CarpetaNueva()
+        trace(42, "Guardar", "adicional")
+        Dim texto As String = File.ReadAllText(logfile)
+        dirdellog = anterior
+        Assert.Contains("TRACE – ‘GuardarEn linea :42’", texto)
+    End Sub
+
+    <Fact>
+    Public Sub Mensaje_Balloom_MuestraElAvisoAbajoALaDerechaYSeCierraSolo()
+        Mensaje_Balloom(New Control(), "Respaldo", "terminado", 1, 3)
+        Dim aviso As Form = Application.OpenForms.OfType(Of BalloonError)().Single()
+        Dim area As Rectangle = Screen.GetWorkingArea(aviso)
+        Assert.Equal(New Point(area.Right - aviso.Width, area.Bottom - aviso.Height), aviso.Location)
+        Dim textos = aviso.Controls.OfType(Of Label)().ToList()
+        Assert.Equal({"Respaldo", "terminado"}, textos.Select(Function(t) t.Text))
+        Assert.True(textos.All(Function(t) t.Font.Bold))
+        Dim limite As Date = Now.AddSeconds(5)
+        While Not aviso.IsDisposed AndAlso Now < limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        End While
+        Assert.True(aviso.IsDisposed)
     End Sub
 
     <Fact>
