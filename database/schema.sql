@@ -398,3 +398,201 @@ BEGIN
     ORDER BY t.naturaleza, t.cuenta
 END
 GO
+
+USE Prixus_76543210
+GO
+
+-- Documents that name a customer (rutcte), one of its branches (codsuc) and a contact of that
+-- branch (codcon): sales documents, quotes and inventory documents. The usage checks count them.
+CREATE TABLE venDocumentos (
+    tipo int NOT NULL,
+    numero int NOT NULL,
+    fecha datetime NULL,
+    rutcte int NOT NULL,
+    codsuc int NULL,
+    codcon int NULL,
+    PRIMARY KEY (tipo, numero)
+)
+GO
+
+CREATE TABLE venCotizaciones (
+    numero int NOT NULL PRIMARY KEY,
+    fecha datetime NULL,
+    rutcte int NOT NULL,
+    codsuc int NULL,
+    codcon int NULL
+)
+GO
+
+CREATE TABLE invDocumentos (
+    tipo int NOT NULL,
+    numero int NOT NULL,
+    fecha datetime NULL,
+    rutcte int NOT NULL,
+    codsuc int NULL,
+    codcon int NULL,
+    PRIMARY KEY (tipo, numero)
+)
+GO
+
+-- The region of a comuna.
+CREATE PROCEDURE sp_SolRegion_Sel_Por_Comuna
+    @idcomuna int
+AS
+BEGIN
+    SELECT r.Descripcion AS Region
+    FROM pricomuna c INNER JOIN priregion r ON r.IdRegion = c.IdRegion
+    WHERE c.IdComuna = @idcomuna
+END
+GO
+
+-- How many sales documents, quotes and inventory documents name the customer.
+CREATE PROCEDURE sp_conCuentaCorriente_Uso
+    @rutcte int
+AS
+BEGIN
+    SELECT (SELECT COUNT(*) FROM venDocumentos WHERE rutcte = @rutcte) AS TOTVEN,
+           (SELECT COUNT(*) FROM venCotizaciones WHERE rutcte = @rutcte) AS TOTCOT,
+           (SELECT COUNT(*) FROM invDocumentos WHERE rutcte = @rutcte) AS TOTINV
+END
+GO
+
+-- The same for one branch of the customer.
+CREATE PROCEDURE sp_conSucursal_uso
+    @rutcte int,
+    @codsuc int
+AS
+BEGIN
+    SELECT (SELECT COUNT(*) FROM venDocumentos WHERE rutcte = @rutcte AND codsuc = @codsuc) AS TOTVEN,
+           (SELECT COUNT(*) FROM venCotizaciones WHERE rutcte = @rutcte AND codsuc = @codsuc) AS TOTCOT,
+           (SELECT COUNT(*) FROM invDocumentos WHERE rutcte = @rutcte AND codsuc = @codsuc) AS TOTINV
+END
+GO
+
+-- The same for one contact of a branch.
+CREATE PROCEDURE sp_ConContacto_uso
+    @rutcte int,
+    @codsuc int,
+    @codcon int
+AS
+BEGIN
+    SELECT (SELECT COUNT(*) FROM venDocumentos WHERE rutcte = @rutcte AND codsuc = @codsuc AND codcon = @codcon) AS TOTVEN,
+           (SELECT COUNT(*) FROM venCotizaciones WHERE rutcte = @rutcte AND codsuc = @codsuc AND codcon = @codcon) AS TOTCOT,
+           (SELECT COUNT(*) FROM invDocumentos WHERE rutcte = @rutcte AND codsuc = @codsuc AND codcon = @codcon) AS TOTINV
+END
+GO
+
+-- Stand-ins. The procedures below stand for work the database server does on its own machine
+-- (files on its disks, its command shell). Here they do none of it: each only returns the rows
+-- and columns the add-on reads, as if that work had gone well.
+
+-- Stand-in: exporting the customers (conCtacte) to a file for the unit @unidad. No file is
+-- written; the one output line gives the number of rows the table holds.
+CREATE PROCEDURE sp_VenExportacion_Clientes_CC
+    @hora varchar(20),
+    @unidad varchar(100),
+    @servidor varchar(100)
+AS
+BEGIN
+    SELECT CAST(COUNT(*) AS varchar(10)) + ' filas copiadas.' AS [output] FROM conCtacte
+END
+GO
+
+-- Stand-in: exporting the contacts (ConContactos); as sp_VenExportacion_Clientes_CC.
+CREATE PROCEDURE sp_VenExportacion_Clientes_CON
+    @hora varchar(20),
+    @unidad varchar(100),
+    @servidor varchar(100)
+AS
+BEGIN
+    SELECT CAST(COUNT(*) AS varchar(10)) + ' filas copiadas.' AS [output] FROM ConContactos
+END
+GO
+
+-- Stand-in: exporting the delivery addresses (condirecciones); as sp_VenExportacion_Clientes_CC.
+CREATE PROCEDURE sp_VenExportacion_Clientes_DES
+    @hora varchar(20),
+    @unidad varchar(100),
+    @servidor varchar(100)
+AS
+BEGIN
+    SELECT CAST(COUNT(*) AS varchar(10)) + ' filas copiadas.' AS [output] FROM condirecciones
+END
+GO
+
+-- Stand-in: exporting the branches (ConSucursales); as sp_VenExportacion_Clientes_CC.
+CREATE PROCEDURE sp_venExportacion_Clientes_SUC
+    @hora varchar(20),
+    @unidad varchar(100),
+    @servidor varchar(100)
+AS
+BEGIN
+    SELECT CAST(COUNT(*) AS varchar(10)) + ' filas copiadas.' AS [output] FROM ConSucursales
+END
+GO
+
+-- Stand-in: whether the file is in the folder @unidad of the server (estado 'S' or 'N'). It
+-- looks at no disk and always answers 'S'.
+CREATE PROCEDURE sp_solBusca_Archivo
+    @archivo varchar(255),
+    @unidad varchar(100)
+AS
+BEGIN
+    SELECT 'S' AS estado
+END
+GO
+
+-- Stand-in: moving the imported file within the import folder @unidad of the server. Nothing is
+-- moved; the output line is the one a move of one file prints.
+CREATE PROCEDURE sp_solMover_Archivo
+    @archivo varchar(255),
+    @unidad varchar(100)
+AS
+BEGIN
+    SELECT '        1 archivo(s) movido(s).' AS [output]
+END
+GO
+
+-- Stand-in: turning on the server's command shell (resultado 1 on, 0 off). It always answers 1.
+CREATE PROCEDURE sp_solActiva_Cmd_Shell
+AS
+BEGIN
+    SELECT 1 AS resultado
+END
+GO
+
+-- Stand-in: creating the input (1), backup (2) or output (3) folder under @uni_import and
+-- @uni_export on the server; an output line existe_input, existe_backup or existe_output says
+-- the folder was already there. Nothing is created; the one output line is empty (NULL), as
+-- when the folder is made.
+CREATE PROCEDURE sp_solCrear_Directorios
+    @uni_import varchar(100),
+    @uni_export varchar(100),
+    @directorio int
+AS
+BEGIN
+    SELECT CAST(NULL AS varchar(255)) AS [output]
+END
+GO
+
+CREATE DATABASE Contabilidad
+GO
+USE Contabilidad
+GO
+
+-- Stand-in: importing the customers of type @tipo from the file @archivo in the folder @unidad
+-- of the server @servidor. The real procedure reads a file on the database server's own disk;
+-- this one reads nothing, imports nothing and returns the one output line the add-on shows.
+CREATE PROCEDURE sp_Importacion_Clientes
+    @archivo varchar(255),
+    @tipo int,
+    @unidad varchar(100),
+    @servidor varchar(100)
+AS
+BEGIN
+    SELECT @archivo + ': 0 filas importadas.' AS [output]
+END
+GO
+
+USE Prixus_76543210
+GO

@@ -587,7 +587,7 @@ Public Class Clientes
                 If Not IsDBNull(lector.Item("medpag")) Then
                     _medpag = lector.Item("medpag")
                 Else
-                    _cobrador = -1
+                    _medpag = -1
                 End If
                 If Not IsDBNull(lector.Item("ciudad")) Then
                     _ciudad = lector.Item("ciudad")
@@ -709,7 +709,7 @@ Public Class Clientes
             strSQL = strSQL & "        , " & _plapag
             strSQL = strSQL & "        , '" & _coment & "'"
             strSQL = strSQL & "        , " & _tipo
-            strSQL = strSQL & "        , 0"
+            strSQL = strSQL & "        , 0" & _status
             strSQL = strSQL & "        , '" & _fecsta & "'"
             strSQL = strSQL & "        , '" & _motivo & "'"
             strSQL = strSQL & "        , 0" & _maxcred
@@ -720,7 +720,7 @@ Public Class Clientes
             strSQL = strSQL & "        , 0" & _codcen
             strSQL = strSQL & "        , 0" & _cobrador
             strSQL = strSQL & "        , 0" & _medpag
-            strSQL = strSQL & "        , 0" & _ctacontable
+            strSQL = strSQL & "        , '" & _ctacontable & "'"
             strSQL = strSQL & "        , '" & MdlVariables.login_id & "'"
             strSQL = strSQL & "        , GETDATE()"
             strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
@@ -978,7 +978,7 @@ Public Class Clientes
 
             Resultado = True
         End If
-        _isondatabase = True
+        _isondatabase = False
         Return Resultado
     End Function
 
@@ -1497,7 +1497,7 @@ Public Class Clientes
 
         lector = _bd.obtenerDatos(strSQL)
 
-        If IsDBNull(lector) Then Return Resultado
+        If IsNothing(lector) Then Return Resultado
         If lector.Read Then
             If Not IsDBNull(lector.Item("Region")) Then
                 Resultado = lector.Item("Region")
@@ -1596,7 +1596,7 @@ Public Class Clientes
         Dim lector As SqlClient.SqlDataReader
         Dim x As Integer
         Dim mensajes As ArrayList
-        Dim Resultado As Boolean = False
+        Dim Resultado As Boolean = True
         x = 0
         Dim strSQL As String = "exec sp_solCrear_Directorios "
         strSQL = strSQL & "'" & MdlVariables.uni_import & "'"
@@ -1632,7 +1632,7 @@ Public Class Clientes
         Dim lector As SqlClient.SqlDataReader
         Dim strSQL As String = "SELECT UPPER(Descripcion) AS COMUNA FROM pricomuna WHERE IdComuna=0" & _comcte
         lector = _bd.obtenerDatos(strSQL)
-        If IsDBNull(lector) Then Exit Function
+        If IsNothing(lector) Then Exit Function
         If (lector.Read()) Then
             If Not IsDBNull(lector.Item("comuna")) Then
                 nomcom = lector.Item("comuna")

@@ -710,11 +710,11 @@ Public Class ClsParametrosCon
 
 
                 retVal = True
-                dr.Close()
                 _bd.CerrarBD()
                 _isondatabase = True
 
             End If
+            dr.Close()
 
         End If
         Return retVal
@@ -751,13 +751,17 @@ Public Class ClsParametrosCon
 
     Public Function Existen_Cuentas() As Boolean
 
-        Return False
+        Dim dr As SqlClient.SqlDataReader = _bd.obtenerDatos(" SELECT TOP 1 cuenta FROM conPlanCuentas ")
+        Existen_Cuentas = dr.Read
+        dr.Close()
 
     End Function
 
     Public Function Existen_Cuentas_IFRS() As Boolean
 
-        Return False
+        Dim dr As SqlClient.SqlDataReader = _bd.obtenerDatos(" SELECT TOP 1 cuenta FROM conPlanIFRS ")
+        Existen_Cuentas_IFRS = dr.Read
+        dr.Close()
 
     End Function
 

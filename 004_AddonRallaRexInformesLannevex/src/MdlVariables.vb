@@ -99,7 +99,7 @@ Module MdlVariables
         ' box waits.
         ErrorLog(sPathName, sMsg, sMsg2)
         If MostrarMsgBox Then
-            MessageBoxEx.Show(sMsg, titulo, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBoxEx.Show(sMsg, titulo, MessageBoxButtons.OK, TipoDeMsgBox)
         End If
         ' DoEvents runs only when both the global informar_errores and this call's info_error are
         ' True.
@@ -225,7 +225,7 @@ Module MdlVariables
                 sqlcnx.Open()
                 ' Errors are swallowed, so recording a session never interrupts the caller. The
                 ' Using block closes the connection either way.
-                cmd.ExecuteScalar()
+                Return cmd.ExecuteScalar()
             End Using
         Catch ex As Exception
         End Try

@@ -229,6 +229,7 @@ Public Class ClsPlandeCuentas
             If IsDBNull(dr.Item("marcaItem")) = False Then _marcaItem = dr.Item("marcaItem")
             If IsDBNull(dr.Item("marcaMoneda")) = False Then _marcaMoneda = dr.Item("marcaMoneda")
             If IsDBNull(dr.Item("marcaNegocio")) = False Then _marcaNegocio = dr.Item("marcaNegocio")
+            If IsDBNull(dr.Item("marcaFlujo")) = False Then _marcaFlujo = dr.Item("marcaFlujo")
             If IsDBNull(dr.Item("tipoAnalisis")) = False Then _tipoAnalisis = dr.Item("tipoAnalisis")
             If IsDBNull(dr.Item("Ifrs")) = False Then _ifrs = dr.Item("Ifrs")
             If IsDBNull(dr.Item("clasForm1847")) = False Then _clasForm1847 = dr.Item("clasForm1847")
@@ -294,7 +295,7 @@ Public Class ClsPlandeCuentas
             sql += "  ,[loging] = 'admin'"
             sql += "  ,[logmod] = 'admin'"
             sql += "  ,[fecmod] =getdate()"
-            sql = sql & "    WHERE cuenta = '" & CDbl(_cuenta) & "'"
+            sql = sql & "    WHERE cuenta = '" & Comillas(_cuenta) & "'"
             sql = sql & "    AND periodo= " & _periodo
         Else
             sql += " INSERT INTO [conPlanIFRS]"

@@ -19,15 +19,16 @@ Public Module Dialogos
     End Sub
 
     ''' <summary>
-    ''' Runs the action, closing each message box it shows; returns their captions.
+    ''' Runs the action, closing each message box it shows; returns their captions (or what
+    ''' describir tells of each box).
     ''' </summary>
-    Public Function CerrandoMensajes(ByVal accion As Action) As List(Of String)
+    Public Function CerrandoMensajes(ByVal accion As Action, Optional ByVal describir As Func(Of Form, String) = Nothing) As List(Of String)
         Dim titulos As New List(Of String)
         Dim reloj As New Timer With {.Interval = 200}
         AddHandler reloj.Tick, Sub()
                                    For Each ventana As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If ventana.GetType().FullName.StartsWith("System.Windows.Forms.MessageBox") Then
-                                           titulos.Add(ventana.Text)
+                                           titulos.Add(If(describir Is Nothing, ventana.Text, describir(ventana)))
                                            ventana.Close()
                                        End If
                                    Next

@@ -94,7 +94,7 @@ sealed class Out
                 case 's': U8(0xE7); U16(c.Len == 0 ? 0xFFFF : c.Len); Bytes(Collation); break;
                 case 'x': U8(0xA5); U16(c.Len == 0 ? 0xFFFF : c.Len); break;
             }
-            BStr(c.Name);
+            BStr(c.Name.Length > 128 ? c.Name[..128] : c.Name);            // a name is at most 128 characters
         }
         foreach (var row in r.Rows)
         {
