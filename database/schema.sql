@@ -1,6 +1,6 @@
 -- Tables, procedures and functions the add-on and its reports use, in their plainest working form.
--- T-SQL; batches are separated by GO. Databases: PRIXUS (sessions log) and the company database
--- Prixus_76543210 (the demo company, RUT 76543210).
+-- T-SQL; batches are separated by GO. Databases: PRIXUS (sessions log), the company database
+-- Prixus_76543210 (the demo company, RUT 76543210) and Contabilidad (the customer import).
 -- sysfiles, read in Master by the connection check, is the server's own system view.
 
 CREATE DATABASE PRIXUS
