@@ -596,3 +596,239 @@ GO
 
 USE Prixus_76543210
 GO
+
+USE Prixus_76543210
+GO
+
+-- The procedures of the Rendición de cuentas report (003), one per page. Amounts are debit minus credit of
+-- the vouchers of periodo: "saldo" of the month @mes, "acumulado" from January to @mes.
+
+-- Resumen rendición de cuentas consolidado: the income (tipo 1, nature 4) and expense (tipo 2, nature 3)
+-- accounts with movements up to the month.
+CREATE PROCEDURE sp_lannevex_1
+    @mes int,
+    @periodo int
+AS
+BEGIN
+    SELECT @mes AS mes, @periodo AS periodo, CASE WHEN p.Naturaleza = 4 THEN 1 ELSE 2 END AS tipo,
+           CAST(p.cuenta AS int) AS cuenta, p.descripcion,
+           CAST(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END) AS int) AS saldo,
+           CAST(SUM(c.debe - c.haber) AS bigint) AS acumulado
+    FROM conPlanCuentas p
+    JOIN conComprobantes c ON c.cuenta = p.cuenta AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
+    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (3, 4)
+    GROUP BY p.Naturaleza, p.cuenta, p.descripcion
+    ORDER BY tipo, cuenta
+END
+GO
+
+-- Balance consolidado del mes: the asset and liability accounts (natures 1 and 2), the month's debits,
+-- credits and saldo, and the acumulado. @soloconmov 1 (what the report sends): only accounts with
+-- movements up to the month; 0: every account of the chart.
+CREATE PROCEDURE sp_lannevex_2
+    @mes int,
+    @periodo int,
+    @soloconmov int
+AS
+BEGIN
+    SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe ELSE 0 END), 0) AS debe,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.haber ELSE 0 END), 0) AS haber,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END), 0) AS saldo,
+           COALESCE(SUM(c.debe - c.haber), 0) AS acumulado
+    FROM conPlanCuentas p
+    LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
+    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (1, 2)
+    GROUP BY p.Naturaleza, p.cuenta, p.descripcion
+    HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
+    ORDER BY p.Naturaleza, p.cuenta
+END
+GO
+
+-- Balance por unidad de gestión del mes: sp_lannevex_2 for each business unit.
+CREATE PROCEDURE sp_lannevex_3
+    @mes int,
+    @periodo int,
+    @soloconmov int
+AS
+BEGIN
+    SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe ELSE 0 END), 0) AS debe,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.haber ELSE 0 END), 0) AS haber,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END), 0) AS saldo,
+           u.uni_negocio, u.descripcion AS desc_unineg,
+           COALESCE(SUM(c.debe - c.haber), 0) AS ACUMULADO
+    FROM conUnidadNegocio u
+    CROSS JOIN conPlanCuentas p
+    LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND c.uni_negocio = u.uni_negocio
+                               AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
+    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (1, 2)
+    GROUP BY u.uni_negocio, u.descripcion, p.Naturaleza, p.cuenta, p.descripcion
+    HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
+    ORDER BY u.uni_negocio, p.Naturaleza, p.cuenta
+END
+GO
+
+-- Estado de resultado consolidado del mes: sp_lannevex_2 for the result accounts (natures 3 and 4).
+CREATE PROCEDURE sp_lannevex_4
+    @mes int,
+    @periodo int,
+    @soloconmov int
+AS
+BEGIN
+    SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe ELSE 0 END), 0) AS debe,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.haber ELSE 0 END), 0) AS haber,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END), 0) AS saldo,
+           CAST(COALESCE(SUM(c.debe - c.haber), 0) AS float) AS ACUMULADO
+    FROM conPlanCuentas p
+    LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
+    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (3, 4)
+    GROUP BY p.Naturaleza, p.cuenta, p.descripcion
+    HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
+    ORDER BY p.Naturaleza, p.cuenta
+END
+GO
+
+-- Estado de resultado por unidad de gestión del mes: sp_lannevex_4 for each business unit.
+CREATE PROCEDURE sp_lannevex_5
+    @mes int,
+    @periodo int,
+    @soloconmov int
+AS
+BEGIN
+    SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe ELSE 0 END), 0) AS debe,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.haber ELSE 0 END), 0) AS haber,
+           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END), 0) AS saldo,
+           u.uni_negocio, u.descripcion AS desc_unineg,
+           CAST(COALESCE(SUM(c.debe - c.haber), 0) AS float) AS ACUMULADO
+    FROM conUnidadNegocio u
+    CROSS JOIN conPlanCuentas p
+    LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND c.uni_negocio = u.uni_negocio
+                               AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
+    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (3, 4)
+    GROUP BY u.uni_negocio, u.descripcion, p.Naturaleza, p.cuenta, p.descripcion
+    HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
+    ORDER BY u.uni_negocio, p.Naturaleza, p.cuenta
+END
+GO
+
+-- Listado de ingresos del mes por unidad de gestión: the credit lines (where each income comes from) of
+-- the month's income vouchers (tipo 1); monto is the credit.
+CREATE PROCEDURE sp_lannevex_6
+    @mes int,
+    @periodo int
+AS
+BEGIN
+    SELECT c.uni_negocio, u.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta, c.haber AS monto
+    FROM conComprobantes c
+    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
+    WHERE c.tipo = 1 AND c.haber <> 0 AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
+    ORDER BY c.uni_negocio, c.fecha, c.numero, c.linea
+END
+GO
+
+-- Listado de gastos del mes por unidad de gestión: the debit lines (what each payment was for) of the
+-- month's expense vouchers (tipo 2); monto is the debit.
+CREATE PROCEDURE sp_lannevex_7
+    @mes int,
+    @periodo int
+AS
+BEGIN
+    SELECT c.uni_negocio, u.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta, c.debe AS monto
+    FROM conComprobantes c
+    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
+    WHERE c.tipo = 2 AND c.debe <> 0 AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
+    ORDER BY c.uni_negocio, c.fecha, c.numero, c.linea
+END
+GO
+
+-- Listado de traspasos del mes por unidad de gestión: the debit lines of the month's transfer vouchers
+-- (tipo 3); monto is the debit.
+CREATE PROCEDURE sp_lannevex_8
+    @mes int,
+    @periodo int
+AS
+BEGIN
+    SELECT c.uni_negocio, u.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta, c.debe AS monto
+    FROM conComprobantes c
+    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
+    WHERE c.tipo = 3 AND c.debe <> 0 AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
+    ORDER BY c.uni_negocio, c.fecha, c.numero, c.linea
+END
+GO
+
+-- Centralización de remuneraciones: the lines of the month's vouchers that move the account @cuenta (the
+-- payroll account; '0': every voucher), of business unit @unegocio ('0': all units, consolidated), with
+-- the account's name and nature, by voucher tipo.
+CREATE PROCEDURE sp_lannevex_9
+    @mes int,
+    @periodo int,
+    @cuenta varchar(20),
+    @unegocio varchar(10)
+AS
+BEGIN
+    SELECT c.uni_negocio, p.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta,
+           c.debe - c.haber AS monto, c.debe, c.haber, p.Naturaleza AS naturaleza
+    FROM conComprobantes c
+    LEFT JOIN conPlanCuentas p ON p.periodo = @periodo AND p.cuenta = c.cuenta
+    WHERE YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
+      AND (@unegocio = '0' OR c.uni_negocio = CAST(@unegocio AS int))
+      AND (@cuenta = '0' OR EXISTS (SELECT 1 FROM conComprobantes m
+                                    WHERE m.tipo = c.tipo AND m.numero = c.numero AND m.cuenta = @cuenta))
+    ORDER BY c.tipo, c.cuenta, c.fecha, c.numero
+END
+GO
+
+-- Fondo fijo, detalle: the expenses paid from a fixed fund in the month, i.e. the debit lines of each
+-- voucher that credits a fixed-fund account (one named "FONDO FIJO..."), by the fund line's business unit,
+-- fund account (cuenta_grupo) and cuentadante (ctacte).
+CREATE PROCEDURE sp_lannevex_12
+    @mes int,
+    @periodo int
+AS
+BEGIN
+    SELECT f.uni_negocio, u.descripcion, f.ctacte, t.nomcte, f.cuenta AS cuenta_grupo, p.descripcion AS nomcuenta_grupo,
+           c.numero, c.fecha, c.glosa_linea, c.cuenta, c.debe, c.tipo_docto, c.num_docto
+    FROM conComprobantes f
+    JOIN conPlanCuentas p ON p.periodo = @periodo AND p.cuenta = f.cuenta AND p.descripcion LIKE 'FONDO FIJO%'
+    JOIN conComprobantes c ON c.tipo = f.tipo AND c.numero = f.numero AND c.debe <> 0
+    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = f.uni_negocio
+    LEFT JOIN conCtacte t ON t.rutcte = f.ctacte
+    WHERE f.haber <> 0 AND YEAR(f.fecha) = @periodo AND MONTH(f.fecha) = @mes
+    ORDER BY f.uni_negocio, f.cuenta, f.ctacte, c.cuenta, c.debe
+END
+GO
+
+-- Fondo fijo, resumen: the month's lines on the fixed-fund accounts by business unit, fund account and
+-- cuentadante; each of these groups starts with a row of linea 0 (the report hides it) whose inicial is the
+-- fund's balance before the month, dated on the group's first day of movement.
+CREATE PROCEDURE sp_lannevex_13
+    @mes int,
+    @periodo int
+AS
+BEGIN
+    SELECT 0 AS tipo, 0 AS numero, MIN(c.fecha) AS fecha, 0 AS linea, c.cuenta AS cuenta, 0 AS debe, 0 AS haber,
+           COALESCE((SELECT SUM(a.debe - a.haber) FROM conComprobantes a
+                     WHERE a.cuenta = c.cuenta AND a.uni_negocio = c.uni_negocio AND a.ctacte = c.ctacte
+                       AND YEAR(a.fecha) = @periodo AND MONTH(a.fecha) < @mes), 0) AS inicial,
+           'SALDO INICIAL' AS glosa_linea, c.ctacte AS ctacte, NULL AS tipo_docto, NULL AS num_docto,
+           c.uni_negocio AS uni_negocio, u.descripcion, t.nomcte, p.descripcion AS nom_cuenta
+    FROM conComprobantes c
+    JOIN conPlanCuentas p ON p.periodo = @periodo AND p.cuenta = c.cuenta AND p.descripcion LIKE 'FONDO FIJO%'
+    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
+    LEFT JOIN conCtacte t ON t.rutcte = c.ctacte
+    WHERE YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
+    GROUP BY c.uni_negocio, u.descripcion, c.cuenta, p.descripcion, c.ctacte, t.nomcte
+    UNION ALL
+    SELECT c.tipo, c.numero, c.fecha, c.linea, c.cuenta, c.debe, c.haber, 0, c.glosa_linea, c.ctacte,
+           c.tipo_docto, c.num_docto, c.uni_negocio, u.descripcion, t.nomcte, p.descripcion
+    FROM conComprobantes c
+    JOIN conPlanCuentas p ON p.periodo = @periodo AND p.cuenta = c.cuenta AND p.descripcion LIKE 'FONDO FIJO%'
+    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
+    LEFT JOIN conCtacte t ON t.rutcte = c.ctacte
+    WHERE YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
+    ORDER BY uni_negocio, cuenta, ctacte, fecha, numero
+END
+GO

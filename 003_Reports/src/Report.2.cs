@@ -82,7 +82,7 @@ namespace Reports
 
         public void Text50__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(Datasp_lannevex_4,sp_lannevex_5.saldo)}";
+            e.Value = "#%#{Sum(Datasp_lannevex_5,sp_lannevex_5.saldo)}";
             e.StoreToPrinted = true;
         }
 
@@ -109,7 +109,7 @@ namespace Reports
 
         public void Text84__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(Datasp_lannevex_5,sp_lannevex_2.saldo)}";
+            e.Value = "#%#{Sum(Datasp_lannevex_5,sp_lannevex_5.saldo)}";
             e.StoreToPrinted = true;
         }
 
@@ -120,7 +120,7 @@ namespace Reports
 
         public void Text89__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(Datasp_lannevex_5,sp_lannevex_2.acumulado)}";
+            e.Value = "#%#{Sum(Datasp_lannevex_5,sp_lannevex_5.ACUMULADO)}";
             e.StoreToPrinted = true;
         }
 
@@ -603,7 +603,7 @@ namespace Reports
 
         public void GroupHeaderBand17__GetValue(object sender, Stimulsoft.Report.Events.StiValueEventArgs e)
         {
-            e.Value = this.sp_lannevex_1.tipo;
+            e.Value = this.sp_lannevex_9.tipo;
         }
 
         public void Text265__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)

@@ -49,25 +49,19 @@ namespace Reports
 			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text53_Sum)).CalcItem(this.sp_lannevex_3.ACUMULADO);
 		}
 		
-		/// <summary>
-		/// This handler feeds the same source fields as GroupHeaderBand2, but into different
-		/// accumulators. The two sets of totals only match if both headers render for the same
-		/// rows.
-		/// </summary>
 		public void GroupHeaderBand4__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text30_Sum)).CalcItem(this.sp_lannevex_2.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text31_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text30_Sum)).CalcItem(this.sp_lannevex_3.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text31_Sum)).CalcItem(this.sp_lannevex_3.ACUMULADO);
 		}
 		
 		/// <summary>
-		/// This handler fires once per rendered row of this band, yet the values it adds come from
-		/// sp_lannevex_2. Moving or re-binding this band changes how often those totals grow.
+		/// This handler fires once per rendered row of this band, so these totals add every row.
 		/// </summary>
 		public void Datasp_lannevex_3__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text26_Sum)).CalcItem(this.sp_lannevex_2.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text28_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text26_Sum)).CalcItem(this.sp_lannevex_3.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text28_Sum)).CalcItem(this.sp_lannevex_3.ACUMULADO);
 		}
 		
 		public void GroupHeaderBand5__Rendering(object sender, System.EventArgs e)
@@ -76,16 +70,10 @@ namespace Reports
 			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text40_Sum)).CalcItem(this.sp_lannevex_4.saldo);
 		}
 		
-		/// <summary>
-		/// This handler fires once per rendered row of this band but reads fields from other
-		/// sources as well. Each of those accumulators takes whatever row those sources are on at
-		/// that moment, not a row of its own source.
-		/// </summary>
 		public void Datasp_lannevex_4__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text43_Sum)).CalcItem(this.sp_lannevex_2.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text46_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text50_Sum)).CalcItem(this.sp_lannevex_5.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text43_Sum)).CalcItem(this.sp_lannevex_4.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text46_Sum)).CalcItem(this.sp_lannevex_4.ACUMULADO);
 		}
 		
 		/// <summary>
@@ -96,8 +84,9 @@ namespace Reports
 		{
 			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text56_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
 			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text55_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text84_Sum)).CalcItem(this.sp_lannevex_2.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text89_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text84_Sum)).CalcItem(this.sp_lannevex_5.saldo);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text89_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
+			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text50_Sum)).CalcItem(this.sp_lannevex_5.saldo);
 		}
 		
 		public void GroupHeaderBand6__Rendering(object sender, System.EventArgs e)

@@ -699,7 +699,7 @@ namespace Reports
             new Stimulsoft.Report.Dictionary.StiDataParameter("@periodo", 8, 0)});
             this.DataSources.Add(this.sp_lannevex_9);
             this.sp_lannevex_9.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("ConexiónPrixusAlremex", "ConexiónPrixusAlremex", "Integrated Security=False;Data Source=sqlserver.example\\INSTANCIA2014;Initial C" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("ConexiónPeldarexAlremex", "ConexiónPeldarexAlremex", "Integrated Security=False;Data Source=sqlserver.example\\INSTANCIA2014;Initial C" +
                         "atalog=PRIXUS_DEMO;Password=<password>;Persist Security Info=False;User ID" +
                         "=sa", false));
             // Each source builds its SQL command in its Connecting handler, which runs every time

@@ -227,10 +227,8 @@ namespace Reports
 
         public void Datasp_lannevex_2_saldo__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            // Non-negative saldo prints as its value. A negative saldo prints as an empty cell
-            // instead of a number, so such rows look blank in this column.
             e.Value = Datasp_lannevex_2_saldo.TextFormat.Format(
-                    CheckExcelValue(sender, IIF(sp_lannevex_2.saldo >= 0, Math.Abs(sp_lannevex_2.saldo), "")));
+                    CheckExcelValue(sender, sp_lannevex_2.saldo));
         }
 
         public void Text17__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -490,7 +488,7 @@ namespace Reports
         /// </summary>
         public void Text30__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(GroupHeaderBand4,sp_lannevex_2.saldo)}";
+            e.Value = "#%#{Sum(GroupHeaderBand4,sp_lannevex_3.saldo)}";
             e.StoreToPrinted = true;
         }
 
@@ -502,7 +500,7 @@ namespace Reports
 
         public void Text31__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(GroupHeaderBand4,sp_lannevex_2.acumulado)}";
+            e.Value = "#%#{Sum(GroupHeaderBand4,sp_lannevex_3.ACUMULADO)}";
             e.StoreToPrinted = true;
         }
 
@@ -522,7 +520,7 @@ namespace Reports
         /// </summary>
         public void Text26__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(Datasp_lannevex_3,sp_lannevex_2.saldo)}";
+            e.Value = "#%#{Sum(Datasp_lannevex_3,sp_lannevex_3.saldo)}";
             e.StoreToPrinted = true;
         }
 
@@ -534,7 +532,7 @@ namespace Reports
 
         public void Text28__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(Datasp_lannevex_3,sp_lannevex_2.acumulado)}";
+            e.Value = "#%#{Sum(Datasp_lannevex_3,sp_lannevex_3.ACUMULADO)}";
             e.StoreToPrinted = true;
         }
 
@@ -703,7 +701,7 @@ namespace Reports
         /// </summary>
         public void Text43__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(Datasp_lannevex_4,sp_lannevex_2.saldo)}";
+            e.Value = "#%#{Sum(Datasp_lannevex_4,sp_lannevex_4.saldo)}";
             e.StoreToPrinted = true;
         }
 
@@ -715,7 +713,7 @@ namespace Reports
 
         public void Text46__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = "#%#{Sum(Datasp_lannevex_4,sp_lannevex_2.acumulado)}";
+            e.Value = "#%#{Sum(Datasp_lannevex_4,sp_lannevex_4.ACUMULADO)}";
             e.StoreToPrinted = true;
         }
 

@@ -2,6 +2,7 @@
 // The report: design objects, the functions the report code calls, Render() (plain engine), Show() (plain viewer) and loading.
 using System;
 using System.Collections.Generic;
+using System.Data;
 using System.Drawing;
 using System.Globalization;
 using System.Linq;
@@ -258,12 +259,19 @@ namespace Stimulsoft.Report
             var otherFooters = footers.Where(f => !(f is StiGroupFooterBand) || groupFooters.IndexOf((StiGroupFooterBand)f) >= groups.Count).ToList();
 
             int n = rows.Count, g = groups.Count;
-            var keys = new object[n, g];
+            var keyed = new List<(DataRow Row, object[] Keys)>();
             for (int i = 0; i < n; i++)
             {
                 source.Position = i;
-                for (int k = 0; k < g; k++) keys[i, k] = groups[k].OnGetValue();
+                keyed.Add((rows[i], groups.Select(h => h.OnGetValue()).ToArray()));
             }
+            // The groups sort the rows by their keys (ascending); the band's Sort orders the rows within a group.
+            var byKeys = Comparer<object[]>.Create((a, b) => a.Zip(b, (x, y) => Comparer<object>.Default.Compare(x, y)).FirstOrDefault(c => c != 0));
+            keyed = keyed.OrderBy(r => r.Keys, byKeys).ToList();
+            source.SetOrder(keyed.Select(r => r.Row).ToList());
+            var keys = new object[n, g];
+            for (int i = 0; i < n; i++)
+                for (int k = 0; k < g; k++) keys[i, k] = keyed[i].Keys[k];
             var starts = new bool[n + 1, g];
             for (int i = 0; i < n; i++)
                 for (int k = 0; k < g; k++)
