@@ -603,14 +603,14 @@ GO
 -- The procedures of the Rendición de cuentas report (003), one per page. Amounts are debit minus credit of
 -- the vouchers of periodo: "saldo" of the month @mes, "acumulado" from January to @mes.
 
--- Resumen rendición de cuentas consolidado: the income (tipo 1, nature 4) and expense (tipo 2, nature 3)
--- accounts with movements up to the month.
+-- Resumen rendición de cuentas consolidado: the income (tipo 1, nature 3, utilidades) and expense (tipo 2,
+-- nature 4, pérdidas) accounts with movements up to the month.
 CREATE PROCEDURE sp_lannevex_1
     @mes int,
     @periodo int
 AS
 BEGIN
-    SELECT @mes AS mes, @periodo AS periodo, CASE WHEN p.Naturaleza = 4 THEN 1 ELSE 2 END AS tipo,
+    SELECT @mes AS mes, @periodo AS periodo, CASE WHEN p.Naturaleza = 3 THEN 1 ELSE 2 END AS tipo,
            CAST(p.cuenta AS int) AS cuenta, p.descripcion,
            CAST(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END) AS int) AS saldo,
            CAST(SUM(c.debe - c.haber) AS bigint) AS acumulado

@@ -628,7 +628,7 @@ namespace Reports
 
         public void Text269__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
         {
-            e.Value = string.Format("{0:#-#-##-##}", this.sp_lannevex_9.cuenta);
+            e.Value = string.Format("{0:#-#-##-##}", (long)ChangeType(this.sp_lannevex_9.cuenta, typeof(long), true));
         }
 
         public void Text270__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)

@@ -6,7 +6,8 @@ using Xunit;
 namespace ReportsTests
 {
     /// <summary>
-    /// The Rendición de cuentas report (003) rendered from its assembly against test data of May 2032: two business
+    /// The Rendición de cuentas report (003) rendered from its assembly against test data of May 2032 (codes N-C-SS-II, nature 3
+    /// utilidades, 4 pérdidas): two business
     /// units, a fixed fund with its cuentadante, vouchers of every tipo. Totals fed in a group header's Rendering
     /// (Sum(GroupHeaderBandN, …)) take one value per group, its first row's, as the export has them.
     /// </summary>
@@ -25,37 +26,37 @@ namespace ReportsTests
                 INSERT INTO conUnidadNegocio (uni_negocio, descripcion) VALUES (21, 'UNIDAD NORTE'), (22, 'UNIDAD SUR')
                 INSERT INTO conCtacte (rutcte, digcte, nomcte) VALUES (76000021, '1', 'JUAN CUENTADANTE')
                 INSERT INTO conPlanCuentas (periodo, cuenta, descripcion, Naturaleza, Clase, Subclase, Imputacion) VALUES
-                (2032, '100000000', 'ACTIVOS', 1, 0, 0, 0), (2032, '101010001', 'CAJA', 1, 1, 1, 1), (2032, '101010002', 'FONDO FIJO OFICINA', 1, 1, 1, 2),
-                (2032, '200000000', 'PASIVOS', 2, 0, 0, 0), (2032, '201010001', 'PROVEEDORES', 2, 1, 1, 1),
-                (2032, '300000000', 'PERDIDAS', 3, 0, 0, 0), (2032, '301010001', 'SUELDOS', 3, 1, 1, 1), (2032, '301010002', 'MATERIALES', 3, 1, 1, 2),
-                (2032, '400000000', 'GANANCIAS', 4, 0, 0, 0), (2032, '401010001', 'VENTAS', 4, 1, 1, 1), (2032, '401010002', 'DONACIONES', 4, 1, 1, 2)
+                (2032, '100000', 'ACTIVOS', 1, 0, 0, 0), (2032, '110101', 'CAJA', 1, 1, 1, 1), (2032, '110102', 'FONDO FIJO OFICINA', 1, 1, 1, 2),
+                (2032, '200000', 'PASIVOS', 2, 0, 0, 0), (2032, '210101', 'PROVEEDORES', 2, 1, 1, 1),
+                (2032, '300000', 'UTILIDADES', 3, 0, 0, 0), (2032, '310101', 'VENTAS', 3, 1, 1, 1), (2032, '310102', 'DONACIONES', 3, 1, 1, 2),
+                (2032, '400000', 'PERDIDAS', 4, 0, 0, 0), (2032, '410101', 'SUELDOS', 4, 1, 1, 1), (2032, '410102', 'MATERIALES', 4, 1, 1, 2)
                 INSERT INTO conComprobantes (tipo, numero, linea, fecha, cuenta, debe, haber, glosa_linea, uni_negocio, ctacte, tipo_docto, num_docto) VALUES
-                (3, 201, 1, '2032-04-02T00:00:00', '101010002', 1000, 0, 'APERTURA FONDO', 21, 76000021, NULL, NULL),
-                (3, 201, 2, '2032-04-02T00:00:00', '101010001', 0, 1000, 'APERTURA FONDO', 21, NULL, NULL, NULL),
-                (1, 201, 1, '2032-04-10T00:00:00', '101010001', 5000, 0, 'VENTA ABRIL', 21, NULL, NULL, NULL),
-                (1, 201, 2, '2032-04-10T00:00:00', '401010001', 0, 5000, 'VENTA ABRIL', 21, NULL, NULL, NULL),
-                (1, 202, 1, '2032-05-03T00:00:00', '101010001', 1000, 0, 'VENTA MAYO', 21, NULL, NULL, NULL),
-                (1, 202, 2, '2032-05-03T00:00:00', '401010001', 0, 1000, 'VENTA MAYO', 21, NULL, NULL, NULL),
-                (1, 203, 1, '2032-05-04T00:00:00', '101010001', 500, 0, 'DONACION MAYO', 21, NULL, NULL, NULL),
-                (1, 203, 2, '2032-05-04T00:00:00', '401010002', 0, 500, 'DONACION MAYO', 21, NULL, NULL, NULL),
-                (1, 204, 1, '2032-05-05T00:00:00', '101010001', 700, 0, 'VENTA MAYO SUR', 22, NULL, NULL, NULL),
-                (1, 204, 2, '2032-05-05T00:00:00', '401010001', 0, 700, 'VENTA MAYO SUR', 22, NULL, NULL, NULL),
-                (2, 201, 1, '2032-05-10T00:00:00', '301010001', 300, 0, 'SUELDOS MAYO', 21, NULL, NULL, NULL),
-                (2, 201, 2, '2032-05-10T00:00:00', '101010001', 0, 300, 'SUELDOS MAYO', 21, NULL, NULL, NULL),
-                (2, 202, 1, '2032-05-12T00:00:00', '301010001', 200, 0, 'SUELDOS MAYO SUR', 22, NULL, NULL, NULL),
-                (2, 202, 2, '2032-05-12T00:00:00', '101010001', 0, 200, 'SUELDOS MAYO SUR', 22, NULL, NULL, NULL),
-                (2, 203, 1, '2032-05-15T00:00:00', '301010002', 40, 0, 'BOLETA LIBRERIA', 21, 76000021, 39, 901),
-                (2, 203, 2, '2032-05-15T00:00:00', '101010002', 0, 40, 'BOLETA LIBRERIA', 21, 76000021, NULL, NULL),
-                (2, 204, 1, '2032-05-20T00:00:00', '301010002', 60, 0, 'FACTURA FERRETERIA', 21, 76000021, 33, 902),
-                (2, 204, 2, '2032-05-20T00:00:00', '101010002', 0, 60, 'FACTURA FERRETERIA', 21, 76000021, NULL, NULL),
-                (3, 202, 1, '2032-05-25T00:00:00', '101010002', 100, 0, 'REPOSICION FONDO', 21, 76000021, NULL, NULL),
-                (3, 202, 2, '2032-05-25T00:00:00', '101010001', 0, 100, 'REPOSICION FONDO', 21, NULL, NULL, NULL),
-                (3, 203, 1, '2032-05-26T00:00:00', '101010001', 50, 0, 'PRESTAMO', 22, NULL, NULL, NULL),
-                (3, 203, 2, '2032-05-26T00:00:00', '201010001', 0, 50, 'PRESTAMO', 22, NULL, NULL, NULL)");
+                (3, 201, 1, '2032-04-02T00:00:00', '110102', 1000, 0, 'APERTURA FONDO', 21, 76000021, NULL, NULL),
+                (3, 201, 2, '2032-04-02T00:00:00', '110101', 0, 1000, 'APERTURA FONDO', 21, NULL, NULL, NULL),
+                (1, 201, 1, '2032-04-10T00:00:00', '110101', 5000, 0, 'VENTA ABRIL', 21, NULL, NULL, NULL),
+                (1, 201, 2, '2032-04-10T00:00:00', '310101', 0, 5000, 'VENTA ABRIL', 21, NULL, NULL, NULL),
+                (1, 202, 1, '2032-05-03T00:00:00', '110101', 1000, 0, 'VENTA MAYO', 21, NULL, NULL, NULL),
+                (1, 202, 2, '2032-05-03T00:00:00', '310101', 0, 1000, 'VENTA MAYO', 21, NULL, NULL, NULL),
+                (1, 203, 1, '2032-05-04T00:00:00', '110101', 500, 0, 'DONACION MAYO', 21, NULL, NULL, NULL),
+                (1, 203, 2, '2032-05-04T00:00:00', '310102', 0, 500, 'DONACION MAYO', 21, NULL, NULL, NULL),
+                (1, 204, 1, '2032-05-05T00:00:00', '110101', 700, 0, 'VENTA MAYO SUR', 22, NULL, NULL, NULL),
+                (1, 204, 2, '2032-05-05T00:00:00', '310101', 0, 700, 'VENTA MAYO SUR', 22, NULL, NULL, NULL),
+                (2, 201, 1, '2032-05-10T00:00:00', '410101', 300, 0, 'SUELDOS MAYO', 21, NULL, NULL, NULL),
+                (2, 201, 2, '2032-05-10T00:00:00', '110101', 0, 300, 'SUELDOS MAYO', 21, NULL, NULL, NULL),
+                (2, 202, 1, '2032-05-12T00:00:00', '410101', 200, 0, 'SUELDOS MAYO SUR', 22, NULL, NULL, NULL),
+                (2, 202, 2, '2032-05-12T00:00:00', '110101', 0, 200, 'SUELDOS MAYO SUR', 22, NULL, NULL, NULL),
+                (2, 203, 1, '2032-05-15T00:00:00', '410102', 40, 0, 'BOLETA LIBRERIA', 21, 76000021, 39, 901),
+                (2, 203, 2, '2032-05-15T00:00:00', '110102', 0, 40, 'BOLETA LIBRERIA', 21, 76000021, NULL, NULL),
+                (2, 204, 1, '2032-05-20T00:00:00', '410102', 60, 0, 'FACTURA FERRETERIA', 21, 76000021, 33, 902),
+                (2, 204, 2, '2032-05-20T00:00:00', '110102', 0, 60, 'FACTURA FERRETERIA', 21, 76000021, NULL, NULL),
+                (3, 202, 1, '2032-05-25T00:00:00', '110102', 100, 0, 'REPOSICION FONDO', 21, 76000021, NULL, NULL),
+                (3, 202, 2, '2032-05-25T00:00:00', '110101', 0, 100, 'REPOSICION FONDO', 21, NULL, NULL, NULL),
+                (3, 203, 1, '2032-05-26T00:00:00', '110101', 50, 0, 'PRESTAMO', 22, NULL, NULL, NULL),
+                (3, 203, 2, '2032-05-26T00:00:00', '210101', 0, 50, 'PRESTAMO', 22, NULL, NULL, NULL)");
         }
 
         /// <summary>The report rendered as the add-on sets it up, dates in the invariant culture (MM/dd/yyyy).</summary>
-        private StiReport Rendicion(int informe, long cuenta = 301010001, int unegocio = 0)
+        private StiReport Rendicion(int informe, long cuenta = 410101, int unegocio = 0)
         {
             var report = sql.Report("003_Reports.dll", ("Informe", informe), ("Mes", 5), ("Periodo", 2032), ("RutEmpresa", "76000002"),
                 ("cuenta", cuenta), ("unegocio", unegocio), ("titulo1", "CENTRALIZACION"), ("titulo2", "REMUNERACIONES"));
@@ -100,19 +101,19 @@ namespace ReportsTests
 
         [Theory]
         [InlineData(1, "Resumen rendición de cuentas consolidado | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 5/2032 | : | : | 76000002-2 | RENDICION",
-            "4010-1-00-01 | VENTAS | 6.700 | 1.700", "4010-1-00-02 | DONACIONES | 500 | 500", "6.700 | 1.700",
-            "3010-1-00-01 | SUELDOS | 500 | 500", "3010-1-00-02 | MATERIALES | 100 | 100", "500 | 500")]
-        [InlineData(6, "401010001 | VENTA MAYO | 202 | 1.000 | 05/03/2032", "401010002 | DONACION MAYO | 203 | 500 | 05/04/2032",
-            "TOTAL UNIDAD DE GESTION     21 | 1.000", "401010001 | VENTA MAYO SUR | 204 | 700 | 05/05/2032", "TOTAL UNIDAD DE GESTION     22 | 700")]
-        [InlineData(7, "301010001 | SUELDOS MAYO | 201 | 300 | 05/10/2032", "301010002 | BOLETA LIBRERIA | 203 | 40 | 05/15/2032",
-            "301010002 | FACTURA FERRETERIA | 204 | 60 | 05/20/2032", "TOTAL UNIDAD DE GESTION     21 | 300",
-            "301010001 | SUELDOS MAYO SUR | 202 | 200 | 05/12/2032", "TOTAL UNIDAD DE GESTION     22 | 200")]
-        [InlineData(8, "101010002 | REPOSICION FONDO | 202 | 100 | 05/25/2032", "TOTAL UNIDAD DE GESTION     21 | 100",
-            "101010001 | PRESTAMO | 203 | 50 | 05/26/2032", "TOTAL UNIDAD DE GESTION     22 | 50")]
-        [InlineData(9, "CENTRALIZACION | PERIODO : 5/2032 | REMUNERACIONES", "101010001 | CAJA | 0 | 300", "101010001 | CAJA | 0 | 200",
-            "301010001 | SUELDOS | 300 | 0", "301010001 | SUELDOS | 200 | 0", "0 | 300 | TOTAL")]
-        [InlineData(12, "UNIDAD DE GESTION : | 21   UNIDAD NORTE", "CUENTA : | 101010002   FONDO FIJO OFICINA", "CUENTADANTE : | 76.000.021 | JUAN CUENTADANTE",
-            "05/15/2032 | 901 | BOLETA LIBRERIA | 301010002 | 40 | 39", "05/20/2032 | 902 | FACTURA FERRETERIA | 301010002 | 60 | 33", "40 | TOTAL COMPROBANTE :",
+            "3-1-01-01 | VENTAS | 6.700 | 1.700", "3-1-01-02 | DONACIONES | 500 | 500", "6.700 | 1.700",
+            "4-1-01-01 | SUELDOS | 500 | 500", "4-1-01-02 | MATERIALES | 100 | 100", "500 | 500")]
+        [InlineData(6, "310101 | VENTA MAYO | 202 | 1.000 | 05/03/2032", "310102 | DONACION MAYO | 203 | 500 | 05/04/2032",
+            "TOTAL UNIDAD DE GESTION     21 | 1.000", "310101 | VENTA MAYO SUR | 204 | 700 | 05/05/2032", "TOTAL UNIDAD DE GESTION     22 | 700")]
+        [InlineData(7, "410101 | SUELDOS MAYO | 201 | 300 | 05/10/2032", "410102 | BOLETA LIBRERIA | 203 | 40 | 05/15/2032",
+            "410102 | FACTURA FERRETERIA | 204 | 60 | 05/20/2032", "TOTAL UNIDAD DE GESTION     21 | 300",
+            "410101 | SUELDOS MAYO SUR | 202 | 200 | 05/12/2032", "TOTAL UNIDAD DE GESTION     22 | 200")]
+        [InlineData(8, "110102 | REPOSICION FONDO | 202 | 100 | 05/25/2032", "TOTAL UNIDAD DE GESTION     21 | 100",
+            "110101 | PRESTAMO | 203 | 50 | 05/26/2032", "TOTAL UNIDAD DE GESTION     22 | 50")]
+        [InlineData(9, "CENTRALIZACION | PERIODO : 5/2032 | REMUNERACIONES", "1-1-01-01 | CAJA | 0 | 300", "1-1-01-01 | CAJA | 0 | 200",
+            "4-1-01-01 | SUELDOS | 300 | 0", "4-1-01-01 | SUELDOS | 200 | 0", "0 | 300 | TOTAL")]
+        [InlineData(12, "UNIDAD DE GESTION : | 21   UNIDAD NORTE", "CUENTA : | 110102   FONDO FIJO OFICINA", "CUENTADANTE : | 76.000.021 | JUAN CUENTADANTE",
+            "05/15/2032 | 901 | BOLETA LIBRERIA | 410102 | 40 | 39", "05/20/2032 | 902 | FACTURA FERRETERIA | 410102 | 60 | 33", "40 | TOTAL COMPROBANTE :",
             "05/15/2032 | 203 | BOLETA LIBRERIA | 0 | 40 | 960 | 2 | 1.000", "TOTAL CUENTADANTE : | 0 | 0")]
         public void Each_page_prints_its_rows_and_group_totals_from_the_database(int informe, params string[] lines)
         {
@@ -140,8 +141,8 @@ namespace ReportsTests
         public void The_consolidated_balance_prints_a_negative_monthly_saldo()
         {
             // S6: the month's saldo keeps its sign like the other pages'.
-            AssertLines(Rendicion(2), "101010001 | CAJA | 1.650 | 5.650", "101010002 | FONDO FIJO OFICINA | 0 | 1.000", "TOTAL ACTIVOS | 1.650 | 5.650",
-                "201010001 | PROVEEDORES | -50 | -50", "TOTAL PASIVOS | -50 | -50", "SALDO DEL EJERCICIO | 1.600 | 6.600");
+            AssertLines(Rendicion(2), "110101 | CAJA | 1.650 | 5.650", "110102 | FONDO FIJO OFICINA | 0 | 1.000", "TOTAL ACTIVOS | 1.650 | 5.650",
+                "210101 | PROVEEDORES | -50 | -50", "TOTAL PASIVOS | -50 | -50", "SALDO DEL EJERCICIO | 1.600 | 6.600");
         }
 
         [Fact]
@@ -158,8 +159,8 @@ namespace ReportsTests
         {
             // S3: SALDO DEL EJERCICIO reads sp_lannevex_4, not sp_lannevex_2.
             var report = Rendicion(4);
-            AssertLines(report, "301010001 | SUELDOS | 500 | 500", "401010002 | DONACIONES | -500 | -500", "SALDO DEL EJERCICIO | -1.600 | -6.600");
-            Assert.Equal(new[] { "500", "-1.700" }, report.RenderedPages[0].GetTexts("Text40"));
+            AssertLines(report, "310102 | DONACIONES | -500 | -500", "410101 | SUELDOS | 500 | 500", "SALDO DEL EJERCICIO | -1.600 | -6.600");
+            Assert.Equal(new[] { "-1.700", "500" }, report.RenderedPages[0].GetTexts("Text40"));
         }
 
         [Fact]
@@ -169,7 +170,7 @@ namespace ReportsTests
             var report = Rendicion(5);
             AssertLines(report, "UNIDAD DE GESTION :  21   UNIDAD NORTE", "SALDO DEL EJERCICIO | -1.100 | -6.100",
                 "UNIDAD DE GESTION :  22   UNIDAD SUR", "SALDO DEL EJERCICIO | -500 | -500", "SALDO DEL EJERCICIO | -1.600 | -6.600");
-            Assert.Equal(new[] { "400", "-6.500", "200", "-700" }, report.RenderedPages[0].GetTexts("Text56"));
+            Assert.Equal(new[] { "-6.500", "400", "-700", "200" }, report.RenderedPages[0].GetTexts("Text56"));
         }
 
         [Fact]
