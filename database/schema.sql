@@ -714,49 +714,47 @@ BEGIN
 END
 GO
 
--- Listado de ingresos del mes por unidad de gestión: the credit lines (where each income comes from) of
--- the month's income vouchers (tipo 1); monto is the credit.
+-- The listings of the month's vouchers of one tipo by business unit: for income vouchers (tipo 1) their
+-- credit lines (where each income comes from), for expense (2) and transfer (3) vouchers their debit lines
+-- (what each was for); monto is that amount.
+CREATE PROCEDURE sp_lannevex_listado
+    @mes int,
+    @periodo int,
+    @tipo int
+AS
+BEGIN
+    SELECT c.uni_negocio, u.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta,
+           CASE WHEN @tipo = 1 THEN c.haber ELSE c.debe END AS monto
+    FROM conComprobantes c
+    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
+    WHERE c.tipo = @tipo AND (CASE WHEN @tipo = 1 THEN c.haber ELSE c.debe END) <> 0
+      AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
+    ORDER BY c.uni_negocio, c.fecha, c.numero, c.linea
+END
+GO
+
+-- Listado de ingresos del mes por unidad de gestión.
 CREATE PROCEDURE sp_lannevex_6
     @mes int,
     @periodo int
 AS
-BEGIN
-    SELECT c.uni_negocio, u.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta, c.haber AS monto
-    FROM conComprobantes c
-    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
-    WHERE c.tipo = 1 AND c.haber <> 0 AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
-    ORDER BY c.uni_negocio, c.fecha, c.numero, c.linea
-END
+    EXEC sp_lannevex_listado @mes, @periodo, 1
 GO
 
--- Listado de gastos del mes por unidad de gestión: the debit lines (what each payment was for) of the
--- month's expense vouchers (tipo 2); monto is the debit.
+-- Listado de gastos del mes por unidad de gestión.
 CREATE PROCEDURE sp_lannevex_7
     @mes int,
     @periodo int
 AS
-BEGIN
-    SELECT c.uni_negocio, u.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta, c.debe AS monto
-    FROM conComprobantes c
-    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
-    WHERE c.tipo = 2 AND c.debe <> 0 AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
-    ORDER BY c.uni_negocio, c.fecha, c.numero, c.linea
-END
+    EXEC sp_lannevex_listado @mes, @periodo, 2
 GO
 
--- Listado de traspasos del mes por unidad de gestión: the debit lines of the month's transfer vouchers
--- (tipo 3); monto is the debit.
+-- Listado de traspasos del mes por unidad de gestión.
 CREATE PROCEDURE sp_lannevex_8
     @mes int,
     @periodo int
 AS
-BEGIN
-    SELECT c.uni_negocio, u.descripcion, c.tipo, c.fecha, c.numero, c.glosa_linea, c.cuenta, c.debe AS monto
-    FROM conComprobantes c
-    LEFT JOIN conUnidadNegocio u ON u.uni_negocio = c.uni_negocio
-    WHERE c.tipo = 3 AND c.debe <> 0 AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) = @mes
-    ORDER BY c.uni_negocio, c.fecha, c.numero, c.linea
-END
+    EXEC sp_lannevex_listado @mes, @periodo, 3
 GO
 
 -- Centralización de remuneraciones: the lines of the month's vouchers that move the account @cuenta (the
