@@ -70,4 +70,29 @@ Public Class InicioTests
         Assert.Equal("1.200", pagina.GetText("Text6"))
         ventana.Close()
     End Sub
+
+    <Fact>
+    Public Sub FrmPrincipal_EntregaALaRendicionYASuDisenoAnteriorSusCampos()
+        rutempresa = "76543210"
+        Dim ventana As New FrmPrincipal
+        ventana.Show()
+        ventana.cmbInforme.SelectedIndex = 9
+        ventana.cmbMes.SelectedIndex = 4
+        ventana.nudPeriodoR.Value = 2030
+        ventana.txtCuenta.Text = "410101"
+        ventana.txtTitulo1.Text = "CENTRALIZACION"
+        For Each ensamblado As String In {"003_Reports.dll", "002_Reports.dll"}
+            Dim informe = ventana.Rendicion(ensamblado)
+            Assert.Equal(12, informe("Informe"))
+            Assert.Equal(5, informe("Mes"))
+            Assert.Equal(2030, informe("Periodo"))
+            Assert.Equal(410101L, informe("cuenta"))
+            Assert.Equal("CENTRALIZACION", informe("titulo1"))
+            Assert.Equal("76543210", informe("RutEmpresa"))
+            For Each base As Stimulsoft.Report.Dictionary.StiSqlDatabase In informe.Dictionary.Databases
+                Assert.Equal(StrCon, base.ConnectionString)
+            Next
+        Next
+        ventana.Close()
+    End Sub
 End Class
