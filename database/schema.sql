@@ -622,13 +622,14 @@ BEGIN
 END
 GO
 
--- Balance consolidado del mes: the asset and liability accounts (natures 1 and 2), the month's debits,
--- credits and saldo, and the acumulado. @soloconmov 1 (what the report sends): only accounts with
--- movements up to the month; 0: every account of the chart.
-CREATE PROCEDURE sp_lannevex_2
+-- The accounts of two natures with the month's debits, credits and saldo and the acumulado. @soloconmov 1
+-- (what the report sends): only accounts with movements up to the month; 0: every account of the chart.
+CREATE PROCEDURE sp_lannevex_saldos
     @mes int,
     @periodo int,
-    @soloconmov int
+    @soloconmov int,
+    @naturaleza1 int,
+    @naturaleza2 int
 AS
 BEGIN
     SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
@@ -638,18 +639,20 @@ BEGIN
            COALESCE(SUM(c.debe - c.haber), 0) AS acumulado
     FROM conPlanCuentas p
     LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
-    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (1, 2)
+    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (@naturaleza1, @naturaleza2)
     GROUP BY p.Naturaleza, p.cuenta, p.descripcion
     HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
     ORDER BY p.Naturaleza, p.cuenta
 END
 GO
 
--- Balance por unidad de gestión del mes: sp_lannevex_2 for each business unit.
-CREATE PROCEDURE sp_lannevex_3
+-- sp_lannevex_saldos for each business unit.
+CREATE PROCEDURE sp_lannevex_saldos_unidad
     @mes int,
     @periodo int,
-    @soloconmov int
+    @soloconmov int,
+    @naturaleza1 int,
+    @naturaleza2 int
 AS
 BEGIN
     SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
@@ -662,56 +665,47 @@ BEGIN
     CROSS JOIN conPlanCuentas p
     LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND c.uni_negocio = u.uni_negocio
                                AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
-    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (1, 2)
+    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (@naturaleza1, @naturaleza2)
     GROUP BY u.uni_negocio, u.descripcion, p.Naturaleza, p.cuenta, p.descripcion
     HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
     ORDER BY u.uni_negocio, p.Naturaleza, p.cuenta
 END
 GO
 
--- Estado de resultado consolidado del mes: sp_lannevex_2 for the result accounts (natures 3 and 4).
+-- Balance consolidado del mes: the asset and liability accounts (natures 1 and 2).
+CREATE PROCEDURE sp_lannevex_2
+    @mes int,
+    @periodo int,
+    @soloconmov int
+AS
+    EXEC sp_lannevex_saldos @mes, @periodo, @soloconmov, 1, 2
+GO
+
+-- Balance por unidad de gestión del mes.
+CREATE PROCEDURE sp_lannevex_3
+    @mes int,
+    @periodo int,
+    @soloconmov int
+AS
+    EXEC sp_lannevex_saldos_unidad @mes, @periodo, @soloconmov, 1, 2
+GO
+
+-- Estado de resultado consolidado del mes: the result accounts (natures 3 and 4).
 CREATE PROCEDURE sp_lannevex_4
     @mes int,
     @periodo int,
     @soloconmov int
 AS
-BEGIN
-    SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
-           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe ELSE 0 END), 0) AS debe,
-           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.haber ELSE 0 END), 0) AS haber,
-           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END), 0) AS saldo,
-           CAST(COALESCE(SUM(c.debe - c.haber), 0) AS float) AS ACUMULADO
-    FROM conPlanCuentas p
-    LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
-    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (3, 4)
-    GROUP BY p.Naturaleza, p.cuenta, p.descripcion
-    HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
-    ORDER BY p.Naturaleza, p.cuenta
-END
+    EXEC sp_lannevex_saldos @mes, @periodo, @soloconmov, 3, 4
 GO
 
--- Estado de resultado por unidad de gestión del mes: sp_lannevex_4 for each business unit.
+-- Estado de resultado por unidad de gestión del mes.
 CREATE PROCEDURE sp_lannevex_5
     @mes int,
     @periodo int,
     @soloconmov int
 AS
-BEGIN
-    SELECT p.Naturaleza AS naturaleza, p.cuenta, p.descripcion,
-           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe ELSE 0 END), 0) AS debe,
-           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.haber ELSE 0 END), 0) AS haber,
-           COALESCE(SUM(CASE WHEN MONTH(c.fecha) = @mes THEN c.debe - c.haber ELSE 0 END), 0) AS saldo,
-           u.uni_negocio, u.descripcion AS desc_unineg,
-           CAST(COALESCE(SUM(c.debe - c.haber), 0) AS float) AS ACUMULADO
-    FROM conUnidadNegocio u
-    CROSS JOIN conPlanCuentas p
-    LEFT JOIN conComprobantes c ON c.cuenta = p.cuenta AND c.uni_negocio = u.uni_negocio
-                               AND YEAR(c.fecha) = @periodo AND MONTH(c.fecha) <= @mes
-    WHERE p.periodo = @periodo AND p.Imputacion <> 0 AND p.Naturaleza IN (3, 4)
-    GROUP BY u.uni_negocio, u.descripcion, p.Naturaleza, p.cuenta, p.descripcion
-    HAVING @soloconmov = 0 OR COUNT(c.cuenta) > 0
-    ORDER BY u.uni_negocio, p.Naturaleza, p.cuenta
-END
+    EXEC sp_lannevex_saldos_unidad @mes, @periodo, @soloconmov, 3, 4
 GO
 
 -- The listings of the month's vouchers of one tipo by business unit: for income vouchers (tipo 1) their
