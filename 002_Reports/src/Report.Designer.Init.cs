@@ -7,103 +7,14 @@ namespace Reports
     public partial class Report : Stimulsoft.Report.StiReport
     {
         /// <summary>
-        /// Builds pages 1 to 6 in 002's layout (debit and credit columns), the sums 002's totals read and the data sources of
-        /// those pages, gives each component its Name and the text format its handler formats with and, for pages, the Border and
+        /// Builds pages 1 (InitializeComponent2, shared with 003) to 6 in 002's layout (debit and credit columns), the sums
+        /// 002's totals read and the data sources of those pages, gives each component its Name and the text format its handler formats with and, for pages, the Border and
         /// Brush their _Conditions handler replaces, binds the data bands to their sources and wires the handlers by name
         /// (GetValue, group keys, _Conditions on BeforePrint, BeginRender/Rendering/EndRender, Connecting).
         /// </summary>
         private void InitializeComponent()
         {
-            #region Init Resumen_rendición_de_cuentas_consolidado;
-            this.Resumen_rendición_de_cuentas_consolidado = new Stimulsoft.Report.Components.StiPage();
-            this.Resumen_rendición_de_cuentas_consolidado.Name = "Resumen rendición de cuentas consolidado";
-            this.Resumen_rendición_de_cuentas_consolidado.BeforePrint += new System.EventHandler(this.Resumen_rendición_de_cuentas_consolidado_Conditions);
-            this.Resumen_rendición_de_cuentas_consolidado.Border = new Stimulsoft.Base.Drawing.StiBorder(Stimulsoft.Base.Drawing.StiBorderSides.None, System.Drawing.Color.Black, 2, Stimulsoft.Base.Drawing.StiPenStyle.Solid, false, 4, new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Black), false);
-            this.Resumen_rendición_de_cuentas_consolidado.Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
-            this.PageHeaderBand1 = new Stimulsoft.Report.Components.StiPageHeaderBand();
-            this.PageHeaderBand1.Name = "PageHeaderBand1";
-            this.Text1 = new Stimulsoft.Report.Components.StiText();
-            this.Text1.Name = "Text1";
-            this.Text1.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text1__GetValue);
-            this.Text2 = new Stimulsoft.Report.Components.StiText();
-            this.Text2.Name = "Text2";
-            this.Text2.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text2__GetValue);
-            this.Text4 = new Stimulsoft.Report.Components.StiText();
-            this.Text4.Name = "Text4";
-            this.Text4.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text4__GetValue);
-            this.Text4.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiGeneralFormatService();
-            this.Text22 = new Stimulsoft.Report.Components.StiText();
-            this.Text22.Name = "Text22";
-            this.Text22.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text22__GetValue);
-            this.Text23 = new Stimulsoft.Report.Components.StiText();
-            this.Text23.Name = "Text23";
-            this.Text23.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text23__GetValue);
-            this.Text23.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiGeneralFormatService();
-            this.Text27 = new Stimulsoft.Report.Components.StiText();
-            this.Text27.Name = "Text27";
-            this.Text27.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text27__GetValue);
-            this.Text27.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiGeneralFormatService();
-            this.Text6 = new Stimulsoft.Report.Components.StiText();
-            this.Text6.Name = "Text6";
-            this.Text6.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text6__GetValue);
-            this.Text6.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiGeneralFormatService();
-            this.Text29 = new Stimulsoft.Report.Components.StiText();
-            this.Text29.Name = "Text29";
-            this.Text29.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text29__GetValue);
-            this.Text29.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiGeneralFormatService();
-            this.Text3 = new Stimulsoft.Report.Components.StiText();
-            this.Text3.Name = "Text3";
-            this.Text3.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text3__GetValue);
-            this.Text7 = new Stimulsoft.Report.Components.StiText();
-            this.Text7.Name = "Text7";
-            this.Text7.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text7__GetValue);
-            this.Text7.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiGeneralFormatService();
-            this.GroupHeaderBand1 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand1.Name = "GroupHeaderBand1";
-            this.GroupHeaderBand1.GetValue += new Stimulsoft.Report.Events.StiValueEventHandler(this.GroupHeaderBand1__GetValue);
-            this.Headersp_lannevex_1 = new Stimulsoft.Report.Components.StiHeaderBand();
-            this.Headersp_lannevex_1.Name = "Headersp_lannevex_1";
-            this.Headersp_lannevex_1_cuenta = new Stimulsoft.Report.Components.StiText();
-            this.Headersp_lannevex_1_cuenta.Name = "Headersp_lannevex_1_cuenta";
-            this.Headersp_lannevex_1_cuenta.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Headersp_lannevex_1_cuenta__GetValue);
-            this.Headersp_lannevex_1_descripcion = new Stimulsoft.Report.Components.StiText();
-            this.Headersp_lannevex_1_descripcion.Name = "Headersp_lannevex_1_descripcion";
-            this.Headersp_lannevex_1_descripcion.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Headersp_lannevex_1_descripcion__GetValue);
-            this.Headersp_lannevex_1_saldo = new Stimulsoft.Report.Components.StiText();
-            this.Headersp_lannevex_1_saldo.Name = "Headersp_lannevex_1_saldo";
-            this.Headersp_lannevex_1_saldo.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Headersp_lannevex_1_saldo__GetValue);
-            this.Text5 = new Stimulsoft.Report.Components.StiText();
-            this.Text5.Name = "Text5";
-            this.Text5.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text5__GetValue);
-            this.Datasp_lannevex_1 = new Stimulsoft.Report.Components.StiDataBand();
-            this.Datasp_lannevex_1.Name = "Datasp_lannevex_1";
-            this.Datasp_lannevex_1.DataSourceName = "sp_lannevex_1";
-            this.Datasp_lannevex_1.Sort = new string[] { "ASC", "tipo", "ASC", "cuenta" };
-            this.Datasp_lannevex_1_cuenta = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_lannevex_1_cuenta.Name = "Datasp_lannevex_1_cuenta";
-            this.Datasp_lannevex_1_cuenta.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_lannevex_1_cuenta__GetValue);
-            this.Datasp_lannevex_1_descripcion = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_lannevex_1_descripcion.Name = "Datasp_lannevex_1_descripcion";
-            this.Datasp_lannevex_1_descripcion.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_lannevex_1_descripcion__GetValue);
-            this.Datasp_lannevex_1_saldo = new Stimulsoft.Report.Components.StiText();
-            this.Datasp_lannevex_1_saldo.Name = "Datasp_lannevex_1_saldo";
-            this.Datasp_lannevex_1_saldo.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Datasp_lannevex_1_saldo__GetValue);
-            this.Datasp_lannevex_1_saldo.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiNumberFormatService(1, ",", 0, ".", 3, true, false, " ");
-            this.Text8 = new Stimulsoft.Report.Components.StiText();
-            this.Text8.Name = "Text8";
-            this.Text8.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text8__GetValue);
-            this.Text8.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiNumberFormatService(1, ",", 0, ".", 3, true, false, " ");
-            this.GroupFooterBand1 = new Stimulsoft.Report.Components.StiGroupFooterBand();
-            this.GroupFooterBand1.Name = "GroupFooterBand1";
-            this.Text9 = new Stimulsoft.Report.Components.StiText();
-            this.Text9.Name = "Text9";
-            this.Text9.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text9__GetValue);
-            this.Text9.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiNumberFormatService(1, ",", 0, ".", 3, true, false, " ");
-            this.Text10 = new Stimulsoft.Report.Components.StiText();
-            this.Text10.Name = "Text10";
-            this.Text10.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text10__GetValue);
-            this.Text10.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiNumberFormatService(1, ",", 0, ".", 3, true, false, " ");
-            #endregion;
+            this.InitializeComponent2();
 
             #region Init Balance_consolidado_del_mes;
             this.Balance_consolidado_del_mes = new Stimulsoft.Report.Components.StiPage();
