@@ -92,15 +92,6 @@ namespace Reports
 
         #region Rendering
         /// <summary>
-        /// Page 1's group totals, fed once per group as 003 feeds them (002's Report.3.cs has no handler for this band).
-        /// </summary>
-        public void GroupHeaderBand1__Rendering(object sender, System.EventArgs e)
-        {
-            this.Text9_Sum1.CalcItem(this.sp_lannevex_1.acumulado);
-            this.Text10_Sum1.CalcItem(this.sp_lannevex_1.saldo);
-        }
-
-        /// <summary>
         /// Page 2's group totals (Text21, Text24, Text25 in GroupFooterBand2), fed once per group like the other group sums.
         /// </summary>
         public void GroupHeaderBand2__Rendering(object sender, System.EventArgs e)
@@ -112,14 +103,6 @@ namespace Reports
         #endregion
 
         #region Evento desde el codigo
-
-        public void GroupHeaderBand1__BeginRender(object sender, EventArgs e)
-        {
-            Text9_Sum1.Init();
-            Text9.TextValue = "";
-            Text10_Sum1.Init();
-            Text10.TextValue = "";
-        }
 
         public void GroupHeaderBand2__BeginRender(object sender, EventArgs e)
         {
@@ -231,12 +214,6 @@ namespace Reports
             Text117_Sum3.Init();
             Text117_Sum4.Init();
             Text117.TextValue = "";
-        }
-
-        public void GroupHeaderBand1__EndRender(object sender, EventArgs e)
-        {
-            Text9.SetText(new StiGetValue(Text9_GetValue_End));
-            Text10.SetText(new StiGetValue(Text10_GetValue_End));
         }
 
         public void GroupHeaderBand2__EndRender(object sender, EventArgs e)

@@ -16,17 +16,6 @@ namespace Reports
 	/// </summary>
 	public partial class Report : Stimulsoft.Report.StiReport
 	{
-		/// <summary>
-		/// This handler fires each time the group header renders, so each accumulator takes one
-		/// value per group: the current row's. The two calls feed separate accumulators, so their
-		/// order does not matter.
-		/// </summary>
-		public void GroupHeaderBand1__Rendering(object sender, System.EventArgs e)
-		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text9_Sum1)).CalcItem(this.sp_lannevex_1.acumulado);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text10_Sum1)).CalcItem(this.sp_lannevex_1.saldo);
-		}
-		
 		public void GroupHeaderBand2__Rendering(object sender, System.EventArgs e)
 		{
 			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text15_Sum)).CalcItem(this.sp_lannevex_2.saldo);

@@ -183,5 +183,31 @@ namespace Reports
             this.Resumen_rendición_de_cuentas_consolidado_Watermark = new Stimulsoft.Report.Components.StiWatermark();
             #endregion;
         }
+
+        /// <summary>
+        /// This handler fires each time the group header renders, so each accumulator takes one
+        /// value per group: the current row's. The two calls feed separate accumulators, so their
+        /// order does not matter.
+        /// </summary>
+        public void GroupHeaderBand1__Rendering(object sender, System.EventArgs e)
+        {
+            ((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text9_Sum1)).CalcItem(this.sp_lannevex_1.acumulado);
+            ((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text10_Sum1)).CalcItem(this.sp_lannevex_1.saldo);
+        }
+
+        public void GroupHeaderBand1__BeginRender(object sender, EventArgs e)
+        {
+
+            Text9_Sum1.Init();
+            Text9.TextValue = "";
+            Text10_Sum1.Init();
+            Text10.TextValue = "";
+        }
+
+        public void GroupHeaderBand1__EndRender(object sender, EventArgs e)
+        {
+            Text9.SetText(new StiGetValue(Text9_GetValue_End));
+            Text10.SetText(new StiGetValue(Text10_GetValue_End));
+        }
     }
 }

@@ -414,15 +414,6 @@ namespace Reports
 		#endregion Evento desde el informe
 		#region Evento desde el codigo
 
-        public void GroupHeaderBand1__BeginRender(object sender, EventArgs e)
-        {
-
-            Text9_Sum1.Init();
-            Text9.TextValue = "";
-            Text10_Sum1.Init();
-            Text10.TextValue = "";
-        }
-
         public void GroupHeaderBand2__BeginRender(object sender, EventArgs e)
         {
 
@@ -557,12 +548,6 @@ namespace Reports
             Text245.TextValue = "";
             Text251_Sum.Init();
             Text251.TextValue = "";
-        }
-
-        public void GroupHeaderBand1__EndRender(object sender, EventArgs e)
-        {
-            Text9.SetText(new StiGetValue(Text9_GetValue_End));
-            Text10.SetText(new StiGetValue(Text10_GetValue_End));
         }
 
         public void GroupHeaderBand2__EndRender(object sender, EventArgs e)
