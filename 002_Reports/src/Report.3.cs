@@ -113,8 +113,8 @@ namespace Reports
 		#endregion
 		#region GroupHeaderBand8
 		/// <summary>
-		/// Each of these single-column handlers feeds only monto, and only once per group header of
-		/// its own result set.
+		/// Each of these single-column handlers feeds only monto, for every row of its group header's
+		/// group in its own result set.
 		/// </summary>
 		public void GroupHeaderBand8__Rendering(object sender, System.EventArgs e)
 		{

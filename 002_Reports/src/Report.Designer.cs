@@ -92,7 +92,7 @@ namespace Reports
 
         #region Rendering
         /// <summary>
-        /// Page 2's group totals (Text21, Text24, Text25 in GroupFooterBand2), fed once per group like the other group sums.
+        /// Page 2's group totals (Text21, Text24, Text25 in GroupFooterBand2), fed for every row of the group like the other group sums.
         /// </summary>
         public void GroupHeaderBand2__Rendering(object sender, System.EventArgs e)
         {

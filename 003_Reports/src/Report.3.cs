@@ -24,7 +24,7 @@ namespace Reports
 		
 		/// <summary>
 		/// This handler fires once per data row, so these totals add every row's saldo and
-		/// acumulado. The group-header handlers add only one value per group.
+		/// acumulado. The group-header handlers add the rows of their own group.
 		/// </summary>
 		public void Datasp_lannevex_2__Rendering(object sender, System.EventArgs e)
 		{

@@ -284,10 +284,12 @@ namespace Stimulsoft.Report
                 source.Position = i;
                 for (int k = 0; k < g; k++)
                 {
-                    if (!starts[i, k]) continue;
-                    groups[k].OnBeginRender();
-                    PrintBand(groups[k]);
-                    groups[k].OnRendering();
+                    if (starts[i, k])
+                    {
+                        groups[k].OnBeginRender();
+                        PrintBand(groups[k]);
+                    }
+                    groups[k].OnRendering();   // once for every data row of the group
                 }
                 PrintBand(data);
                 data.OnRendering();

@@ -9,7 +9,7 @@ namespace ReportsTests
     /// The earlier layout of the Rendición de cuentas pack (002), pages 1–6 with debit and credit columns, rendered from its
     /// assembly against test data of June 2035 (codes N-C-SS-II; nature 1 activos, 2 pasivos, 3 utilidades, 4 pérdidas): two
     /// business units, an April-to-June balance, a unit whose cash ends in credit. Totals fed in a group header's Rendering
-    /// (Sum(GroupHeaderBandN, …)) take one value per group, its first row's, as the export has them; SumRunning totals add every row.
+    /// (Sum(GroupHeaderBandN, …)) add every data row of their group, as SumRunning totals do.
     /// </summary>
     [Collection("SqlServer")]
     public class RendicionAnteriorTests
@@ -71,28 +71,28 @@ namespace ReportsTests
         /// </summary>
         [Theory]
         [InlineData(1, "Resumen rendición de cuentas consolidado | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 6/2035 | : | : | 76000005-5 | ANTERIOR",
-            "CODIGO | CUENTA | SALDO ACUMULADO | MONTO", "3-1-01-01 | VENTAS | 3.200 | 1.200", "3-1-01-02 | DONACIONES | 300 | 300", "3.200 | 1.200",
-            "4-1-01-01 | SUELDOS | 250 | 250", "4-1-01-02 | ARRIENDO | 650 | 650", "250 | 250")]
+            "CODIGO | CUENTA | SALDO ACUMULADO | MONTO", "3-1-01-01 | VENTAS | 3.200 | 1.200", "3-1-01-02 | DONACIONES | 300 | 300", "3.500 | 1.500",
+            "4-1-01-01 | SUELDOS | 250 | 250", "4-1-01-02 | ARRIENDO | 650 | 650", "900 | 900")]
         [InlineData(2, "CUENTA | MOVIMIENTOS | SALDOS | ACUMULADO | DEBITOS | CREDITOS | DEUDOR | ACREEDOR",
-            "110101 | CAJA | 1.200 | 900 | 300 |  | 2.300", "110201 | BANCO | 400 | 0 | 400 |  | 400", "TOTAL ACTIVOS | 1.200 | 900 | 2.300",
+            "110101 | CAJA | 1.200 | 900 | 300 |  | 2.300", "110201 | BANCO | 400 | 0 | 400 |  | 400", "TOTAL ACTIVOS | 1.600 | 900 | 2.700",
             "210101 | PROVEEDORES | 0 | 100 |  | 100 | 100", "TOTAL PASIVOS | 0 | 100 | 100",
             "SUMAS PARCIALES | 1.600 | 1.000 | RESULTADO |  | 600")]
         [InlineData(3, "CUENTA | MOVIMIENTOS | SALDOS | ACUMULADO | DEBITOS | CREDITOS | DEUDOR | ACREEDOR",
             "UNIDAD DE GESTION : 51   UNIDAD ESTE", "110101 | CAJA | 800 | 250 | 550 |  | 2,550", "110201 | BANCO | 300 | 0 | 300 |  | 300",
-            "TOTAL ACTIVOS | 800 | 250 | 2.550", "SUMAS PARCIALES | 800 | 250 | RESULTADO |  | 550",
+            "TOTAL ACTIVOS | 1.100 | 250 | 2.850", "SUMAS PARCIALES | 1.100 | 250 | RESULTADO |  | 850",
             "UNIDAD DE GESTION : 52   UNIDAD OESTE", "110101 | CAJA | 400 | 650 |  | 250 | 250", "110201 | BANCO | 100 | 0 | 100 |  | 100",
-            "TOTAL ACTIVOS | 400 | 650 | 250", "210101 | PROVEEDORES | 0 | 100 |  | 100 | 100", "TOTAL PASIVOS | 0 | 100 | 100",
-            "SUMAS PARCIALES | 400 | 650 | RESULTADO | 250 | ")]
+            "TOTAL ACTIVOS | 500 | 650 | 150", "210101 | PROVEEDORES | 0 | 100 |  | 100 | 100", "TOTAL PASIVOS | 0 | 100 | 100",
+            "SUMAS PARCIALES | 500 | 750 | RESULTADO | 250 | ")]
         [InlineData(4, "CUENTA | MOVIMIENTOS | ACUMULADO | DEBITOS | CREDITOS",
-            "310101 | VENTAS | 0 | 1.200 | -3.200", "310102 | DONACIONES | 0 | 300 | -300", "TOTAL UTILIDADES | 0 | 1.200 | 3.200",
-            "410101 | SUELDOS | 250 | 0 | 250", "410102 | ARRIENDO | 650 | 0 | 650", "TOTAL PERDIDAS | 250 | 0 | 250",
+            "310101 | VENTAS | 0 | 1.200 | -3.200", "310102 | DONACIONES | 0 | 300 | -300", "TOTAL UTILIDADES | 0 | 1.500 | 3.500",
+            "410101 | SUELDOS | 250 | 0 | 250", "410102 | ARRIENDO | 650 | 0 | 650", "TOTAL PERDIDAS | 900 | 0 | 900",
             "SUMAS PARCIALES | 900 | 1.500 | RESULTADO | 600 | ")]
         [InlineData(5, "CUENTA | MOVIMIENTOS | ACUMULADO | DEBITOS | CREDITOS",
             "UNIDAD DE GESTION :  51   UNIDAD ESTE", "310101 | VENTAS | 0 | 800 | -2.800", "310102 | DONACIONES | 0 | 300 | -300",
-            "TOTAL UTILIDADES | 0 | 800 | 2.800", "410101 | SUELDOS | 250 | 0 | 250", "TOTAL PERDIDAS | 250 | 0 | 250",
-            "SUMAS PARCIALES | 0 | 800 | RESULTADO | 800 | ",
+            "TOTAL UTILIDADES | 0 | 1.100 | 3.100", "410101 | SUELDOS | 250 | 0 | 250", "TOTAL PERDIDAS | 250 | 0 | 250",
+            "SUMAS PARCIALES | 250 | 1.100 | RESULTADO | 850 | ",
             "UNIDAD DE GESTION :  52   UNIDAD OESTE", "310101 | VENTAS | 0 | 400 | -400", "TOTAL UTILIDADES | 0 | 400 | 400",
-            "410102 | ARRIENDO | 650 | 0 | 650", "TOTAL PERDIDAS | 650 | 0 | 650", "SUMAS PARCIALES | 0 | 400 | RESULTADO | 400 | ")]
+            "410102 | ARRIENDO | 650 | 0 | 650", "TOTAL PERDIDAS | 650 | 0 | 650", "SUMAS PARCIALES | 650 | 400 | RESULTADO |  | 250")]
         [InlineData(6, "Listado de Ingresos del mes por unidad de gestión | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 6/2035 | : | : | UNIDAD DE GESTION | 51   UNIDAD ESTE | : | 76000005-5 | ANTERIOR")]
         public void Each_page_prints_its_columns_and_totals_from_the_database(int informe, params string[] lines)
         {

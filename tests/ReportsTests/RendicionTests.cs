@@ -9,7 +9,7 @@ namespace ReportsTests
     /// The Rendición de cuentas report (003) rendered from its assembly against test data of May 2032 (codes N-C-SS-II, nature 3
     /// utilidades, 4 pérdidas): two business
     /// units, a fixed fund with its cuentadante, vouchers of every tipo. Totals fed in a group header's Rendering
-    /// (Sum(GroupHeaderBandN, …)) take one value per group, its first row's, as the export has them.
+    /// (Sum(GroupHeaderBandN, …)) add every data row of their group.
     /// </summary>
     [Collection("SqlServer")]
     public class RendicionTests
@@ -101,20 +101,20 @@ namespace ReportsTests
 
         [Theory]
         [InlineData(1, "Resumen rendición de cuentas consolidado | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 5/2032 | : | : | 76000002-2 | RENDICION",
-            "3-1-01-01 | VENTAS | 6.700 | 1.700", "3-1-01-02 | DONACIONES | 500 | 500", "6.700 | 1.700",
-            "4-1-01-01 | SUELDOS | 500 | 500", "4-1-01-02 | MATERIALES | 100 | 100", "500 | 500")]
+            "3-1-01-01 | VENTAS | 6.700 | 1.700", "3-1-01-02 | DONACIONES | 500 | 500", "7.200 | 2.200",
+            "4-1-01-01 | SUELDOS | 500 | 500", "4-1-01-02 | MATERIALES | 100 | 100", "600 | 600")]
         [InlineData(6, "310101 | VENTA MAYO | 202 | 1.000 | 05/03/2032", "310102 | DONACION MAYO | 203 | 500 | 05/04/2032",
-            "TOTAL UNIDAD DE GESTION     21 | 1.000", "310101 | VENTA MAYO SUR | 204 | 700 | 05/05/2032", "TOTAL UNIDAD DE GESTION     22 | 700")]
+            "TOTAL UNIDAD DE GESTION     21 | 1.500", "310101 | VENTA MAYO SUR | 204 | 700 | 05/05/2032", "TOTAL UNIDAD DE GESTION     22 | 700")]
         [InlineData(7, "410101 | SUELDOS MAYO | 201 | 300 | 05/10/2032", "410102 | BOLETA LIBRERIA | 203 | 40 | 05/15/2032",
-            "410102 | FACTURA FERRETERIA | 204 | 60 | 05/20/2032", "TOTAL UNIDAD DE GESTION     21 | 300",
+            "410102 | FACTURA FERRETERIA | 204 | 60 | 05/20/2032", "TOTAL UNIDAD DE GESTION     21 | 400",
             "410101 | SUELDOS MAYO SUR | 202 | 200 | 05/12/2032", "TOTAL UNIDAD DE GESTION     22 | 200")]
         [InlineData(8, "110102 | REPOSICION FONDO | 202 | 100 | 05/25/2032", "TOTAL UNIDAD DE GESTION     21 | 100",
             "110101 | PRESTAMO | 203 | 50 | 05/26/2032", "TOTAL UNIDAD DE GESTION     22 | 50")]
         [InlineData(9, "CENTRALIZACION | PERIODO : 5/2032 | REMUNERACIONES", "1-1-01-01 | CAJA | 0 | 300", "1-1-01-01 | CAJA | 0 | 200",
-            "4-1-01-01 | SUELDOS | 300 | 0", "4-1-01-01 | SUELDOS | 200 | 0", "0 | 300 | TOTAL")]
+            "4-1-01-01 | SUELDOS | 300 | 0", "4-1-01-01 | SUELDOS | 200 | 0", "500 | 500 | TOTAL")]
         [InlineData(12, "UNIDAD DE GESTION : | 21   UNIDAD NORTE", "CUENTA : | 110102   FONDO FIJO OFICINA", "CUENTADANTE : | 76.000.021 | JUAN CUENTADANTE",
-            "05/15/2032 | 901 | BOLETA LIBRERIA | 410102 | 40 | 39", "05/20/2032 | 902 | FACTURA FERRETERIA | 410102 | 60 | 33", "40 | TOTAL COMPROBANTE :",
-            "05/15/2032 | 203 | BOLETA LIBRERIA | 0 | 40 | 960 | 2 | 1.000", "TOTAL CUENTADANTE : | 0 | 0")]
+            "05/15/2032 | 901 | BOLETA LIBRERIA | 410102 | 40 | 39", "05/20/2032 | 902 | FACTURA FERRETERIA | 410102 | 60 | 33", "100 | TOTAL COMPROBANTE :",
+            "05/15/2032 | 203 | BOLETA LIBRERIA | 0 | 40 | 960 | 2 | 1.000", "TOTAL CUENTADANTE : | 100 | 100")]
         public void Each_page_prints_its_rows_and_group_totals_from_the_database(int informe, params string[] lines)
         {
             AssertLines(Rendicion(informe), lines);
@@ -141,7 +141,7 @@ namespace ReportsTests
         public void The_consolidated_balance_prints_a_negative_monthly_saldo()
         {
             // S6: the month's saldo keeps its sign like the other pages'.
-            AssertLines(Rendicion(2), "110101 | CAJA | 1.650 | 5.650", "110102 | FONDO FIJO OFICINA | 0 | 1.000", "TOTAL ACTIVOS | 1.650 | 5.650",
+            AssertLines(Rendicion(2), "110101 | CAJA | 1.650 | 5.650", "110102 | FONDO FIJO OFICINA | 0 | 1.000", "TOTAL ACTIVOS | 1.650 | 6.650",
                 "210101 | PROVEEDORES | -50 | -50", "TOTAL PASIVOS | -50 | -50", "SALDO DEL EJERCICIO | 1.600 | 6.600");
         }
 
@@ -149,8 +149,8 @@ namespace ReportsTests
         public void The_balance_by_unit_totals_add_its_own_rows()
         {
             // S2: SUMAS PARCIALES and SALDO DEL EJERCICIO read sp_lannevex_3, not sp_lannevex_2.
-            AssertLines(Rendicion(3), "UNIDAD DE GESTION : 21   UNIDAD NORTE", "TOTAL ACTIVOS | 1.100 | 5.100", "SUMAS PARCIALES | 1.100 | 5.100",
-                "UNIDAD DE GESTION : 22   UNIDAD SUR", "TOTAL ACTIVOS | 550 | 550", "TOTAL PASIVOS | -50 | -50", "SUMAS PARCIALES | 550 | 550",
+            AssertLines(Rendicion(3), "UNIDAD DE GESTION : 21   UNIDAD NORTE", "TOTAL ACTIVOS | 1.100 | 6.100", "SUMAS PARCIALES | 1.100 | 6.100",
+                "UNIDAD DE GESTION : 22   UNIDAD SUR", "TOTAL ACTIVOS | 550 | 550", "TOTAL PASIVOS | -50 | -50", "SUMAS PARCIALES | 500 | 500",
                 "SALDO DEL EJERCICIO | 1.600 | 6.600");
         }
 
@@ -160,7 +160,7 @@ namespace ReportsTests
             // S3: SALDO DEL EJERCICIO reads sp_lannevex_4, not sp_lannevex_2.
             var report = Rendicion(4);
             AssertLines(report, "310102 | DONACIONES | -500 | -500", "410101 | SUELDOS | 500 | 500", "SALDO DEL EJERCICIO | -1.600 | -6.600");
-            Assert.Equal(new[] { "-1.700", "500" }, report.RenderedPages[0].GetTexts("Text40"));
+            Assert.Equal(new[] { "-2.200", "600" }, report.RenderedPages[0].GetTexts("Text40"));
         }
 
         [Fact]
@@ -178,7 +178,7 @@ namespace ReportsTests
         {
             // S5: every voucher of unit 22 ('0': any account), one group and total per tipo.
             var report = Rendicion(9, cuenta: 0, unegocio: 22);
-            Assert.Equal(new[] { "700 | 0 | TOTAL", "0 | 200 | TOTAL", "50 | 0 | TOTAL" },
+            Assert.Equal(new[] { "700 | 700 | TOTAL", "200 | 200 | TOTAL", "50 | 50 | TOTAL" },
                 report.RenderedPages.SelectMany(p => p.Lines).Where(l => l.BandName == "GroupFooterBand17").Select(l => l.Text));
         }
     }
