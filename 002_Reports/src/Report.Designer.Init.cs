@@ -7,7 +7,7 @@ namespace Reports
     public partial class Report : Stimulsoft.Report.StiReport
     {
         /// <summary>
-        /// Builds pages 1 (InitializeComponent2, shared with 003) to 6 in 002's layout (debit and credit columns), the sums
+        /// Builds pages 1 (InitializeComponent2, shared with 003) to 6 (its body: InitializeComponent3, shared with 003) in 002's layout (debit and credit columns), the sums
         /// 002's totals read and the data sources of those pages, gives each component its Name and the text format its handler formats with and, for pages, the Border and
         /// Brush their _Conditions handler replaces, binds the data bands to their sources and wires the handlers by name
         /// (GetValue, group keys, _Conditions on BeforePrint, BeginRender/Rendering/EndRender, Connecting).
@@ -604,14 +604,9 @@ namespace Reports
             this.Text79.Name = "Text79";
             this.Text79.GetValue += new Stimulsoft.Report.Events.StiGetValueEventHandler(this.Text79__GetValue);
             this.Text79.TextFormat = new Stimulsoft.Report.Components.TextFormats.StiDateFormatService("d", " ");
-            // 002 holds no key for this group, so all the rows of the page make one group; the band carries its Rendering handler.
-            this.GroupHeaderBand8 = new Stimulsoft.Report.Components.StiGroupHeaderBand();
-            this.GroupHeaderBand8.Name = "GroupHeaderBand8";
-            this.DataBand1 = new Stimulsoft.Report.Components.StiDataBand();
-            this.DataBand1.Name = "DataBand1";
-            this.DataBand1.DataSourceName = "sp_lannevex_6";
-            this.DataBand1.Sort = new string[] { "ASC", "uni_negocio", "DESC", "tipo", "ASC", "fecha", "ASC", "numero" };
             #endregion;
+
+            this.InitializeComponent3();
 
             #region Init Aggregates;
             this.Text9_Sum1 = new Stimulsoft.Report.Dictionary.StiSumDecimalFunctionService();
@@ -940,7 +935,9 @@ namespace Reports
             this.Listado_de_Ingresos_del_mes_por_unidad_de_gestión.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
                     this.PageHeaderBand6,
                     this.GroupHeaderBand8,
-                    this.DataBand1});
+                    this.HeaderBand4,
+                    this.DataBand1,
+                    this.GroupFooterBand8});
             this.Pages.Clear();
             this.Pages.AddRange(new Stimulsoft.Report.Components.StiPage[] {
                     this.Resumen_rendición_de_cuentas_consolidado,
@@ -961,6 +958,7 @@ namespace Reports
             this.Datasp_lannevex_4.BeginRender += new System.EventHandler(this.Datasp_lannevex_4__BeginRender);
             this.GroupHeaderBand6.BeginRender += new System.EventHandler(this.GroupHeaderBand6__BeginRender);
             this.GroupHeaderBand7.BeginRender += new System.EventHandler(this.GroupHeaderBand7__BeginRender);
+            this.GroupHeaderBand8.BeginRender += new System.EventHandler(this.GroupHeaderBand8__BeginRender);
             this.GroupHeaderBand1.EndRender += new System.EventHandler(this.GroupHeaderBand1__EndRender);
             this.GroupHeaderBand2.EndRender += new System.EventHandler(this.GroupHeaderBand2__EndRender);
             this.Datasp_lannevex_2.EndRender += new System.EventHandler(this.Datasp_lannevex_2__EndRender);
@@ -970,6 +968,7 @@ namespace Reports
             this.Datasp_lannevex_4.EndRender += new System.EventHandler(this.Datasp_lannevex_4__EndRender);
             this.GroupHeaderBand6.EndRender += new System.EventHandler(this.GroupHeaderBand6__EndRender);
             this.GroupHeaderBand7.EndRender += new System.EventHandler(this.GroupHeaderBand7__EndRender);
+            this.GroupHeaderBand8.EndRender += new System.EventHandler(this.GroupHeaderBand8__EndRender);
             this.GroupHeaderBand1.Rendering += new System.EventHandler(this.GroupHeaderBand1__Rendering);
             this.GroupHeaderBand2.Rendering += new System.EventHandler(this.GroupHeaderBand2__Rendering);
             this.Datasp_lannevex_2.Rendering += new System.EventHandler(this.Datasp_lannevex_2__Rendering);

@@ -180,28 +180,6 @@ namespace Reports
             this.Text175,
             this.Text77,
             this.Text79});
-            this.HeaderBand4.Components.Clear();
-            this.HeaderBand4.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-            this.Text135,
-            this.Text136,
-            this.Text137,
-            this.Text138,
-            this.Text139});
-            // One row per movement line. The listings of income, expenses and transfers each use
-            // five detail cells, matching their five column headers.
-            this.DataBand1.Components.Clear();
-            this.DataBand1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-            this.Text140,
-            this.Text141,
-            this.Text142,
-            this.Text143,
-            this.Text144});
-            // The listing footer has only two texts. These pages have no report summary band, so
-            // totals appear per group only and never as a grand total.
-            this.GroupFooterBand8.Components.Clear();
-            this.GroupFooterBand8.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-            this.Text145,
-            this.Text147});
             // Listing pages use one group level: page header, group header, column header, data,
             // group footer.
             this.Listado_de_Ingresos_del_mes_por_unidad_de_gestión.Components.Clear();

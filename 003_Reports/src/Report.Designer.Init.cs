@@ -10,7 +10,7 @@ namespace Reports
         /// First part of the set-up: creates page 1 (InitializeComponent2), pages 2 to 5 whole, page 6 with its page header, the 30 sums and the 12
         /// data sources, gives each component its Name, the text format its handler formats with and, for pages, the
         /// Border and Brush their _Conditions handler replaces, binds the data bands to their sources and wires the
-        /// handlers by name (GetValue, group keys, _Conditions on BeforePrint). InitializeComponent4 goes on with page 6.
+        /// handlers by name (GetValue, group keys, _Conditions on BeforePrint). InitializeComponent4 goes on with page 6 (its body: InitializeComponent3).
         /// </summary>
         private void InitializeComponent()
         {

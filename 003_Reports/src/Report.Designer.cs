@@ -504,13 +504,6 @@ namespace Reports
             Text89.TextValue = "";
         }
 
-        public void GroupHeaderBand8__BeginRender(object sender, EventArgs e)
-        {
-
-            Text147_Sum.Init();
-            Text147.TextValue = "";
-        }
-
         public void GroupHeaderBand9__BeginRender(object sender, EventArgs e)
         {
 
@@ -608,11 +601,6 @@ namespace Reports
         {
             Text84.SetText(new StiGetValue(Text84_GetValue_End));
             Text89.SetText(new StiGetValue(Text89_GetValue_End));
-        }
-
-        public void GroupHeaderBand8__EndRender(object sender, EventArgs e)
-        {
-            Text147.SetText(new StiGetValue(Text147_GetValue_End));
         }
 
         public void GroupHeaderBand9__EndRender(object sender, EventArgs e)

@@ -62,11 +62,11 @@ namespace ReportsTests
         [InlineData(12)]
         public void Each_informe_prints_its_own_page_and_no_other(int informe, params string[] pages)
         {
-            Assert.Equal(pages, Anterior(informe).RenderedPages.Select(p => p.Name));
+            Assert.Equal(pages, Anterior(informe).RenderedPages.Select(p => p.Name).Distinct());
         }
 
         /// <summary>
-        /// Every printed line of the page, in order (texts joined by " | "): the page header, then per group the rows with their
+        /// Every printed line of the informe's pages, in order (texts joined by " | "): the page header, then per group the rows with their
         /// debit, credit, debit-balance, credit-balance and accumulated columns, the group totals and the partial sums with their result.
         /// </summary>
         [Theory]
@@ -93,11 +93,14 @@ namespace ReportsTests
             "SUMAS PARCIALES | 250 | 1.100 | RESULTADO | 850 | ",
             "UNIDAD DE GESTION :  52   UNIDAD OESTE", "310101 | VENTAS | 0 | 400 | -400", "TOTAL UTILIDADES | 0 | 400 | 400",
             "410102 | ARRIENDO | 650 | 0 | 650", "TOTAL PERDIDAS | 650 | 0 | 650", "SUMAS PARCIALES | 650 | 400 | RESULTADO |  | 250")]
-        [InlineData(6, "Listado de Ingresos del mes por unidad de gestión | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 6/2035 | : | : | UNIDAD DE GESTION | 51   UNIDAD ESTE | : | 76000005-5 | ANTERIOR")]
+        [InlineData(6, "Listado de Ingresos del mes por unidad de gestión | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 6/2035 | : | : | UNIDAD DE GESTION | 51   UNIDAD ESTE | : | 76000005-5 | ANTERIOR",
+            "CUENTA | N° COMP. | DESCRIPCION | MONTO | FECHA", "310101 | VENTA JUNIO | 502 | 800 | 06/03/2035", "310102 | DONACION | 503 | 300 | 06/04/2035",
+            "TOTAL UNIDAD DE GESTION     51 | 1.100",
+            "Listado de Ingresos del mes por unidad de gestión | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 6/2035 | : | : | UNIDAD DE GESTION | 52   UNIDAD OESTE | : | 76000005-5 | ANTERIOR",
+            "310101 | VENTA OESTE | 504 | 400 | 06/05/2035", "TOTAL UNIDAD DE GESTION     52 | 400")]
         public void Each_page_prints_its_columns_and_totals_from_the_database(int informe, params string[] lines)
         {
-            var page = Anterior(informe).RenderedPages.Single();
-            var printed = page.Lines.Where(l => l.Texts.Count > 0).Select(l => l.Text).ToList();
+            var printed = Anterior(informe).RenderedPages.SelectMany(p => p.Lines).Where(l => l.Texts.Count > 0).Select(l => l.Text).ToList();
             if (informe >= 2 && informe <= 5) printed.RemoveAt(0);   // the header with today's date and time: see below
             Assert.Equal(lines, printed);
         }
