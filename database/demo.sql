@@ -8,11 +8,11 @@ INSERT INTO Registro (rutemp, digemp, empresa, nombre_fantasia, diremp, idcomuna
 VALUES (76543210, '3', 'INVERSIONES LANNEVEX LIMITADA', 'LANNEVEX', 'AV. PROVIDENCIA 1234', 13101, 13, 'SANTIAGO', '2 2345 6789', 'contacto@lannevex.example', 'ASESORIAS', 'ASESORIAS CONTABLES', 'MARIA GONZALEZ', 11222333, '9')
 GO
 INSERT INTO conCtacte (rutcte, digcte, codcte, nomcte, fantasia, tipo, status, dircte, comcte, ciucte, regcte, ciudad, foncte1, loging, fecing, logmod, fecmod) VALUES
-(76111111, '6', '', 'COMERCIAL ANDES LTDA', 'COMERCIAL', 1, 0, 'CALLE 111', 13101, 13101, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
-(77222222, 'K', '', 'DISTRIBUIDORA SUR SPA', 'DISTRIBUIDORA', 1, 0, 'CALLE 222', 13114, 13114, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
-(78333333, '3', '', 'FERRETERIA CENTRAL LTDA', 'FERRETERIA', 2, 0, 'CALLE 333', 13101, 13101, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
-(79444444, '7', '', 'SERVICIOS NORTE SA', 'SERVICIOS', 9, 0, 'CALLE 444', 5101, 5101, 5, 'VALPARAISO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
-(12345678, '5', '', 'JUAN PEREZ SOTO', 'JUAN', 1, 2, 'CALLE 678', 13101, 13101, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00')
+(76111111, '6', 1, 'COMERCIAL ANDES LTDA', 'COMERCIAL', 1, 0, 'CALLE 111', 13101, 13101, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
+(77222222, 'K', 2, 'DISTRIBUIDORA SUR SPA', 'DISTRIBUIDORA', 1, 0, 'CALLE 222', 13114, 13114, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
+(78333333, '3', 3, 'FERRETERIA CENTRAL LTDA', 'FERRETERIA', 2, 0, 'CALLE 333', 13101, 13101, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
+(79444444, '7', 4, 'SERVICIOS NORTE SA', 'SERVICIOS', 9, 0, 'CALLE 444', 5101, 5101, 5, 'VALPARAISO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
+(12345678, '5', 5, 'JUAN PEREZ SOTO', 'JUAN', 1, 2, 'CALLE 678', 13101, 13101, 13, 'SANTIAGO', '', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00')
 INSERT INTO ConSucursales (rutcte, codsuc, nomsuc, dirdes, dirsuc, comsuc, ciusuc, regsuc, ciudad, loging, fecing, logmod, fecmod) VALUES
 (76111111, 1, 'CASA MATRIZ', 'CALLE 111', 'CALLE 111', 13101, 13101, 13, 'SANTIAGO', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),
 (77222222, 1, 'CASA MATRIZ', 'CALLE 222', 'CALLE 222', 13114, 13114, 13, 'SANTIAGO', 'admin', '2026-01-02T00:00:00', 'admin', '2026-01-02T00:00:00'),

@@ -46,6 +46,18 @@ Public Class ClientesTests
         Assert.True(actualizado.Leer())
         Assert.Equal("COMERCIAL PRUEBA DOS", actualizado.nomcte)
         Assert.Equal(1, Contar("SELECT COUNT(*) FROM ConSucursales WHERE rutcte = 96000101"))
+
+        ' A customer put in the table by SQL, as the demo's are, saves back after Leer.
+        servidor.Ejecutar("INSERT INTO conCtacte (rutcte, digcte, nomcte, fecing) VALUES (96000108, '8', 'INGRESADO POR SQL', '2026-01-02T00:00:00')")
+        Dim cargado As New Clientes(StrCon)
+        cargado.rutcte = "96000108"
+        Assert.True(cargado.Leer())
+        cargado.nomcte = "CAMBIADO"
+        Assert.Empty(CerrandoMensajes(Sub() Assert.True(cargado.Grabar_Cliente())))
+        Dim releido As New Clientes(StrCon)
+        releido.rutcte = "96000108"
+        Assert.True(releido.Leer())
+        Assert.Equal("CAMBIADO", releido.nomcte)
     End Sub
 
     <Fact>
