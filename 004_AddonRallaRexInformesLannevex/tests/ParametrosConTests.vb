@@ -1,5 +1,3 @@
-Imports System.Globalization
-Imports System.Threading
 Imports Addon_RallaRex_Informes_Lannevex
 
 ''' <summary>
@@ -17,7 +15,8 @@ Public Class ParametrosConTests
 
     ''' <summary>
     ''' conParametros is emptied for this test; afterwards it holds again exactly one row with the
-    ''' code lengths 2, 2 and 4 that other tests rely on.
+    ''' code lengths 2, 2 and 4 that other tests rely on. The date the server holds goes through Leer
+    ''' and Grabar as text of the program's culture (es-CL) and comes back unchanged.
     ''' </summary>
     <Fact>
     Public Sub Parametros_SeCreanEnLaTablaVacia_SeLeenYSeActualizan()
@@ -29,6 +28,7 @@ Public Class ParametrosConTests
             nuevos.Largo_cla_IFRS = 1 : nuevos.Largo_sub_IFRS = 3 : nuevos.Largo_cta_IFRS = 5
             nuevos.Foliacion = 1 : nuevos.Periodo = 2033 : nuevos.Mes = 4
             Assert.True(nuevos.Grabar())
+            servidor.Ejecutar("UPDATE conParametros SET fecha = '2025-03-01T00:00:00'")
 
             Dim leidos As New ClsParametrosCon(StrCon)
             Assert.True(leidos.Leer())
@@ -41,6 +41,7 @@ Public Class ParametrosConTests
             Assert.True(actualizados.Leer())
             Assert.Equal("1-01-05-0001", actualizados.Afedefcompra)
             Assert.Equal(5, actualizados.Mes)
+            Assert.Equal(New Date(2025, 3, 1), actualizados.Fecha)
             Assert.Equal(1, CInt(servidor.Consultar("SELECT COUNT(*) FROM conParametros")))
         Finally
             servidor.Ejecutar("DELETE FROM conParametros; INSERT INTO conParametros (largo_Cla, largo_Sub, largo_Cta) VALUES (2, 2, 4)")
@@ -69,18 +70,11 @@ Public Class ParametrosConTests
     End Sub
 
     ''' <summary>
-    ''' The server's dd-mm-yyyy text is read with the client's culture; the add-on's users are in
-    ''' Chile (es-CL).
+    ''' The server's dd-mm-yyyy text is read with the program's culture (es-CL).
     ''' </summary>
     <Fact>
     Public Sub FechaServer_EsLaFechaDelServidor()
-        Dim cultura As CultureInfo = Thread.CurrentThread.CurrentCulture
-        Thread.CurrentThread.CurrentCulture = New CultureInfo("es-CL")
-        Try
-            Assert.Equal(Date.Today, New ClsParametrosCon(StrCon).Fecha_Server())
-        Finally
-            Thread.CurrentThread.CurrentCulture = cultura
-        End Try
+        Assert.Equal(Date.Today, New ClsParametrosCon(StrCon).Fecha_Server())
     End Sub
 
     <Fact>

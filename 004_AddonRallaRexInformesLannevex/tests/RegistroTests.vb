@@ -83,7 +83,7 @@ Public Class RegistroTests
         Dim bytes As Decimal = My.Computer.Info.TotalPhysicalMemory
         Assert.True(bytes >= 1000000000D, "this machine has more than a gigabyte")
         Dim gigas As Integer = Convert.ToInt32(bytes / 1024 / 1024 / 1024)
-        Assert.Equal(Format(gigas, "#,###") & ".00 GB", GetMemoriaRam())
+        Assert.Equal(Format(gigas, "#,###") & ",00 GB", GetMemoriaRam())
     End Sub
 
     Private Shared Function CountOf(ByVal texto As String, ByVal buscado As String) As Integer

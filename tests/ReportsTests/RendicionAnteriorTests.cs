@@ -1,4 +1,3 @@
-using System.Globalization;
 using System.Linq;
 using Stimulsoft.Report;
 using Xunit;
@@ -39,15 +38,12 @@ namespace ReportsTests
                 (3, 501, 1, '2035-06-20T00:00:00', '110201', 100, 0, 'PRESTAMO', 52), (3, 501, 2, '2035-06-20T00:00:00', '210101', 0, 100, 'PRESTAMO', 52)");
         }
 
-        /// <summary>The report rendered as the add-on sets it up, for June 2035, numbers in the invariant culture.</summary>
+        /// <summary>The report rendered as the add-on sets it up, for June 2035.</summary>
         private StiReport Anterior(int informe)
         {
             var report = sql.Report("002_Reports.dll", ("Informe", informe), ("Mes", 6), ("Periodo", 2035), ("RutEmpresa", "76000005"),
                 ("cuenta", 0L), ("unegocio", 0), ("titulo1", ""), ("titulo2", ""));
-            var culture = CultureInfo.CurrentCulture;
-            CultureInfo.CurrentCulture = CultureInfo.InvariantCulture;
-            try { report.Render(); }
-            finally { CultureInfo.CurrentCulture = culture; }
+            report.Render();
             return report;
         }
 
@@ -78,7 +74,7 @@ namespace ReportsTests
             "210101 | PROVEEDORES | 0 | 100 |  | 100 | 100", "TOTAL PASIVOS | 0 | 100 | 100",
             "SUMAS PARCIALES | 1.600 | 1.000 | RESULTADO |  | 600")]
         [InlineData(3, "CUENTA | MOVIMIENTOS | SALDOS | ACUMULADO | DEBITOS | CREDITOS | DEUDOR | ACREEDOR",
-            "UNIDAD DE GESTION : 51   UNIDAD ESTE", "110101 | CAJA | 800 | 250 | 550 |  | 2,550", "110201 | BANCO | 300 | 0 | 300 |  | 300",
+            "UNIDAD DE GESTION : 51   UNIDAD ESTE", "110101 | CAJA | 800 | 250 | 550 |  | 2.550", "110201 | BANCO | 300 | 0 | 300 |  | 300",
             "TOTAL ACTIVOS | 1.100 | 250 | 2.850", "SUMAS PARCIALES | 1.100 | 250 | RESULTADO |  | 850",
             "UNIDAD DE GESTION : 52   UNIDAD OESTE", "110101 | CAJA | 400 | 650 |  | 250 | 250", "110201 | BANCO | 100 | 0 | 100 |  | 100",
             "TOTAL ACTIVOS | 500 | 650 | 150", "210101 | PROVEEDORES | 0 | 100 |  | 100 | 100", "TOTAL PASIVOS | 0 | 100 | 100",
@@ -94,10 +90,10 @@ namespace ReportsTests
             "UNIDAD DE GESTION :  52   UNIDAD OESTE", "310101 | VENTAS | 0 | 400 | -400", "TOTAL UTILIDADES | 0 | 400 | 400",
             "410102 | ARRIENDO | 650 | 0 | 650", "TOTAL PERDIDAS | 650 | 0 | 650", "SUMAS PARCIALES | 650 | 400 | RESULTADO |  | 250")]
         [InlineData(6, "Listado de Ingresos del mes por unidad de gestión | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 6/2035 | : | : | UNIDAD DE GESTION | 51   UNIDAD ESTE | : | 76000005-5 | ANTERIOR",
-            "CUENTA | N° COMP. | DESCRIPCION | MONTO | FECHA", "310101 | VENTA JUNIO | 502 | 800 | 06/03/2035", "310102 | DONACION | 503 | 300 | 06/04/2035",
+            "CUENTA | N° COMP. | DESCRIPCION | MONTO | FECHA", "310101 | VENTA JUNIO | 502 | 800 | 03-06-2035", "310102 | DONACION | 503 | 300 | 04-06-2035",
             "TOTAL UNIDAD DE GESTION     51 | 1.100",
             "Listado de Ingresos del mes por unidad de gestión | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 6/2035 | : | : | UNIDAD DE GESTION | 52   UNIDAD OESTE | : | 76000005-5 | ANTERIOR",
-            "310101 | VENTA OESTE | 504 | 400 | 06/05/2035", "TOTAL UNIDAD DE GESTION     52 | 400")]
+            "310101 | VENTA OESTE | 504 | 400 | 05-06-2035", "TOTAL UNIDAD DE GESTION     52 | 400")]
         public void Each_page_prints_its_columns_and_totals_from_the_database(int informe, params string[] lines)
         {
             var printed = Anterior(informe).RenderedPages.SelectMany(p => p.Lines).Where(l => l.Texts.Count > 0).Select(l => l.Text).ToList();

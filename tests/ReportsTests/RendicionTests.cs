@@ -1,4 +1,3 @@
-using System.Globalization;
 using System.Linq;
 using Stimulsoft.Report;
 using Xunit;
@@ -55,15 +54,12 @@ namespace ReportsTests
                 (3, 203, 2, '2032-05-26T00:00:00', '210101', 0, 50, 'PRESTAMO', 22, NULL, NULL, NULL)");
         }
 
-        /// <summary>The report rendered as the add-on sets it up, dates in the invariant culture (MM/dd/yyyy).</summary>
+        /// <summary>The report rendered as the add-on sets it up.</summary>
         private StiReport Rendicion(int informe, long cuenta = 410101, int unegocio = 0)
         {
             var report = sql.Report("003_Reports.dll", ("Informe", informe), ("Mes", 5), ("Periodo", 2032), ("RutEmpresa", "76000002"),
                 ("cuenta", cuenta), ("unegocio", unegocio), ("titulo1", "CENTRALIZACION"), ("titulo2", "REMUNERACIONES"));
-            var culture = CultureInfo.CurrentCulture;
-            CultureInfo.CurrentCulture = CultureInfo.InvariantCulture;
-            try { report.Render(); }
-            finally { CultureInfo.CurrentCulture = culture; }
+            report.Render();
             return report;
         }
 
@@ -103,18 +99,18 @@ namespace ReportsTests
         [InlineData(1, "Resumen rendición de cuentas consolidado | RUT Institución | : | Nombre Institución | Mes/Año de Rendición | 5/2032 | : | : | 76000002-2 | RENDICION",
             "3-1-01-01 | VENTAS | 6.700 | 1.700", "3-1-01-02 | DONACIONES | 500 | 500", "7.200 | 2.200",
             "4-1-01-01 | SUELDOS | 500 | 500", "4-1-01-02 | MATERIALES | 100 | 100", "600 | 600")]
-        [InlineData(6, "310101 | VENTA MAYO | 202 | 1.000 | 05/03/2032", "310102 | DONACION MAYO | 203 | 500 | 05/04/2032",
-            "TOTAL UNIDAD DE GESTION     21 | 1.500", "310101 | VENTA MAYO SUR | 204 | 700 | 05/05/2032", "TOTAL UNIDAD DE GESTION     22 | 700")]
-        [InlineData(7, "410101 | SUELDOS MAYO | 201 | 300 | 05/10/2032", "410102 | BOLETA LIBRERIA | 203 | 40 | 05/15/2032",
-            "410102 | FACTURA FERRETERIA | 204 | 60 | 05/20/2032", "TOTAL UNIDAD DE GESTION     21 | 400",
-            "410101 | SUELDOS MAYO SUR | 202 | 200 | 05/12/2032", "TOTAL UNIDAD DE GESTION     22 | 200")]
-        [InlineData(8, "110102 | REPOSICION FONDO | 202 | 100 | 05/25/2032", "TOTAL UNIDAD DE GESTION     21 | 100",
-            "110101 | PRESTAMO | 203 | 50 | 05/26/2032", "TOTAL UNIDAD DE GESTION     22 | 50")]
+        [InlineData(6, "310101 | VENTA MAYO | 202 | 1.000 | 03-05-2032", "310102 | DONACION MAYO | 203 | 500 | 04-05-2032",
+            "TOTAL UNIDAD DE GESTION     21 | 1.500", "310101 | VENTA MAYO SUR | 204 | 700 | 05-05-2032", "TOTAL UNIDAD DE GESTION     22 | 700")]
+        [InlineData(7, "410101 | SUELDOS MAYO | 201 | 300 | 10-05-2032", "410102 | BOLETA LIBRERIA | 203 | 40 | 15-05-2032",
+            "410102 | FACTURA FERRETERIA | 204 | 60 | 20-05-2032", "TOTAL UNIDAD DE GESTION     21 | 400",
+            "410101 | SUELDOS MAYO SUR | 202 | 200 | 12-05-2032", "TOTAL UNIDAD DE GESTION     22 | 200")]
+        [InlineData(8, "110102 | REPOSICION FONDO | 202 | 100 | 25-05-2032", "TOTAL UNIDAD DE GESTION     21 | 100",
+            "110101 | PRESTAMO | 203 | 50 | 26-05-2032", "TOTAL UNIDAD DE GESTION     22 | 50")]
         [InlineData(9, "CENTRALIZACION | PERIODO : 5/2032 | REMUNERACIONES", "1-1-01-01 | CAJA | 0 | 300", "1-1-01-01 | CAJA | 0 | 200",
             "4-1-01-01 | SUELDOS | 300 | 0", "4-1-01-01 | SUELDOS | 200 | 0", "500 | 500 | TOTAL")]
         [InlineData(12, "UNIDAD DE GESTION : | 21   UNIDAD NORTE", "CUENTA : | 110102   FONDO FIJO OFICINA", "CUENTADANTE : | 76.000.021 | JUAN CUENTADANTE",
-            "05/15/2032 | 901 | BOLETA LIBRERIA | 410102 | 40 | 39", "05/20/2032 | 902 | FACTURA FERRETERIA | 410102 | 60 | 33", "100 | TOTAL COMPROBANTE :",
-            "05/15/2032 | 203 | BOLETA LIBRERIA | 0 | 40 | 960 | 2 | 1.000", "TOTAL CUENTADANTE : | 100 | 100")]
+            "15-05-2032 | 901 | BOLETA LIBRERIA | 410102 | 40 | 39", "20-05-2032 | 902 | FACTURA FERRETERIA | 410102 | 60 | 33", "100 | TOTAL COMPROBANTE :",
+            "15-05-2032 | 203 | BOLETA LIBRERIA | 0 | 40 | 960 | 2 | 1.000", "TOTAL CUENTADANTE : | 100 | 100")]
         public void Each_page_prints_its_rows_and_group_totals_from_the_database(int informe, params string[] lines)
         {
             AssertLines(Rendicion(informe), lines);
