@@ -679,41 +679,6 @@ namespace Reports
             #region Components;
             // The layout has no positions, so each band lists its texts as they read across the page: a two-row column header
             // gives its top row first (CUENTA, MOVIMIENTOS over DEBITOS/CREDITOS, SALDOS over DEUDOR/ACREEDOR, ACUMULADO).
-            this.PageHeaderBand1.Components.Clear();
-            this.PageHeaderBand1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Text1,
-                    this.Text2,
-                    this.Text4,
-                    this.Text22,
-                    this.Text23,
-                    this.Text27,
-                    this.Text6,
-                    this.Text29,
-                    this.Text3,
-                    this.Text7});
-            this.Headersp_lannevex_1.Components.Clear();
-            this.Headersp_lannevex_1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Headersp_lannevex_1_cuenta,
-                    this.Headersp_lannevex_1_descripcion,
-                    this.Headersp_lannevex_1_saldo,
-                    this.Text5});
-            this.Datasp_lannevex_1.Components.Clear();
-            this.Datasp_lannevex_1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Datasp_lannevex_1_cuenta,
-                    this.Datasp_lannevex_1_descripcion,
-                    this.Datasp_lannevex_1_saldo,
-                    this.Text8});
-            this.GroupFooterBand1.Components.Clear();
-            this.GroupFooterBand1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Text9,
-                    this.Text10});
-            this.Resumen_rendición_de_cuentas_consolidado.Components.Clear();
-            this.Resumen_rendición_de_cuentas_consolidado.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.PageHeaderBand1,
-                    this.GroupHeaderBand1,
-                    this.Headersp_lannevex_1,
-                    this.Datasp_lannevex_1,
-                    this.GroupFooterBand1});
             this.PageHeaderBand2.Components.Clear();
             this.PageHeaderBand2.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
                     this.Text13,

@@ -1064,46 +1064,6 @@ namespace Reports
                     this.Text251_Sum};
             // Each band's child list is cleared before the new list is added. This keeps a
             // component from being added twice if initialization runs again on the same objects.
-            this.PageHeaderBand1.Components.Clear();
-            // The order of the components in this array sets their order inside the band, which
-            // matters for drawing and export when cells overlap.
-            this.PageHeaderBand1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Text1,
-                    this.Text2,
-                    this.Text4,
-                    this.Text22,
-                    this.Text23,
-                    this.Text27,
-                    this.Text6,
-                    this.Text29,
-                    this.Text3,
-                    this.Text7});
-            this.Headersp_lannevex_1.Components.Clear();
-            this.Headersp_lannevex_1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Headersp_lannevex_1_cuenta,
-                    this.Headersp_lannevex_1_descripcion,
-                    this.Headersp_lannevex_1_saldo,
-                    this.Text5});
-            this.Datasp_lannevex_1.Components.Clear();
-            this.Datasp_lannevex_1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Datasp_lannevex_1_cuenta,
-                    this.Datasp_lannevex_1_descripcion,
-                    this.Datasp_lannevex_1_saldo,
-                    this.Text8});
-            this.GroupFooterBand1.Components.Clear();
-            this.GroupFooterBand1.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.Text9,
-                    this.Text10});
-            this.Resumen_rendición_de_cuentas_consolidado.Components.Clear();
-            // The band order within a page sets the order in which the bands render: page header,
-            // group header, column header, data, group footer, and then the report summary when
-            // there is one.
-            this.Resumen_rendición_de_cuentas_consolidado.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
-                    this.PageHeaderBand1,
-                    this.GroupHeaderBand1,
-                    this.Headersp_lannevex_1,
-                    this.Datasp_lannevex_1,
-                    this.GroupFooterBand1});
             this.PageHeaderBand2.Components.Clear();
             this.PageHeaderBand2.Components.AddRange(new Stimulsoft.Report.Components.StiComponent[] {
                     this.Text13,
