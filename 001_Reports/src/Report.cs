@@ -671,10 +671,10 @@ return this.Text48.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType
         }
 
         /// <summary>
-        /// This adds the current row's amounts to the nature subtotals once per account group, not
-        /// once per detail row. If an account has several rows, only the row current when its
-        /// header renders is counted. For example, two accounts in one nature with Debitos 100 and
-        /// 250 give a footer of 350.
+        /// This adds the current row's amounts to the nature subtotals; the group header's Rendering
+        /// runs for every detail row of its account group, so an account with several rows counts
+        /// each of them. For example, two accounts in one nature with Debitos 100 and 250 give a
+        /// footer of 350.
         /// </summary>
         public void GroupHeaderBand1__Rendering(object sender, System.EventArgs e)
         {

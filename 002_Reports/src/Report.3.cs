@@ -30,15 +30,15 @@ namespace Reports
 		#endregion
 		#region GroupHeaderBand3
 		/// <summary>
-		/// These totals accumulate in a group header, not a data band. They therefore receive one
-		/// value per group occurrence rather than one per detail row.
+		/// These totals accumulate in a group header, not a data band; its Rendering runs for every
+		/// detail row of the group, so they add each row of their group.
 		/// </summary>
 		public void GroupHeaderBand3__Rendering(object sender, System.EventArgs e)
 		{
 			this.Text52_Sum1.CalcItem(this.sp_lannevex_3.debe);
 			this.Text53_Sum1.CalcItem(this.sp_lannevex_3.haber);
-			// Unlike debe and haber, ACUMULADO already holds a running balance. Summing it once
-			// per group header adds up balances rather than movements.
+			// Unlike debe and haber, ACUMULADO already holds a running balance. Summing it over
+			// the group's rows adds up balances rather than movements.
 			this.Text254_Sum1.CalcItem(this.sp_lannevex_3.ACUMULADO);
 		}
 		#endregion

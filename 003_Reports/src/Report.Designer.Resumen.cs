@@ -227,8 +227,8 @@ namespace Reports
         }
 
         /// <summary>
-        /// This handler fires each time the group header renders, so each accumulator takes one
-        /// value per group: the current row's. The two calls feed separate accumulators, so their
+        /// This handler fires for every data row of the group, so each accumulator adds every row
+        /// of its group. The two calls feed separate accumulators, so their
         /// order does not matter.
         /// </summary>
         public void GroupHeaderBand1__Rendering(object sender, System.EventArgs e)
