@@ -267,7 +267,7 @@ namespace Reports
             new Stimulsoft.Report.Dictionary.StiDataColumn("NombreNaturaleza", "NombreNaturaleza", "NombreNaturaleza", typeof(string))});
             this.DataSources.Add(this.sp_ConBalanceGeneral);
             this.sp_ConBalanceGeneral.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
-            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Prixus_00000000;Integrated Security=False;Password=<password>;User ID=sa" +
+            this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("CONECCIONAPRIXUS", "CONECCIONAPRIXUS", "Initial Catalog=Prixus_00000000;Integrated Security=False" +
                     ";Data Source=dbserver.example\\SQLEXPRESS;Persist Security Info=False", false));
             this.sp_Registro_Sel.Connecting += new System.EventHandler(this.Getsp_Registro_Sel_SqlCommand);
             this.sp_ConBalanceGeneral.Connecting += new System.EventHandler(this.Getsp_ConBalanceGeneral_SqlCommand);

@@ -973,8 +973,7 @@ namespace Reports
             this.DataSources.Add(this.sp_lannevex_6);
             this.DataSources.Add(this.sp_Registro_Sel);
             this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("ConexiónPeldarexAlremex", "ConexiónPeldarexAlremex", "Integrated Security=False;Data Source=sqlserver.example\\INSTANCIA2014;Initial C" +
-                        "atalog=PRIXUS_DEMO;Password=<password>;Persist Security Info=False;User ID" +
-                        "=sa", false));
+                        "atalog=PRIXUS_DEMO;Persist Security Info=False", false));
             this.sp_lannevex_1.Connecting += new System.EventHandler(this.Getsp_lannevex_1_SqlCommand);
             this.sp_lannevex_2.Connecting += new System.EventHandler(this.Getsp_lannevex_2_SqlCommand);
             this.sp_lannevex_3.Connecting += new System.EventHandler(this.Getsp_lannevex_3_SqlCommand);

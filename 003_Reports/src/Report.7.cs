@@ -678,8 +678,7 @@ namespace Reports
             this.DataSources.Add(this.sp_lannevex_9);
             this.sp_lannevex_9.Type = Stimulsoft.Report.Dictionary.StiSqlSourceType.StoredProcedure;
             this.Dictionary.Databases.Add(new Stimulsoft.Report.Dictionary.StiSqlDatabase("ConexiónPeldarexAlremex", "ConexiónPeldarexAlremex", "Integrated Security=False;Data Source=sqlserver.example\\INSTANCIA2014;Initial C" +
-                        "atalog=PRIXUS_DEMO;Password=<password>;Persist Security Info=False;User ID" +
-                        "=sa", false));
+                        "atalog=PRIXUS_DEMO;Persist Security Info=False", false));
             // Each source builds its SQL command in its Connecting handler, which runs every time
             // the source connects. A source added without a handler has no command text set by
             // this method.

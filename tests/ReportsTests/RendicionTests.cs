@@ -133,6 +133,17 @@ namespace ReportsTests
             Assert.All(report.DataSources, s => Assert.NotNull(report.Dictionary.Databases[s.NameInSource]));
         }
 
+        [Theory]
+        [InlineData("001_Reports.dll")]
+        [InlineData("002_Reports.dll")]
+        [InlineData("003_Reports.dll")]
+        public void The_shipped_connections_hold_no_account_or_password(string assembly)
+        {
+            // The add-on gives every database its StrCon; the report's own connection names no login.
+            var report = StiReport.GetReportFromAssembly(System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory, assembly));
+            Assert.All(report.Dictionary.Databases, d => Assert.DoesNotMatch("(?i)user id|password", d.ConnectionString));
+        }
+
         [Fact]
         public void The_consolidated_balance_prints_a_negative_monthly_saldo()
         {
