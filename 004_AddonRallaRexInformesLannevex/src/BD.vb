@@ -5,6 +5,7 @@ Public Class BD
     Private _sentenciaSQL As String
     Private _mensaje As String
     Private filas_afectadas As Integer
+    Private _parametros As New List(Of SqlClient.SqlParameter)
 
     Dim info As String = ""
 
@@ -22,6 +23,15 @@ Public Class BD
     Public Sub SetSentencia(ByVal sentencia As String)
         _sentenciaSQL = sentencia
     End Sub
+
+    ''' <summary>
+    ''' Adds valor as a parameter of the next statement that EjecutarSQL or obtenerDatos runs and
+    ''' returns its name, for that statement's text. Nothing goes as an empty text.
+    ''' </summary>
+    Public Function Parametro(ByVal valor As Object) As String
+        Parametro = "@p" & _parametros.Count
+        _parametros.Add(New SqlClient.SqlParameter(Parametro, If(valor, "")))
+    End Function
 
     ''' <summary>
     ''' Creating the SqlConnection does not open it. If the connection string is rejected, conBD
@@ -52,6 +62,7 @@ Public Class BD
                 conBD.Open()
             End If
             miCmd = New SqlClient.SqlCommand(sql, conBD)
+            miCmd.Parameters.AddRange(_parametros.ToArray)
             ' The timeout is in seconds.
             miCmd.CommandTimeout = 90
             miCmd.ExecuteNonQuery()
@@ -78,7 +89,7 @@ Public Class BD
         Catch ex As Exception
             Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, False, MessageBoxIcon.Error, info, True)
         Finally
-
+            _parametros.Clear()
         End Try
         Return resu
     End Function
@@ -96,6 +107,7 @@ Public Class BD
             End If
 
             Dim miCmd = New SqlClient.SqlCommand(sql, conBD)
+            miCmd.Parameters.AddRange(_parametros.ToArray)
             resultado = miCmd.ExecuteReader
 
             miCmd.Dispose()
@@ -109,7 +121,7 @@ Public Class BD
             info = "Servidor: " & conBD.DataSource.ToString & "   BD: " & conBD.Database.ToString
             Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace, True, MessageBoxIcon.Error, info, True)
         Finally
-
+            _parametros.Clear()
         End Try
         Return resultado
     End Function

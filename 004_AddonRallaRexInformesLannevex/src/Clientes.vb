@@ -618,38 +618,38 @@ Public Class Clientes
 
         If _isondatabase = True Then
             strSQL = " UPDATE conCtacte "
-            strSQL = strSQL & " SET    nomcte  = '" & _nomcte & "'"
+            strSQL = strSQL & " SET    nomcte  = " & _bd.Parametro(_nomcte)
             strSQL = strSQL & "       ,codcte  =  " & _codcte
             strSQL = strSQL & "       ,tipo    =  " & _tipo
-            strSQL = strSQL & "       ,digcte  = '" & _digcte & "'"
-            strSQL = strSQL & "       ,dircte  = '" & _dircte & "'"
-            strSQL = strSQL & "       ,gircte  = '" & _gircte & "'"
+            strSQL = strSQL & "       ,digcte  = " & _bd.Parametro(_digcte)
+            strSQL = strSQL & "       ,dircte  = " & _bd.Parametro(_dircte)
+            strSQL = strSQL & "       ,gircte  = " & _bd.Parametro(_gircte)
             strSQL = strSQL & "       ,comcte  =  0" & _comcte
             strSQL = strSQL & "       ,ciucte  =  0" & _ciucte
             strSQL = strSQL & "       ,regcte  =  0" & _regcte
-            strSQL = strSQL & "       ,foncte1 = '" & _foncte1 & "'"
-            strSQL = strSQL & "       ,foncte2 = '" & _foncte2 & "'"
-            strSQL = strSQL & "       ,faxcte1 = '" & _faxcte1 & "'"
-            strSQL = strSQL & "       ,emacte  = '" & _emacte & "'"
+            strSQL = strSQL & "       ,foncte1 = " & _bd.Parametro(_foncte1)
+            strSQL = strSQL & "       ,foncte2 = " & _bd.Parametro(_foncte2)
+            strSQL = strSQL & "       ,faxcte1 = " & _bd.Parametro(_faxcte1)
+            strSQL = strSQL & "       ,emacte  = " & _bd.Parametro(_emacte)
             strSQL = strSQL & "       ,codpag  = 0" & _codpag
             strSQL = strSQL & "       ,plapag  = " & _plapag
-            strSQL = strSQL & "       ,coment  = '" & _coment & "'"
+            strSQL = strSQL & "       ,coment  = " & _bd.Parametro(_coment)
             strSQL = strSQL & "       ,status  = " & _status
-            strSQL = strSQL & "       ,fecsta  = '" & _fecsta & "'"
-            strSQL = strSQL & "       ,motivo  = '" & _motivo & "'"
+            strSQL = strSQL & "       ,fecsta  = " & _bd.Parametro(_fecsta)
+            strSQL = strSQL & "       ,motivo  = " & _bd.Parametro(_motivo)
             strSQL = strSQL & "       ,maxcred = 0" & _maxcred
             strSQL = strSQL & "       ,uticred = 0" & _uticred
-            strSQL = strSQL & "       ,ingcte = '" & _ingcte & "'"
+            strSQL = strSQL & "       ,ingcte = " & _bd.Parametro(_ingcte)
             strSQL = strSQL & "       ,codlis = 0" & _codlis
             strSQL = strSQL & "       ,codven = 0" & _codven
             strSQL = strSQL & "       ,codcen = 0" & _codcen
             strSQL = strSQL & "       ,cobrador = 0" & _cobrador
-            strSQL = strSQL & "       ,ctacontable = '" & ctacontable & "'"
+            strSQL = strSQL & "       ,ctacontable = " & _bd.Parametro(ctacontable)
             strSQL = strSQL & "       ,medpag = 0" & _medpag
-            strSQL = strSQL & "       ,logmod = '" & MdlVariables.login_id & "'"
-            strSQL = strSQL & "       ,ciudad = '" & _ciudad & "'"
+            strSQL = strSQL & "       ,logmod = " & _bd.Parametro(MdlVariables.login_id)
+            strSQL = strSQL & "       ,ciudad = " & _bd.Parametro(_ciudad)
             strSQL = strSQL & "       ,fecmod = GETDATE()"
-            strSQL = strSQL & "       ,fantasia = '" & _fantasia & "'"
+            strSQL = strSQL & "       ,fantasia = " & _bd.Parametro(_fantasia)
             strSQL = strSQL & " WHERE  rutcte  =  " & _rutcte
             If _bd.EjecutarSQL(strSQL) Then
                 _isondatabase = True
@@ -693,40 +693,40 @@ Public Class Clientes
             strSQL = strSQL & ",fantasia "
             strSQL = strSQL & ")"
             strSQL = strSQL & " VALUES ( " & _rutcte
-            strSQL = strSQL & "        , '" & _codcte & "'"
-            strSQL = strSQL & "        , '" & _nomcte & "'"
-            strSQL = strSQL & "        , '" & _digcte & "'"
-            strSQL = strSQL & "        , '" & _dircte & "'"
-            strSQL = strSQL & "        , '" & _gircte & "'"
+            strSQL = strSQL & "        , " & _bd.Parametro(_codcte)
+            strSQL = strSQL & "        , " & _bd.Parametro(_nomcte)
+            strSQL = strSQL & "        , " & _bd.Parametro(_digcte)
+            strSQL = strSQL & "        , " & _bd.Parametro(_dircte)
+            strSQL = strSQL & "        , " & _bd.Parametro(_gircte)
             strSQL = strSQL & "        , 0" & _comcte
             strSQL = strSQL & "        , 0" & _ciucte
             strSQL = strSQL & "        , 0" & _regcte
-            strSQL = strSQL & "        , '" & _foncte1 & "'"
-            strSQL = strSQL & "        , '" & _foncte2 & "'"
-            strSQL = strSQL & "        , '" & _faxcte1 & "'"
-            strSQL = strSQL & "        , '" & _emacte & "'"
+            strSQL = strSQL & "        , " & _bd.Parametro(_foncte1)
+            strSQL = strSQL & "        , " & _bd.Parametro(_foncte2)
+            strSQL = strSQL & "        , " & _bd.Parametro(_faxcte1)
+            strSQL = strSQL & "        , " & _bd.Parametro(_emacte)
             strSQL = strSQL & "        , 0" & _codpag
             strSQL = strSQL & "        , " & _plapag
-            strSQL = strSQL & "        , '" & _coment & "'"
+            strSQL = strSQL & "        , " & _bd.Parametro(_coment)
             strSQL = strSQL & "        , " & _tipo
             strSQL = strSQL & "        , 0" & _status
-            strSQL = strSQL & "        , '" & _fecsta & "'"
-            strSQL = strSQL & "        , '" & _motivo & "'"
+            strSQL = strSQL & "        , " & _bd.Parametro(_fecsta)
+            strSQL = strSQL & "        , " & _bd.Parametro(_motivo)
             strSQL = strSQL & "        , 0" & _maxcred
             strSQL = strSQL & "        , 0" & _uticred
-            strSQL = strSQL & "        , '" & _ingcte & "'"
+            strSQL = strSQL & "        , " & _bd.Parametro(_ingcte)
             strSQL = strSQL & "        , 0" & _codlis
             strSQL = strSQL & "        , 0" & _codven
             strSQL = strSQL & "        , 0" & _codcen
             strSQL = strSQL & "        , 0" & _cobrador
             strSQL = strSQL & "        , 0" & _medpag
-            strSQL = strSQL & "        , '" & _ctacontable & "'"
-            strSQL = strSQL & "        , '" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        , " & _bd.Parametro(_ctacontable)
+            strSQL = strSQL & "        , " & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
-            strSQL = strSQL & "        ,'" & _ciudad & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(MdlVariables.login_id)
+            strSQL = strSQL & "        ," & _bd.Parametro(_ciudad)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & _fantasia & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_fantasia)
             strSQL = strSQL & ")"
             _bd.EjecutarSQL(strSQL)
 
@@ -751,18 +751,18 @@ Public Class Clientes
             strSQL = strSQL & "          " & _rutcte
             strSQL = strSQL & "        ,1"
             strSQL = strSQL & "        ,'CASA MATRIZ'"
-            strSQL = strSQL & "        ,'" & _dircte & "'"
-            strSQL = strSQL & "        ,'" & _dircte & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_dircte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dircte)
             strSQL = strSQL & "        , " & _comcte
             strSQL = strSQL & "        , " & _ciucte
             strSQL = strSQL & "        , " & _regcte
-            strSQL = strSQL & "        ,'" & _foncte1 & "'"
-            strSQL = strSQL & "        ,'" & _faxcte1 & "'"
-            strSQL = strSQL & "        , '" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_foncte1)
+            strSQL = strSQL & "        ," & _bd.Parametro(_faxcte1)
+            strSQL = strSQL & "        , " & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & _ciudad & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_ciudad)
             strSQL = strSQL & ")"
             _bd.EjecutarSQL(strSQL)
             strSQL = " INSERT INTO condirecciones ("
@@ -773,11 +773,11 @@ Public Class Clientes
             strSQL = strSQL & ",regdes "
             strSQL = strSQL & ")"
             strSQL = strSQL & " VALUES ( "
-            strSQL = strSQL & "         '" & _rutcte & "'"
-            strSQL = strSQL & "        ,'" & _dircte & "'"
-            strSQL = strSQL & "        ,'" & _nomcom & "'"
-            strSQL = strSQL & "        ,'" & _nomciu & "'"
-            strSQL = strSQL & "        ,'" & _nomreg & "'"
+            strSQL = strSQL & "         " & _bd.Parametro(_rutcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dircte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_nomcom)
+            strSQL = strSQL & "        ," & _bd.Parametro(_nomciu)
+            strSQL = strSQL & "        ," & _bd.Parametro(_nomreg)
             strSQL = strSQL & ")"
             If _bd.EjecutarSQL(strSQL) Then
                 _isondatabase = True
@@ -793,39 +793,39 @@ Public Class Clientes
 
         If _isondatabase = True Then
             strSQL = " UPDATE conCtacte "
-            strSQL = strSQL & " SET    nomcte  = '" & _nomcte & "'"
+            strSQL = strSQL & " SET    nomcte  = " & _bd.Parametro(_nomcte)
             strSQL = strSQL & "       ,codcte  =  " & _codcte
             strSQL = strSQL & "       ,tipo    =  " & _tipo
-            strSQL = strSQL & "       ,digcte  = '" & _digcte & "'"
-            strSQL = strSQL & "       ,dircte  = '" & _dircte & "'"
-            strSQL = strSQL & "       ,gircte  = '" & _gircte & "'"
+            strSQL = strSQL & "       ,digcte  = " & _bd.Parametro(_digcte)
+            strSQL = strSQL & "       ,dircte  = " & _bd.Parametro(_dircte)
+            strSQL = strSQL & "       ,gircte  = " & _bd.Parametro(_gircte)
             strSQL = strSQL & "       ,comcte  =  0" & _comcte
             strSQL = strSQL & "       ,ciucte  =  0" & _ciucte
             strSQL = strSQL & "       ,regcte  =  0" & _regcte
-            strSQL = strSQL & "       ,foncte1 = '" & _foncte1 & "'"
-            strSQL = strSQL & "       ,foncte2 = '" & _foncte2 & "'"
-            strSQL = strSQL & "       ,faxcte1 = '" & _faxcte1 & "'"
-            strSQL = strSQL & "       ,emacte  = '" & _emacte & "'"
+            strSQL = strSQL & "       ,foncte1 = " & _bd.Parametro(_foncte1)
+            strSQL = strSQL & "       ,foncte2 = " & _bd.Parametro(_foncte2)
+            strSQL = strSQL & "       ,faxcte1 = " & _bd.Parametro(_faxcte1)
+            strSQL = strSQL & "       ,emacte  = " & _bd.Parametro(_emacte)
             strSQL = strSQL & "       ,codpag  = 0" & _codpag
             strSQL = strSQL & "       ,plapag  = " & _plapag
-            strSQL = strSQL & "       ,coment  = '" & _coment & "'"
+            strSQL = strSQL & "       ,coment  = " & _bd.Parametro(_coment)
             strSQL = strSQL & "       ,status  = " & _status
-            strSQL = strSQL & "       ,fecsta  = '" & _fecsta & "'"
-            strSQL = strSQL & "       ,motivo  = '" & _motivo & "'"
+            strSQL = strSQL & "       ,fecsta  = " & _bd.Parametro(_fecsta)
+            strSQL = strSQL & "       ,motivo  = " & _bd.Parametro(_motivo)
             strSQL = strSQL & "       ,maxcred = " & _maxcred
             strSQL = strSQL & "       ,uticred = " & _uticred
-            strSQL = strSQL & "       ,ingcte = '" & _ingcte & "'"
+            strSQL = strSQL & "       ,ingcte = " & _bd.Parametro(_ingcte)
             strSQL = strSQL & "       ,codlis = 0" & _codlis
             strSQL = strSQL & "       ,codven = 0" & _codven
             strSQL = strSQL & "       ,codcen = 0" & _codcen
-            strSQL = strSQL & "       ,cuentapago = '" & _cuentapago & "'"
+            strSQL = strSQL & "       ,cuentapago = " & _bd.Parametro(_cuentapago)
             strSQL = strSQL & "       ,cuentaclientes = 0" & _cuentaclientes
             strSQL = strSQL & "       ,cobrador = 0" & _cobrador
-            strSQL = strSQL & "       ,ctacontable = '" & ctacontable & "'"
-            strSQL = strSQL & "       ,logmod = '" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "       ,ctacontable = " & _bd.Parametro(ctacontable)
+            strSQL = strSQL & "       ,logmod = " & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "       ,fecmod = GETDATE()"
-            strSQL = strSQL & "       ,ciudad = '" & _ciudad & "'"
-            strSQL = strSQL & "       ,fantasia = '" & _fantasia & "'"
+            strSQL = strSQL & "       ,ciudad = " & _bd.Parametro(_ciudad)
+            strSQL = strSQL & "       ,fantasia = " & _bd.Parametro(_fantasia)
             strSQL = strSQL & " WHERE  rutcte  =  " & _rutcte
 
         Else
@@ -868,41 +868,41 @@ Public Class Clientes
             strSQL = strSQL & ",fantasia "
             strSQL = strSQL & ")"
             strSQL = strSQL & " VALUES ( " & _rutcte
-            strSQL = strSQL & "        ,'" & _codcte & "'"
-            strSQL = strSQL & "        ,'" & _nomcte & "'"
-            strSQL = strSQL & "        ,'" & _digcte & "'"
-            strSQL = strSQL & "        ,'" & _dircte & "'"
-            strSQL = strSQL & "        ,'" & _gircte & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_codcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_nomcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_digcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dircte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_gircte)
             strSQL = strSQL & "        , 0" & _comcte
             strSQL = strSQL & "        , 0" & _ciucte
             strSQL = strSQL & "        , 0" & _regcte
-            strSQL = strSQL & "        ,'" & _foncte1 & "'"
-            strSQL = strSQL & "        ,'" & _foncte2 & "'"
-            strSQL = strSQL & "        ,'" & _faxcte1 & "'"
-            strSQL = strSQL & "        ,'" & _emacte & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_foncte1)
+            strSQL = strSQL & "        ," & _bd.Parametro(_foncte2)
+            strSQL = strSQL & "        ," & _bd.Parametro(_faxcte1)
+            strSQL = strSQL & "        ," & _bd.Parametro(_emacte)
             strSQL = strSQL & "        , 0" & _codpag
             strSQL = strSQL & "        , 0" & _plapag
-            strSQL = strSQL & "        ,'" & _coment & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_coment)
             strSQL = strSQL & "        , " & _tipo
             strSQL = strSQL & "        , 0" & _status
-            strSQL = strSQL & "        ,'" & _fecsta & "'"
-            strSQL = strSQL & "        ,'" & _motivo & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_fecsta)
+            strSQL = strSQL & "        ," & _bd.Parametro(_motivo)
             strSQL = strSQL & "        , 0" & _maxcred
             strSQL = strSQL & "        , 0" & _uticred
-            strSQL = strSQL & "        ,'" & _ingcte & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_ingcte)
             strSQL = strSQL & "        ,0" & _codlis
             strSQL = strSQL & "        ,0" & _codven
             strSQL = strSQL & "        ,0" & _codcen
-            strSQL = strSQL & "        ,'" & _cuentapago & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_cuentapago)
             strSQL = strSQL & "        ,0" & _cuentaclientes
             strSQL = strSQL & "        ,0" & _cobrador
-            strSQL = strSQL & "        ,'" & _ctacontable & "'"
-            strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
-            strSQL = strSQL & "        ,'" & _ciudad & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_ctacontable)
+            strSQL = strSQL & "        ," & _bd.Parametro(MdlVariables.login_id)
+            strSQL = strSQL & "        ," & _bd.Parametro(_ciudad)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & _fantasia & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_fantasia)
             strSQL = strSQL & ")"
 
         End If
@@ -932,19 +932,19 @@ Public Class Clientes
             strSQL = strSQL & ",fecmod "
             strSQL = strSQL & ")"
             strSQL = strSQL & " VALUES ( " & _rutcte
-            strSQL = strSQL & "        ,'" & _codcte & "'"
-            strSQL = strSQL & "        ,'" & _nomcte & "'"
-            strSQL = strSQL & "        ,'" & _digcte & "'"
-            strSQL = strSQL & "        ,'" & _dircte & "'"
-            strSQL = strSQL & "        ,'" & _gircte & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_codcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_nomcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_digcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dircte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_gircte)
             strSQL = strSQL & "        , 0" & _comcte
             strSQL = strSQL & "        , 0" & _ciucte
             strSQL = strSQL & "        , 0" & _regcte
-            strSQL = strSQL & "        ,'" & _foncte1 & "'"
-            strSQL = strSQL & "        ,'" & _emacte & "'"
-            strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_foncte1)
+            strSQL = strSQL & "        ," & _bd.Parametro(_emacte)
+            strSQL = strSQL & "        ," & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
             strSQL = strSQL & ")"
 
@@ -1090,14 +1090,14 @@ Public Class Clientes
 
         If _isondatabase = True Then
             strSQL = " UPDATE ConSucursales "
-            strSQL = strSQL & " SET    nomsuc  = '" & _nomsuc & "'"
-            strSQL = strSQL & "       ,dirdes  = '" & _dirdes & "'"
-            strSQL = strSQL & "       ,dirsuc  = '" & _dirsuc & "'"
+            strSQL = strSQL & " SET    nomsuc  = " & _bd.Parametro(_nomsuc)
+            strSQL = strSQL & "       ,dirdes  = " & _bd.Parametro(_dirdes)
+            strSQL = strSQL & "       ,dirsuc  = " & _bd.Parametro(_dirsuc)
             strSQL = strSQL & "       ,comsuc  =  " & _comsuc
             strSQL = strSQL & "       ,ciusuc  =  " & _ciusuc
             strSQL = strSQL & "       ,regsuc  =  " & _regsuc
-            strSQL = strSQL & "       ,fonsuc  = '" & _fonsuc & "'"
-            strSQL = strSQL & "       ,faxsuc  = '" & _faxsuc & "'"
+            strSQL = strSQL & "       ,fonsuc  = " & _bd.Parametro(_fonsuc)
+            strSQL = strSQL & "       ,faxsuc  = " & _bd.Parametro(_faxsuc)
             strSQL = strSQL & " WHERE  rutcte  =  " & _rutcte
             strSQL = strSQL & " AND codsuc =  " & _codsuc
         Else
@@ -1114,16 +1114,16 @@ Public Class Clientes
             strSQL = strSQL & ",faxsuc "
             strSQL = strSQL & ")"
             strSQL = strSQL & " VALUES ( "
-            strSQL = strSQL & "         '" & _rutcte & "'"
-            strSQL = strSQL & "        ,'" & _codsuc & "'"
-            strSQL = strSQL & "        ,'" & _nomsuc & "'"
-            strSQL = strSQL & "        ,'" & _dirdes & "'"
-            strSQL = strSQL & "        ,'" & _dirsuc & "'"
+            strSQL = strSQL & "         " & _bd.Parametro(_rutcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_codsuc)
+            strSQL = strSQL & "        ," & _bd.Parametro(_nomsuc)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dirdes)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dirsuc)
             strSQL = strSQL & "        , 0" & _comsuc
             strSQL = strSQL & "        , 0" & _ciusuc
             strSQL = strSQL & "        , 0" & _regsuc
-            strSQL = strSQL & "        ,'" & _fonsuc & "'"
-            strSQL = strSQL & "        ,'" & _faxsuc & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_fonsuc)
+            strSQL = strSQL & "        ," & _bd.Parametro(_faxsuc)
             strSQL = strSQL & ")"
         End If
         If _bd.EjecutarSQL(strSQL) Then
@@ -1137,16 +1137,16 @@ Public Class Clientes
 
         If _isondatabase = True Then
             strSQL = " UPDATE ConSucursales "
-            strSQL = strSQL & " SET    nomsuc  = '" & _nomsuc & "'"
-            strSQL = strSQL & "       ,dirdes  = '" & _dirdes & "'"
-            strSQL = strSQL & "       ,dirsuc  = '" & _dirsuc & "'"
+            strSQL = strSQL & " SET    nomsuc  = " & _bd.Parametro(_nomsuc)
+            strSQL = strSQL & "       ,dirdes  = " & _bd.Parametro(_dirdes)
+            strSQL = strSQL & "       ,dirsuc  = " & _bd.Parametro(_dirsuc)
             strSQL = strSQL & "       ,comsuc  =  " & _comsuc
             strSQL = strSQL & "       ,ciusuc  =  " & _ciusuc
             strSQL = strSQL & "       ,regsuc  =  " & _regsuc
-            strSQL = strSQL & "       ,fonsuc  = '" & _fonsuc & "'"
-            strSQL = strSQL & "       ,faxsuc  = '" & _faxsuc & "'"
-            strSQL = strSQL & "       ,ciudad  = '" & _ciudad & "'"
-            strSQL = strSQL & "       ,logmod = '" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "       ,fonsuc  = " & _bd.Parametro(_fonsuc)
+            strSQL = strSQL & "       ,faxsuc  = " & _bd.Parametro(_faxsuc)
+            strSQL = strSQL & "       ,ciudad  = " & _bd.Parametro(_ciudad)
+            strSQL = strSQL & "       ,logmod = " & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "       ,fecmod = GETDATE() "
             strSQL = strSQL & " WHERE  rutcte  =  " & _rutcte
             strSQL = strSQL & " AND codsuc =  " & _codsuc
@@ -1171,19 +1171,19 @@ Public Class Clientes
             strSQL = strSQL & " VALUES ( "
             strSQL = strSQL & "          " & _rutcte
             strSQL = strSQL & "        ," & _codsuc
-            strSQL = strSQL & "        ,'" & _nomsuc & "'"
-            strSQL = strSQL & "        ,'" & _dirdes & "'"
-            strSQL = strSQL & "        ,'" & _dirsuc & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_nomsuc)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dirdes)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dirsuc)
             strSQL = strSQL & "        , 0" & _comsuc
             strSQL = strSQL & "        , 0" & _ciusuc
             strSQL = strSQL & "        , 0" & _regsuc
-            strSQL = strSQL & "        ,'" & _fonsuc & "'"
-            strSQL = strSQL & "        ,'" & _faxsuc & "'"
-            strSQL = strSQL & "        , '" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_fonsuc)
+            strSQL = strSQL & "        ," & _bd.Parametro(_faxsuc)
+            strSQL = strSQL & "        , " & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & MdlVariables.login_id & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(MdlVariables.login_id)
             strSQL = strSQL & "        , GETDATE()"
-            strSQL = strSQL & "        ,'" & _ciudad & "'"
+            strSQL = strSQL & "        ," & _bd.Parametro(_ciudad)
             strSQL = strSQL & ")"
         End If
         If _bd.EjecutarSQL(strSQL) Then
@@ -1258,7 +1258,7 @@ Public Class Clientes
         _isondatabase = False
         strSQL = " SELECT * FROM condirecciones "
         strSQL = strSQL & " WHERE rutcte = " & cliente
-        strSQL = strSQL & " AND dirdes = '" & direccion.Trim & "'"
+        strSQL = strSQL & " AND dirdes = " & _bd.Parametro(direccion.Trim)
         lector = _bd.obtenerDatos(strSQL)
         If lector.Read Then
             If Not IsDBNull(lector.Item("coddes")) Then
@@ -1288,10 +1288,10 @@ Public Class Clientes
 
         If _isondatabase = True Then
             strSQL = " UPDATE condirecciones "
-            strSQL = strSQL & " SET    dirdes  = '" & _dirdes & "'"
-            strSQL = strSQL & "       ,comdes  = '" & _comdes & "'"
-            strSQL = strSQL & "       ,ciudes  = '" & _ciudes & "'"
-            strSQL = strSQL & "       ,regdes  = '" & _regdes & "'"
+            strSQL = strSQL & " SET    dirdes  = " & _bd.Parametro(_dirdes)
+            strSQL = strSQL & "       ,comdes  = " & _bd.Parametro(_comdes)
+            strSQL = strSQL & "       ,ciudes  = " & _bd.Parametro(_ciudes)
+            strSQL = strSQL & "       ,regdes  = " & _bd.Parametro(_regdes)
             strSQL = strSQL & " WHERE  rutcte  =  " & _rutcte
             strSQL = strSQL & " AND coddes =  " & _coddes
         Else
@@ -1303,11 +1303,11 @@ Public Class Clientes
             strSQL = strSQL & ",regdes "
             strSQL = strSQL & ")"
             strSQL = strSQL & " VALUES ( "
-            strSQL = strSQL & "         '" & _rutcte & "'"
-            strSQL = strSQL & "        ,'" & _dirdes & "'"
-            strSQL = strSQL & "        ,'" & _comdes & "'"
-            strSQL = strSQL & "        ,'" & _ciudes & "'"
-            strSQL = strSQL & "        ,'" & _regdes & "'"
+            strSQL = strSQL & "         " & _bd.Parametro(_rutcte)
+            strSQL = strSQL & "        ," & _bd.Parametro(_dirdes)
+            strSQL = strSQL & "        ," & _bd.Parametro(_comdes)
+            strSQL = strSQL & "        ," & _bd.Parametro(_ciudes)
+            strSQL = strSQL & "        ," & _bd.Parametro(_regdes)
             strSQL = strSQL & ")"
         End If
         _bd.EjecutarSQL(strSQL)
@@ -1327,11 +1327,11 @@ Public Class Clientes
         strSQL = strSQL & ",regdes "
         strSQL = strSQL & ")"
         strSQL = strSQL & " VALUES ( "
-        strSQL = strSQL & "         '" & _rutcte & "'"
-        strSQL = strSQL & "        ,'" & _dirdes & "'"
-        strSQL = strSQL & "        ,'" & _comdes & "'"
-        strSQL = strSQL & "        ,'" & _ciudes & "'"
-        strSQL = strSQL & "        ,'" & _regdes & "'"
+        strSQL = strSQL & "         " & _bd.Parametro(_rutcte)
+        strSQL = strSQL & "        ," & _bd.Parametro(_dirdes)
+        strSQL = strSQL & "        ," & _bd.Parametro(_comdes)
+        strSQL = strSQL & "        ," & _bd.Parametro(_ciudes)
+        strSQL = strSQL & "        ," & _bd.Parametro(_regdes)
         strSQL = strSQL & ")"
         Return _bd.EjecutarSQL(strSQL)
     End Function
@@ -1361,10 +1361,10 @@ Public Class Clientes
         Dim Resultado As Boolean = False
         x = 0
         Dim strSQL As String = "exec Contabilidad..sp_Importacion_Clientes "
-        strSQL = strSQL & "'" & archivo & "'"
+        strSQL = strSQL & _bd.Parametro(archivo)
         strSQL = strSQL & ", " & tipo
-        strSQL = strSQL & ", '" & unidad & "'"
-        strSQL = strSQL & ", '" & MdlVariables.mi_Servidor & "'"
+        strSQL = strSQL & ", " & _bd.Parametro(unidad)
+        strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.mi_Servidor)
 
         lector = _bd.obtenerDatos(strSQL)
         mensajes = New ArrayList
@@ -1389,9 +1389,9 @@ Public Class Clientes
         Dim Resultado As Boolean = False
         x = 0
         Dim strSQL As String = "exec sp_VenExportacion_Clientes_CC "
-        strSQL = strSQL & "'" & hora & "'"
-        strSQL = strSQL & ", '" & unidad & "'"
-        strSQL = strSQL & ", '" & MdlVariables.mi_Servidor & "'"
+        strSQL = strSQL & _bd.Parametro(hora)
+        strSQL = strSQL & ", " & _bd.Parametro(unidad)
+        strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.mi_Servidor)
 
         lector = _bd.obtenerDatos(strSQL)
         If IsNothing(lector) Then
@@ -1418,9 +1418,9 @@ Public Class Clientes
         Dim Resultado As Boolean = False
         x = 0
         Dim strSQL As String = "exec sp_VenExportacion_Clientes_CON "
-        strSQL = strSQL & "'" & hora & "'"
-        strSQL = strSQL & ", '" & unidad & "'"
-        strSQL = strSQL & ", '" & MdlVariables.mi_Servidor & "'"
+        strSQL = strSQL & _bd.Parametro(hora)
+        strSQL = strSQL & ", " & _bd.Parametro(unidad)
+        strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.mi_Servidor)
 
         lector = _bd.obtenerDatos(strSQL)
         mensajes = New ArrayList
@@ -1444,9 +1444,9 @@ Public Class Clientes
         Dim Resultado As Boolean = False
         x = 0
         Dim strSQL As String = "exec sp_VenExportacion_Clientes_DES "
-        strSQL = strSQL & "'" & hora & "'"
-        strSQL = strSQL & ", '" & unidad & "'"
-        strSQL = strSQL & ", '" & MdlVariables.mi_Servidor & "'"
+        strSQL = strSQL & _bd.Parametro(hora)
+        strSQL = strSQL & ", " & _bd.Parametro(unidad)
+        strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.mi_Servidor)
 
         lector = _bd.obtenerDatos(strSQL)
         mensajes = New ArrayList
@@ -1470,9 +1470,9 @@ Public Class Clientes
         Dim Resultado As Boolean = False
         x = 0
         Dim strSQL As String = "exec sp_venExportacion_Clientes_SUC "
-        strSQL = strSQL & "'" & hora & "'"
-        strSQL = strSQL & ", '" & unidad & "'"
-        strSQL = strSQL & ", '" & MdlVariables.mi_Servidor & "'"
+        strSQL = strSQL & _bd.Parametro(hora)
+        strSQL = strSQL & ", " & _bd.Parametro(unidad)
+        strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.mi_Servidor)
 
         lector = _bd.obtenerDatos(strSQL)
         mensajes = New ArrayList
@@ -1514,8 +1514,8 @@ Public Class Clientes
         Dim x As Integer
         x = 0
         Dim strSQL As String = "exec sp_solBusca_Archivo "
-        strSQL = strSQL & "'" & archivo & "'"
-        strSQL = strSQL & ", '" & unidad_busqueda & "'"
+        strSQL = strSQL & _bd.Parametro(archivo)
+        strSQL = strSQL & ", " & _bd.Parametro(unidad_busqueda)
 
         lector = _bd.obtenerDatos(strSQL)
         mensajes = New ArrayList
@@ -1540,8 +1540,8 @@ Public Class Clientes
         Dim Resultado As Boolean = False
         x = 0
         Dim strSQL As String = "exec sp_solMover_Archivo "
-        strSQL = strSQL & "'" & archivo & "'"
-        strSQL = strSQL & ", '" & MdlVariables.uni_import & "'"
+        strSQL = strSQL & _bd.Parametro(archivo)
+        strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.uni_import)
 
         lector = _bd.obtenerDatos(strSQL)
         mensajes = New ArrayList
@@ -1599,8 +1599,8 @@ Public Class Clientes
         Dim Resultado As Boolean = True
         x = 0
         Dim strSQL As String = "exec sp_solCrear_Directorios "
-        strSQL = strSQL & "'" & MdlVariables.uni_import & "'"
-        strSQL = strSQL & ", '" & MdlVariables.uni_export & "'"
+        strSQL = strSQL & _bd.Parametro(MdlVariables.uni_import)
+        strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.uni_export)
         strSQL = strSQL & ", " & directorio
 
         lector = _bd.obtenerDatos(strSQL)

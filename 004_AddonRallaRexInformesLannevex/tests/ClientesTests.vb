@@ -39,12 +39,13 @@ Public Class ClientesTests
         Assert.Equal("2", leido.status)
         Assert.Equal("1-01-02-0003", leido.ctacontable)
 
-        leido.nomcte = "COMERCIAL PRUEBA DOS"
-        Assert.True(leido.Grabar_Cliente())
+        ' Texts go to the database as parameters, so a quote in them is kept.
+        leido.nomcte = "COMERCIAL O'HIGGINS"
+        Assert.Empty(CerrandoMensajes(Sub() Assert.True(leido.Grabar_Cliente())))
         Dim actualizado As New Clientes(StrCon)
         actualizado.rutcte = "96000101"
         Assert.True(actualizado.Leer())
-        Assert.Equal("COMERCIAL PRUEBA DOS", actualizado.nomcte)
+        Assert.Equal("COMERCIAL O'HIGGINS", actualizado.nomcte)
         Assert.Equal(1, Contar("SELECT COUNT(*) FROM ConSucursales WHERE rutcte = 96000101"))
 
         ' A customer put in the table by SQL, as the demo's are, saves back after Leer.
@@ -137,13 +138,13 @@ Public Class ClientesTests
     <Fact>
     Public Sub Despacho_GrabaLeeActualizaYBorra()
         Dim despacho As New Clientes(StrCon)
-        despacho.rutcte = "96000105" : despacho.dirdes = "BODEGA 1" : despacho.comdes = "COMUNA DE PRUEBA"
-        Assert.True(despacho.GrabarDespacho())
+        despacho.rutcte = "96000105" : despacho.dirdes = "BODEGA O'HIGGINS" : despacho.comdes = "COMUNA DE PRUEBA"
+        Assert.Empty(CerrandoMensajes(Sub() Assert.True(despacho.GrabarDespacho())))
         despacho.dirdes = "BODEGA 2"
         Assert.True(despacho.GrabarDespachoCarga())
 
         Dim leido As New Clientes(StrCon)
-        Assert.True(leido.LeerDespachoNombre(96000105, "BODEGA 1 "))
+        Assert.Empty(CerrandoMensajes(Sub() Assert.True(leido.LeerDespachoNombre(96000105, "BODEGA O'HIGGINS "))))
         Assert.Equal("COMUNA DE PRUEBA", leido.comdes)
         leido.rutcte = "96000105" : leido.dirdes = "BODEGA UNO"
         Assert.True(leido.GrabarDespacho())
@@ -224,7 +225,7 @@ Public Class ClientesTests
         uni_import = "E:\Importar" : uni_export = "E:\Exportar"
         Dim cliente As New Clientes(StrCon)
         Assert.True(cliente.Buscar_Archivo("clientes.txt", "E:\Importar"))
-        Assert.True(cliente.Mover_Archivo("clientes.txt"))
+        Assert.Empty(CerrandoMensajes(Sub() Assert.True(cliente.Mover_Archivo("clientes d'Ana.txt"))))
         Assert.True(cliente.Activar_CMDSHELL())
         Assert.True(cliente.Crear_Directorio(1))
     End Sub
