@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Holds one row of conParametros (code lengths, folio numbering, working period and date, default
 ''' accounts) and the open-month flags of one year from ConPeriodos. Each has its own read and save
-''' methods, and all of them share _isondatabase.
+''' methods and its own flag: _isondatabase for conParametros, _isondatabase_periodo for ConPeriodos.
 ''' </summary>
 Public Class ClsParametrosCon
 
@@ -65,6 +65,7 @@ Public Class ClsParametrosCon
     Private _cred_proporcional As String
     Private _bd As BD
     Private _isondatabase As Boolean
+    Private _isondatabase_periodo As Boolean
 
     Friend directorio3 As String
 
@@ -710,11 +711,11 @@ Public Class ClsParametrosCon
 
 
                 retVal = True
-                _bd.CerrarBD()
                 _isondatabase = True
 
             End If
             dr.Close()
+            _bd.CerrarBD()
 
         End If
         Return retVal
@@ -779,9 +780,7 @@ Public Class ClsParametrosCon
 
         Dim strSQL As String = ""
 
-        ' _isondatabase chooses UPDATE or INSERT here, and Leer_Periodo and Grabar_Periodo set the
-        ' same flag. Calling either of them between Leer and Grabar changes which statement this
-        ' method builds.
+        ' _isondatabase chooses UPDATE or INSERT here; Leer and a successful Grabar set it.
         If _isondatabase Then
             ' There is no WHERE clause, so every row in conParametros receives these values. Leer
             ' only ever takes the first row.
@@ -842,10 +841,8 @@ Public Class ClsParametrosCon
 
         Else
 
-            ' The INSERT writes only the code lengths, folio numbering, period, month and date
-            ' columns. The default purchase, sales and fee accounts and the other text settings
-            ' are left to the table until a later Grabar, which then runs the UPDATE. Version is
-            ' written by neither branch.
+            ' The INSERT writes the same columns as the UPDATE. Version is written by neither
+            ' branch.
             strSQL &= "   INSERT INTO conParametros"
             strSQL &= "  (largo_cla"
             strSQL &= "   ,largo_sub"
@@ -859,7 +856,11 @@ Public Class ClsParametrosCon
             strSQL &= "   ,periodo"
             strSQL &= "   ,mes"
             strSQL &= "   ,fechaFija"
-            strSQL &= "   ,fecha)"
+            strSQL &= "   ,fecha"
+            strSQL &= "   ,Afedefcompra, exedefcompra, ivadefcompra, adidefcompra, espdefcompra, retdefcompra, recdefcompra, totdefcompra"
+            strSQL &= "   ,Afedefventa, exedefventa, ivadefventa, adidefventa, espdefventa, retdefventa, recdefventa, totdefventa"
+            strSQL &= "   ,cyvconiva, ctacentralizacion, cred_proporcional, sinderechocreditocheck, cyvCentporDocumento"
+            strSQL &= "   ,honctabruto, honctaretencion, honctaliquido)"
             strSQL &= "     VALUES("
 
             strSQL &= "          " & _largo_Cla
@@ -872,20 +873,27 @@ Public Class ClsParametrosCon
             strSQL &= "         ," & _periodo
             strSQL &= "         ," & _mes
             strSQL &= "         ," & _fechaFija
-            strSQL &= "         ," & Literal(_fecha) & ")"
+            strSQL &= "         ," & Literal(_fecha)
+            For Each valor As String In {_afedefcompra, _exedefcompra, _ivadefcompra, _adidefcompra, _espdefcompra, _retdefcompra, _recdefcompra, _totDefcompra,
+                                         _afedefventa, _exedefventa, _ivadefventa, _adidefventa, _espdefventa, _retdefventa, _recdefventa, _totDefventa,
+                                         _cyvconiva, _ctacentralizacion, _cred_proporcional, _sinderechocreditocheck, _cyvCentporDocumento,
+                                         _honctabruto, _honctaretencion, _honctaliquido}
+                strSQL &= "         ," & _bd.Parametro(valor)
+            Next
+            strSQL &= ")"
 
         End If
         retval = _bd.EjecutarSQL(strSQL)
-        ' A failed statement clears the flag, so after a failed UPDATE the next Grabar builds an
-        ' INSERT instead.
-        _isondatabase = retval
+        ' A failed statement leaves the flag as it was, so after a failed UPDATE the next Grabar
+        ' updates again.
+        If retval Then _isondatabase = True
         Return retval
 
     End Function
 
     ''' <summary>
-    ''' Loads the open-month flags for the year held in agno, so agno must be set first. The same
-    ''' flag that Grabar uses is set here.
+    ''' Loads the open-month flags for the year held in agno, so agno must be set first. Its result
+    ''' sets the flag that Grabar_Periodo uses.
     ''' </summary>
     Public Function Leer_Periodo() As Boolean
 
@@ -946,13 +954,12 @@ Public Class ClsParametrosCon
                 _mes12 = dr("mes12")
             End If
 
-            _isondatabase = True
+            _isondatabase_periodo = True
             retVal = True
         Else
             ' With no row, the month flags keep whatever values they already held. The cleared
-            ' flag makes Grabar_Periodo insert a new row for this year, and it also makes Grabar
-            ' insert into conParametros.
-            _isondatabase = False
+            ' flag makes Grabar_Periodo insert a new row for this year.
+            _isondatabase_periodo = False
             retVal = False
         End If
 
@@ -964,7 +971,7 @@ Public Class ClsParametrosCon
     Public Function Grabar_Periodo() As Boolean
 
         Dim strSQL As String
-        If _isondatabase Then
+        If _isondatabase_periodo Then
 
             strSQL = " UPDATE ConPeriodos "
             ' Each month flag is written as a 1 or 0 literal, and the UPDATE targets only the row
@@ -1037,10 +1044,9 @@ Public Class ClsParametrosCon
             strSQL += " )"
 
         End If
-        ' The statement's result is not checked, so the year is marked as stored and True is
-        ' returned even when EjecutarSQL fails.
-        _bd.EjecutarSQL(strSQL)
-        _isondatabase = True
+        ' A failed statement returns False and leaves the year's flag as it was.
+        If Not _bd.EjecutarSQL(strSQL) Then Return False
+        _isondatabase_periodo = True
         Return True
     End Function
 

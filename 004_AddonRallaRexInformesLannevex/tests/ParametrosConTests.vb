@@ -26,7 +26,7 @@ Public Class ParametrosConTests
             Assert.False(nuevos.Leer())
             nuevos.Largo_cla = 2 : nuevos.Largo_sub = 2 : nuevos.Largo_cta = 4
             nuevos.Largo_cla_IFRS = 1 : nuevos.Largo_sub_IFRS = 3 : nuevos.Largo_cta_IFRS = 5
-            nuevos.Foliacion = 1 : nuevos.Periodo = 2033 : nuevos.Mes = 4
+            nuevos.Foliacion = 1 : nuevos.Periodo = 2033 : nuevos.Mes = 4 : nuevos.honctabruto = "4-01-03-0001"
             Assert.True(nuevos.Grabar())
             servidor.Ejecutar("UPDATE conParametros SET fecha = '2025-03-01T00:00:00'")
 
@@ -34,7 +34,11 @@ Public Class ParametrosConTests
             Assert.True(leidos.Leer())
             Assert.Equal({2, 2, 4, 1, 3, 5, 1, 2033, 4}, {leidos.Largo_cla, leidos.Largo_sub, leidos.Largo_cta, leidos.Largo_cla_IFRS,
                                                           leidos.Largo_sub_IFRS, leidos.Largo_cta_IFRS, leidos.Foliacion, leidos.Periodo, leidos.Mes})
+            Assert.Equal("4-01-03-0001", leidos.honctabruto)
             leidos.Afedefcompra = "1-01-05-0001" : leidos.Mes = 5
+            ' A year with no open months, read in between, leaves Grabar updating the row it read.
+            leidos.agno = "2034"
+            Assert.False(leidos.Leer_Periodo())
             Assert.True(leidos.Grabar())
 
             Dim actualizados As New ClsParametrosCon(StrCon)
@@ -67,6 +71,11 @@ Public Class ParametrosConTests
         actualizado.agno = "2033"
         Assert.True(actualizado.Leer_Periodo())
         Assert.Equal({False, False, True, True}, {actualizado.mes01, actualizado.mes02, actualizado.mes03, actualizado.mes12})
+
+        ' An object that did not read the year inserts it again: the key refuses it, and Grabar_Periodo says so.
+        Dim repetido As New ClsParametrosCon(StrCon)
+        repetido.agno = "2033"
+        Assert.Single(CerrandoMensajes(Sub() Assert.False(repetido.Grabar_Periodo())))
     End Sub
 
     ''' <summary>
