@@ -728,7 +728,7 @@ Public Class Clientes
             strSQL = strSQL & "        , GETDATE()"
             strSQL = strSQL & "        ," & _bd.Parametro(_fantasia)
             strSQL = strSQL & ")"
-            _bd.EjecutarSQL(strSQL)
+            If Not _bd.EjecutarSQL(strSQL) Then Return Resultado
 
             strSQL = " INSERT INTO ConSucursales ("
             strSQL = strSQL & "rutcte "
@@ -764,7 +764,7 @@ Public Class Clientes
             strSQL = strSQL & "        , GETDATE()"
             strSQL = strSQL & "        ," & _bd.Parametro(_ciudad)
             strSQL = strSQL & ")"
-            _bd.EjecutarSQL(strSQL)
+            If Not _bd.EjecutarSQL(strSQL) Then Return Resultado
             strSQL = " INSERT INTO condirecciones ("
             strSQL = strSQL & "rutcte "
             strSQL = strSQL & ",dirdes "
@@ -906,7 +906,7 @@ Public Class Clientes
             strSQL = strSQL & ")"
 
         End If
-        _bd.EjecutarSQL(strSQL)
+        If Not _bd.EjecutarSQL(strSQL) Then Return False
         _isondatabase = True
         Return True
     End Function
@@ -949,7 +949,7 @@ Public Class Clientes
             strSQL = strSQL & ")"
 
         End If
-        _bd.EjecutarSQL(strSQL)
+        If Not _bd.EjecutarSQL(strSQL) Then Return False
         _isondatabase = True
         Return True
     End Function
@@ -1310,7 +1310,7 @@ Public Class Clientes
             strSQL = strSQL & "        ," & _bd.Parametro(_regdes)
             strSQL = strSQL & ")"
         End If
-        _bd.EjecutarSQL(strSQL)
+        If Not _bd.EjecutarSQL(strSQL) Then Return False
         _isondatabase = True
         Return True
     End Function

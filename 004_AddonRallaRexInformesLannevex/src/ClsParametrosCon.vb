@@ -724,15 +724,14 @@ Public Class ClsParametrosCon
     Public Function Fecha_Server() As Date
         Try
             Dim retVal As Date
-            ' Style 105 returns the server date as dd-mm-yyyy text, and the assignment below
-            ' parses it with the client's culture. A culture that puts the month first can swap
-            ' day and month or fail on days above 12, and a failure falls to the Catch.
+            ' Style 105 returns the server date as dd-mm-yyyy text, parsed in that form whatever
+            ' the client's culture.
             Dim strSQL As String = "SELECT     CONVERT(varchar, GETDATE(), 105) AS fecha_servidor"
             Dim dr As SqlClient.SqlDataReader
             dr = _bd.obtenerDatos(strSQL)
 
             If dr.Read Then
-                retVal = dr.Item("fecha_servidor")
+                retVal = Date.ParseExact(dr.Item("fecha_servidor"), "dd-MM-yyyy", Globalization.CultureInfo.InvariantCulture)
             Else
                 ' When no row comes back, the client's date is used, with the time part dropped.
                 retVal = Now().Date()
@@ -992,9 +991,8 @@ Public Class ClsParametrosCon
             ' login_id passes through Literal, so quotes in it are doubled and Nothing is written
             ' as an empty literal.
             strSQL += ",          logmod = " & Literal(login_id)
-            ' ToShortDateString uses the client culture's short date format, and that text goes
-            ' into fecmod in quotes as it is.
-            strSQL += ",          fecmod = '" & Now().ToShortDateString() & "'"
+            ' yyyyMMdd is read the same by the server whatever its date format.
+            strSQL += ",          fecmod = '" & Now().ToString("yyyyMMdd") & "'"
             strSQL += " WHERE año = " & Literal(_agno)
         Else
 
@@ -1037,9 +1035,9 @@ Public Class ClsParametrosCon
 
             strSQL += ",          " & Literal(login_id)
             ' On insert, the creating and modifying user and date get the same values.
-            strSQL += ",          '" & Now().ToShortDateString() & "'"
+            strSQL += ",          '" & Now().ToString("yyyyMMdd") & "'"
             strSQL += ",          " & Literal(login_id)
-            strSQL += ",          '" & Now().ToShortDateString() & "'"
+            strSQL += ",          '" & Now().ToString("yyyyMMdd") & "'"
 
             strSQL += " )"
 

@@ -145,9 +145,9 @@ Module MdlVariables
             ' Si el log no existe entonces se crea y ponemos los datos basicos del servidor
             If Not File.Exists(sLogFile) Then
                 ' On the first entry of a day the file does not exist yet, so this header of
-                ' system details replaces any sErrMsg2 the caller passed. It is written once per
+                ' system details follows any sErrMsg2 the caller passed. It is written once per
                 ' daily file.
-                sErrMsg2 = vbCrLf + "                        SISTEMA: " & Application.ProductName & " Version: " & System.Windows.Forms.Application.ProductVersion
+                sErrMsg2 = sErrMsg2 & vbCrLf + "                        SISTEMA: " & Application.ProductName & " Version: " & System.Windows.Forms.Application.ProductVersion
                 sErrMsg2 = sErrMsg2 + vbCrLf + "                        SERVIDOR :" & mi_Servidor
                 sErrMsg2 += vbCrLf + "                        SISTEMA OPERATIVO:" + My.Computer.Info.OSFullName & IIf((IntPtr.Size = 8), " 64 Bits", " 32 Bits")
                 sErrMsg2 += vbCrLf + "                        RAM: " + GetMemoriaRam()
@@ -259,6 +259,7 @@ Module MdlVariables
             cn.Dispose()
             OK = True
         Catch ex As Exception
+            cn.Dispose()
             ' Failures are logged without a dialog, and the text is kept in mensaje_error for the
             ' caller.
             Log(dirdellog, String.Format("Perdida de Conexión Sensor BD – ‘{0}’", ex.Message), ex.Message, False, MessageBoxIcon.Information, "Cuadro de Mensaje", True)

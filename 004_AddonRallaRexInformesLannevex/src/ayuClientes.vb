@@ -171,6 +171,7 @@ Public Class ayuClientes
             Cn.Dispose()
 
         Catch ex As Exception
+            Cn.Dispose()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -178,6 +179,7 @@ Public Class ayuClientes
     Private Sub txtBuscar_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtBuscar.KeyPress
         If e.KeyChar = Chr(13) Then
             FILTRAR()
+            FormatGrid()
             Me.Pn_Buscar.Visible = False
         End If
     End Sub
@@ -186,6 +188,7 @@ Public Class ayuClientes
         If e.KeyCode = Keys.F5 Then
             Me.txtBuscar.Text = ""
             FILTRAR()
+            FormatGrid()
         End If
 
         If IsDBNull(Me.dgvAyuda.CurrentRow) Then Exit Sub

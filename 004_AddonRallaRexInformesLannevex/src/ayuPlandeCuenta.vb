@@ -80,8 +80,11 @@ Public Class ayuPlandeCuenta
         End If
         ' The procedure must return four result sets in this order: natures, classes, subclasses
         ' and accounts.
-        da.Fill(ds, "Imputacion")
-        cn.Close()
+        Try
+            da.Fill(ds, "Imputacion")
+        Finally
+            cn.Close()
+        End Try
         Dim Tabla0 As DataTable = ds.Tables(0)
         Dim Tabla1 As DataTable = ds.Tables(1)
         Dim Tabla2 As DataTable = ds.Tables(2)

@@ -35,8 +35,8 @@ Public Class ClsResultados
 
     End Property
     ''' <summary>
-    ''' A scalar SELECT always yields one row, so this returns True even when the function returns
-    ''' NULL. In that case valor keeps its previous value.
+    ''' Returns False when the function returns NULL (no result for that ficha and month); valor
+    ''' then keeps its previous value.
     ''' </summary>
     Function LeerResultado(ByRef periodo As Integer, ByRef mes As Integer, ByRef ficha As Integer, ByRef resultado As Integer) As Boolean
         Dim sql As String
@@ -46,16 +46,15 @@ Public Class ClsResultados
 
         dr = Me._bd.obtenerDatos(sql)
         If dr.Read Then
-            If IsDBNull(dr.Item("valor")) = False Then _valor = dr.Item("valor")
-            LeerResultado = True
+            If IsDBNull(dr.Item("valor")) = False Then _valor = dr.Item("valor") : LeerResultado = True
 
         End If
         dr.Close()
         _bd.CerrarBD()
     End Function
     ''' <summary>
-    ''' Returns False when no fixed datum exists for that period, month, ficha and concept. If
-    ''' several rows match, only the first is used.
+    ''' Returns False when no fixed datum exists for that period, month, ficha and concept, or its
+    ''' valor is NULL. If several rows match, only the first is used.
     ''' </summary>
     Function DatoFichoFicha(ByRef periodo As Integer, ByRef mes As Integer, ByRef ficha As Integer, ByRef datoplanilla As Integer) As Boolean
         Dim sql As String
@@ -68,8 +67,7 @@ Public Class ClsResultados
         sql = sql + " and idconcepto = " & datoplanilla
         dr = Me._bd.obtenerDatos(sql)
         If dr.Read Then
-            If IsDBNull(dr.Item("valor")) = False Then _valordatoficha = dr.Item("valor")
-            DatoFichoFicha = True
+            If IsDBNull(dr.Item("valor")) = False Then _valordatoficha = dr.Item("valor") : DatoFichoFicha = True
 
         End If
         dr.Close()

@@ -90,9 +90,11 @@ Public Class AyudasTests
         EscribirCaracter(ayuda.txtBuscar, ChrW(13))
         Assert.Equal(1, ayuda.dgvAyuda.Rows.Count)
         Assert.False(ayuda.Pn_Buscar.Visible)
+        Assert.False(ayuda.dgvAyuda.Columns("RUT").Visible)
 
         PulsarTecla(ayuda.dgvAyuda, Keys.F5)
         Assert.Equal(3, filas().Count)
+        Assert.Equal(System.Drawing.Color.Red, filas()(2).DefaultCellStyle.BackColor)
 
         ' In the RUT column the search runs on rutcte.
         ayuda.dgvAyuda.CurrentCell = ayuda.dgvAyuda.Rows(0).Cells(1)

@@ -81,5 +81,7 @@ Public Class BaseDatosTests
         Assert.True(resultados.DatoFichoFicha(2026, 3, 15, 7))
         Assert.Equal(45000L, resultados.valordatoficha)
         Assert.False(resultados.DatoFichoFicha(2026, 3, 15, 8))
+        ' The same object, for a ficha with no result: False, so the previous ficha's valor is not taken.
+        Assert.False(resultados.LeerResultado(2026, 3, 16, 1))
     End Sub
 End Class

@@ -79,7 +79,7 @@ Public Class ParametrosConTests
     End Sub
 
     ''' <summary>
-    ''' The server's dd-mm-yyyy text is read with the program's culture (es-CL).
+    ''' The server's dd-mm-yyyy text is read in that form, whatever the client's culture.
     ''' </summary>
     <Fact>
     Public Sub FechaServer_EsLaFechaDelServidor()

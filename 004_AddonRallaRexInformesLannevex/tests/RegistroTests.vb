@@ -16,7 +16,7 @@ Public Class RegistroTests
     <Fact>
     Public Sub ErrorLog_CreaElArchivoDelDiaConCabeceraSoloEnLaPrimeraEntrada()
         Dim carpeta As String = CarpetaNueva()
-        ErrorLog(carpeta, "primera entrada", "detalle que la cabecera reemplaza")
+        ErrorLog(carpeta, "primera entrada", "detalle de la primera")
         ErrorLog(carpeta, "segunda entrada", "detalle de la segunda")
 
         Dim archivos() As String = Directory.GetFiles(carpeta)
@@ -25,7 +25,7 @@ Public Class RegistroTests
         Assert.Equal(archivos(0), logfile)
         Dim texto As String = File.ReadAllText(archivos(0))
         Assert.Equal(1, CountOf(texto, "SISTEMA:"))
-        Assert.DoesNotContain("detalle que la cabecera reemplaza", texto)
+        Assert.Contains("detalle de la primera", texto)
         Assert.Contains("==> primera entrada", texto)
         Assert.Contains("==> segunda entrada", texto)
         Assert.Contains("detalle de la segunda", texto)
