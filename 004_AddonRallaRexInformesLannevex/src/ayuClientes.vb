@@ -73,9 +73,6 @@ Public Class ayuClientes
         End If
         Me.txtBuscar.Text = ""
         FILTRAR()
-        ' FormatGrid runs after FILTRAR because it looks up columns by name, and those exist only
-        ' once the grid is bound.
-        FormatGrid()
     End Sub
 
     Private Sub dgvAyuda_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
@@ -163,6 +160,9 @@ Public Class ayuClientes
 
             Adapt.Fill(ds)
             Me.dgvAyuda.DataSource = ds.Tables(0)
+            ' Binding regenerates the columns, and FormatGrid looks them up by name, so it runs
+            ' after every bind.
+            FormatGrid()
             Me.Pn_Buscar.Visible = False
 
             Me.dgvAyuda.Focus()
@@ -179,7 +179,6 @@ Public Class ayuClientes
     Private Sub txtBuscar_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles txtBuscar.KeyPress
         If e.KeyChar = Chr(13) Then
             FILTRAR()
-            FormatGrid()
             Me.Pn_Buscar.Visible = False
         End If
     End Sub
@@ -188,7 +187,6 @@ Public Class ayuClientes
         If e.KeyCode = Keys.F5 Then
             Me.txtBuscar.Text = ""
             FILTRAR()
-            FormatGrid()
         End If
 
         If IsDBNull(Me.dgvAyuda.CurrentRow) Then Exit Sub
