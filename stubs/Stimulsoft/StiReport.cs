@@ -184,7 +184,7 @@ namespace Stimulsoft.Report
         }
     }
 
-    /// <summary>Walks one design page's bands; see PLAN.md "Stand-ins" for the order of events.</summary>
+    /// <summary>Walks one design page's bands: page header, header, group headers, data rows, group footers, footer, summary, page footer.</summary>
     internal sealed class PlainEngine
     {
         private readonly StiReport report;
