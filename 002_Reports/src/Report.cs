@@ -111,7 +111,7 @@ if ((Informe != 2))
 {
 ((IStiBrush)(sender)).Brush = new StiSolidBrush(Color.Transparent);
 ((IStiBorder)(sender)).Border = ((StiBorder)(((IStiBorder)(sender)).Border.Clone()));
-((IStiBorder)(sender)).Border.Side = ((StiBorderSides)(StiBorderSides.None));
+((IStiBorder)(sender)).Border.Side = StiBorderSides.None;
 ((StiComponent)(sender)).Enabled = false;
 }
         }
@@ -359,7 +359,7 @@ if ((Informe != 3))
 {
 ((IStiBrush)(sender)).Brush = new StiSolidBrush(Color.Transparent);
 ((IStiBorder)(sender)).Border = ((StiBorder)(((IStiBorder)(sender)).Border.Clone()));
-((IStiBorder)(sender)).Border.Side = ((StiBorderSides)(StiBorderSides.None));
+((IStiBorder)(sender)).Border.Side = StiBorderSides.None;
 ((StiComponent)(sender)).Enabled = false;
 }
         }
