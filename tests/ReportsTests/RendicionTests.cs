@@ -128,7 +128,7 @@ namespace ReportsTests
         [Fact]
         public void The_data_sources_find_the_registered_database()
         {
-            // S1: the sources' connection name is the one the dictionary registers.
+            // The sources' connection name is the one the dictionary registers.
             var report = Rendicion(2);
             Assert.All(report.DataSources, s => Assert.NotNull(report.Dictionary.Databases[s.NameInSource]));
         }
@@ -147,7 +147,7 @@ namespace ReportsTests
         [Fact]
         public void The_consolidated_balance_prints_a_negative_monthly_saldo()
         {
-            // S6: the month's saldo keeps its sign like the other pages'.
+            // The month's saldo keeps its sign like the other pages'.
             AssertLines(Rendicion(2), "110101 | CAJA | 1.650 | 5.650", "110102 | FONDO FIJO OFICINA | 0 | 1.000", "TOTAL ACTIVOS | 1.650 | 6.650",
                 "210101 | PROVEEDORES | -50 | -50", "TOTAL PASIVOS | -50 | -50", "SALDO DEL EJERCICIO | 1.600 | 6.600");
         }
@@ -155,7 +155,7 @@ namespace ReportsTests
         [Fact]
         public void The_balance_by_unit_totals_add_its_own_rows()
         {
-            // S2: SUMAS PARCIALES and SALDO DEL EJERCICIO read sp_lannevex_3, not sp_lannevex_2.
+            // SUMAS PARCIALES and SALDO DEL EJERCICIO read sp_lannevex_3, not sp_lannevex_2.
             AssertLines(Rendicion(3), "UNIDAD DE GESTION : 21   UNIDAD NORTE", "TOTAL ACTIVOS | 1.100 | 6.100", "SUMAS PARCIALES | 1.100 | 6.100",
                 "UNIDAD DE GESTION : 22   UNIDAD SUR", "TOTAL ACTIVOS | 550 | 550", "TOTAL PASIVOS | -50 | -50", "SUMAS PARCIALES | 500 | 500",
                 "SALDO DEL EJERCICIO | 1.600 | 6.600");
@@ -164,7 +164,7 @@ namespace ReportsTests
         [Fact]
         public void The_income_statement_totals_add_its_own_rows()
         {
-            // S3: SALDO DEL EJERCICIO reads sp_lannevex_4, not sp_lannevex_2.
+            // SALDO DEL EJERCICIO reads sp_lannevex_4, not sp_lannevex_2.
             var report = Rendicion(4);
             AssertLines(report, "310102 | DONACIONES | -500 | -500", "410101 | SUELDOS | 500 | 500", "SALDO DEL EJERCICIO | -1.600 | -6.600");
             Assert.Equal(new[] { "-2.200", "600" }, report.RenderedPages[0].GetTexts("Text40"));
@@ -173,7 +173,7 @@ namespace ReportsTests
         [Fact]
         public void The_income_statement_by_unit_totals_add_its_own_rows()
         {
-            // S4: the unit's saldo (Text50) and SALDO DEL EJERCICIO add the rows of sp_lannevex_5.
+            // The unit's saldo (Text50) and SALDO DEL EJERCICIO add the rows of sp_lannevex_5.
             var report = Rendicion(5);
             AssertLines(report, "UNIDAD DE GESTION :  21   UNIDAD NORTE", "SALDO DEL EJERCICIO | -1.100 | -6.100",
                 "UNIDAD DE GESTION :  22   UNIDAD SUR", "SALDO DEL EJERCICIO | -500 | -500", "SALDO DEL EJERCICIO | -1.600 | -6.600");
@@ -183,7 +183,7 @@ namespace ReportsTests
         [Fact]
         public void The_payroll_centralization_groups_by_its_own_voucher_tipo()
         {
-            // S5: every voucher of unit 22 ('0': any account), one group and total per tipo.
+            // Every voucher of unit 22 ('0': any account), one group and total per tipo.
             var report = Rendicion(9, cuenta: 0, unegocio: 22);
             Assert.Equal(new[] { "700 | 700 | TOTAL", "200 | 200 | TOTAL", "50 | 50 | TOTAL" },
                 report.RenderedPages.SelectMany(p => p.Lines).Where(l => l.BandName == "GroupFooterBand17").Select(l => l.Text));
