@@ -6,7 +6,7 @@ namespace Reports
 
     public partial class Report : Stimulsoft.Report.StiReport
     {
-        // The components and sums only 002's layout has; the rest are declared in 003's reporte_TelmeNia.cs.
+        // The components and sums only 002's layout has; the rest are declared in 003's Report.Fields.cs.
         public StiText Headersp_lannevex_2_debe;
         public StiText Headersp_lannevex_2_saldo;
         public StiText Datasp_lannevex_2_debe;
