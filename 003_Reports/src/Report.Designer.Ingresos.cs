@@ -444,7 +444,7 @@ namespace Reports
 
         public string Text147_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text147.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text147_Sum).GetValue(), typeof(decimal), true)));
+            return Text147.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text147_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void GroupHeaderBand8__BeginRender(object sender, EventArgs e)

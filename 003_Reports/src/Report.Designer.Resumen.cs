@@ -233,8 +233,8 @@ namespace Reports
         /// </summary>
         public void GroupHeaderBand1__Rendering(object sender, System.EventArgs e)
         {
-            ((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text9_Sum1)).CalcItem(this.sp_lannevex_1.acumulado);
-            ((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text10_Sum1)).CalcItem(this.sp_lannevex_1.saldo);
+            this.Text9_Sum1.CalcItem(this.sp_lannevex_1.acumulado);
+            this.Text10_Sum1.CalcItem(this.sp_lannevex_1.saldo);
         }
 
         public void GroupHeaderBand1__BeginRender(object sender, EventArgs e)

@@ -474,7 +474,7 @@ namespace Reports
             if (Informe != 1) 
             { 
                 ((IStiBrush)sender).Brush = new StiSolidBrush(System.Drawing.Color.Transparent);
-                ((IStiBorder)sender).Border = (StiBorder)((IStiBorder)sender).Border.Clone();((IStiBorder)sender).Border.Side = ((StiBorderSides)((StiBorderSides.None)));
+                ((IStiBorder)sender).Border = (StiBorder)((IStiBorder)sender).Border.Clone();((IStiBorder)sender).Border.Side = StiBorderSides.None;
                 ((StiComponent)sender).Enabled = false;
             }
         }

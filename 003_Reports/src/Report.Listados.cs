@@ -61,7 +61,7 @@ namespace Reports
 
         public string Text56_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text56.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text56_Sum).GetValue(), typeof(decimal), true)));
+            return Text56.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text56_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void Text57__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -72,7 +72,7 @@ namespace Reports
 
         public string Text57_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text57.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text57_Sum).GetValue(), typeof(decimal), true)));
+            return Text57.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text57_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void Text47__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -88,7 +88,7 @@ namespace Reports
 
         public string Text50_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text50.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text50_Sum).GetValue(), typeof(decimal), true)));
+            return Text50.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text50_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void Text55__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -99,7 +99,7 @@ namespace Reports
 
         public string Text55_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text55.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text55_Sum).GetValue(), typeof(decimal), true)));
+            return Text55.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text55_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void Text78__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -115,7 +115,7 @@ namespace Reports
 
         public string Text84_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text84.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text84_Sum).GetValue(), typeof(decimal), true)));
+            return Text84.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text84_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void Text89__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -126,14 +126,14 @@ namespace Reports
 
         public string Text89_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text89.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text89_Sum).GetValue(), typeof(decimal), true)));
+            return Text89.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text89_Sum.GetValue(), typeof(decimal), true)));
         }
 
         private void Listado_de_Ingresos_del_mes_por_unidad_de_gestión_Conditions(object sender, System.EventArgs e)
         {
             if ((Informe != 6))
             {
-               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = (Stimulsoft.Base.Drawing.StiBrush)new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border = (Stimulsoft.Base.Drawing.StiBorder)((Stimulsoft.Report.Components.IStiBorder)sender).Border.Clone();
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border.Side = Stimulsoft.Base.Drawing.StiBorderSides.None;
                ((Stimulsoft.Report.Components.StiComponent)sender).Enabled = false;
@@ -209,7 +209,7 @@ namespace Reports
         {
             if ((Informe != 7))
             {
-               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = (Stimulsoft.Base.Drawing.StiBrush)new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border = (Stimulsoft.Base.Drawing.StiBorder)((Stimulsoft.Report.Components.IStiBorder)sender).Border.Clone();
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border.Side = Stimulsoft.Base.Drawing.StiBorderSides.None;
                ((Stimulsoft.Report.Components.StiComponent)sender).Enabled = false;
@@ -349,14 +349,14 @@ namespace Reports
 
         public string Text171_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text171.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text171_Sum).GetValue(), typeof(decimal), true)));
+            return Text171.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text171_Sum.GetValue(), typeof(decimal), true)));
         }
 
         private void Listado_de_Traspasos_del_mes_por_unidad_de_gestión_Conditions(object sender, System.EventArgs e)
         {
             if ((Informe != 8))
             {
-               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = (Stimulsoft.Base.Drawing.StiBrush)new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border = (Stimulsoft.Base.Drawing.StiBorder)((Stimulsoft.Report.Components.IStiBorder)sender).Border.Clone();
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border.Side = Stimulsoft.Base.Drawing.StiBorderSides.None;
                ((Stimulsoft.Report.Components.StiComponent)sender).Enabled = false;
@@ -496,14 +496,14 @@ namespace Reports
 
         public string Text200_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text200.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text200_Sum).GetValue(), typeof(decimal), true)));
+            return Text200.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text200_Sum.GetValue(), typeof(decimal), true)));
         }
 
         private void Centralización_de_Remuneraciones_Consolidado_Conditions(object sender, System.EventArgs e)
         {
             if ((Informe != 9))
             {
-               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = (Stimulsoft.Base.Drawing.StiBrush)new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border = (Stimulsoft.Base.Drawing.StiBorder)((Stimulsoft.Report.Components.IStiBorder)sender).Border.Clone();
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border.Side = Stimulsoft.Base.Drawing.StiBorderSides.None;
                ((Stimulsoft.Report.Components.StiComponent)sender).Enabled = false;
@@ -578,7 +578,7 @@ namespace Reports
 
         public string Text273_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text273.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text273_Sum).GetValue(), typeof(decimal), true)));
+            return Text273.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text273_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void Text274__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -589,7 +589,7 @@ namespace Reports
 
         public string Text274_GetValue_End(Stimulsoft.Report.Components.StiComponent sender)
         {
-            return Text274.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)this.Text274_Sum).GetValue(), typeof(decimal), true)));
+            return Text274.TextFormat.Format(CheckExcelValue(sender, (decimal)ChangeType(this.Text274_Sum.GetValue(), typeof(decimal), true)));
         }
 
         public void Text257__GetValue(object sender, Stimulsoft.Report.Events.StiGetValueEventArgs e)
@@ -601,7 +601,7 @@ namespace Reports
         {
             if ((Informe != 12))
             {
-               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = (Stimulsoft.Base.Drawing.StiBrush)new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
+               ((Stimulsoft.Report.Components.IStiBrush)sender).Brush = new Stimulsoft.Base.Drawing.StiSolidBrush(System.Drawing.Color.Transparent);
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border = (Stimulsoft.Base.Drawing.StiBorder)((Stimulsoft.Report.Components.IStiBorder)sender).Border.Clone();
                ((Stimulsoft.Report.Components.IStiBorder)sender).Border.Side = Stimulsoft.Base.Drawing.StiBorderSides.None;
                ((Stimulsoft.Report.Components.StiComponent)sender).Enabled = false;

@@ -18,8 +18,8 @@ namespace Reports
 	{
 		public void GroupHeaderBand2__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text15_Sum)).CalcItem(this.sp_lannevex_2.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text16_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+			this.Text15_Sum.CalcItem(this.sp_lannevex_2.saldo);
+			this.Text16_Sum.CalcItem(this.sp_lannevex_2.acumulado);
 		}
 		
 		/// <summary>
@@ -28,20 +28,20 @@ namespace Reports
 		/// </summary>
 		public void Datasp_lannevex_2__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text21_Sum)).CalcItem(this.sp_lannevex_2.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text24_Sum)).CalcItem(this.sp_lannevex_2.acumulado);
+			this.Text21_Sum.CalcItem(this.sp_lannevex_2.saldo);
+			this.Text24_Sum.CalcItem(this.sp_lannevex_2.acumulado);
 		}
 		
 		public void GroupHeaderBand3__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text52_Sum)).CalcItem(this.sp_lannevex_3.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text53_Sum)).CalcItem(this.sp_lannevex_3.ACUMULADO);
+			this.Text52_Sum.CalcItem(this.sp_lannevex_3.saldo);
+			this.Text53_Sum.CalcItem(this.sp_lannevex_3.ACUMULADO);
 		}
 		
 		public void GroupHeaderBand4__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text30_Sum)).CalcItem(this.sp_lannevex_3.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text31_Sum)).CalcItem(this.sp_lannevex_3.ACUMULADO);
+			this.Text30_Sum.CalcItem(this.sp_lannevex_3.saldo);
+			this.Text31_Sum.CalcItem(this.sp_lannevex_3.ACUMULADO);
 		}
 		
 		/// <summary>
@@ -49,20 +49,20 @@ namespace Reports
 		/// </summary>
 		public void Datasp_lannevex_3__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text26_Sum)).CalcItem(this.sp_lannevex_3.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text28_Sum)).CalcItem(this.sp_lannevex_3.ACUMULADO);
+			this.Text26_Sum.CalcItem(this.sp_lannevex_3.saldo);
+			this.Text28_Sum.CalcItem(this.sp_lannevex_3.ACUMULADO);
 		}
 		
 		public void GroupHeaderBand5__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text41_Sum)).CalcItem(this.sp_lannevex_4.ACUMULADO);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text40_Sum)).CalcItem(this.sp_lannevex_4.saldo);
+			this.Text41_Sum.CalcItem(this.sp_lannevex_4.ACUMULADO);
+			this.Text40_Sum.CalcItem(this.sp_lannevex_4.saldo);
 		}
 		
 		public void Datasp_lannevex_4__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text43_Sum)).CalcItem(this.sp_lannevex_4.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text46_Sum)).CalcItem(this.sp_lannevex_4.ACUMULADO);
+			this.Text43_Sum.CalcItem(this.sp_lannevex_4.saldo);
+			this.Text46_Sum.CalcItem(this.sp_lannevex_4.ACUMULADO);
 		}
 		
 		/// <summary>
@@ -71,31 +71,31 @@ namespace Reports
 		/// </summary>
 		public void Datasp_lannevex_5__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text56_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text55_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text84_Sum)).CalcItem(this.sp_lannevex_5.saldo);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text89_Sum)).CalcItem(this.sp_lannevex_5.ACUMULADO);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text50_Sum)).CalcItem(this.sp_lannevex_5.saldo);
+			this.Text56_Sum.CalcItem(this.sp_lannevex_5.ACUMULADO);
+			this.Text55_Sum.CalcItem(this.sp_lannevex_5.ACUMULADO);
+			this.Text84_Sum.CalcItem(this.sp_lannevex_5.saldo);
+			this.Text89_Sum.CalcItem(this.sp_lannevex_5.ACUMULADO);
+			this.Text50_Sum.CalcItem(this.sp_lannevex_5.saldo);
 		}
 		
 		public void GroupHeaderBand6__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text57_Sum)).CalcItem(this.sp_lannevex_5.saldo);
+			this.Text57_Sum.CalcItem(this.sp_lannevex_5.saldo);
 		}
 		
 		public void GroupHeaderBand8__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text147_Sum)).CalcItem(this.sp_lannevex_6.monto);
+			this.Text147_Sum.CalcItem(this.sp_lannevex_6.monto);
 		}
 		
 		public void GroupHeaderBand9__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text171_Sum)).CalcItem(this.sp_lannevex_7.monto);
+			this.Text171_Sum.CalcItem(this.sp_lannevex_7.monto);
 		}
 		
 		public void GroupHeaderBand10__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text200_Sum)).CalcItem(this.sp_lannevex_8.monto);
+			this.Text200_Sum.CalcItem(this.sp_lannevex_8.monto);
 		}
 		
 		/// <summary>
@@ -104,19 +104,19 @@ namespace Reports
 		/// </summary>
 		public void GroupHeaderBand17__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text273_Sum)).CalcItem(this.sp_lannevex_9.debe);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text274_Sum)).CalcItem(this.sp_lannevex_9.haber);
+			this.Text273_Sum.CalcItem(this.sp_lannevex_9.debe);
+			this.Text274_Sum.CalcItem(this.sp_lannevex_9.haber);
 		}
 		
 		public void GroupHeaderBand13__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text216_Sum)).CalcItem(this.sp_lannevex_12.debe);
+			this.Text216_Sum.CalcItem(this.sp_lannevex_12.debe);
 		}
 		
 		public void GroupHeaderBand16__Rendering(object sender, System.EventArgs e)
 		{
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text245_Sum)).CalcItem(this.sp_lannevex_13.debe);
-			((Stimulsoft.Report.Dictionary.StiAggregateFunctionService)(this.Text251_Sum)).CalcItem(this.sp_lannevex_13.haber);
+			this.Text245_Sum.CalcItem(this.sp_lannevex_13.debe);
+			this.Text251_Sum.CalcItem(this.sp_lannevex_13.haber);
 		}
 		
 	}
