@@ -12,7 +12,6 @@ using Stimulsoft.Report;
 using Stimulsoft.Report.Events;
 using Stimulsoft.Report.Dialogs;
 using Stimulsoft.Report.Components;
-using StiDrawing = System.Drawing;
 
 namespace Reports
 {
