@@ -12,9 +12,7 @@ Public Class ClsResultados
     End Sub
     Public Property valor As Long
         Get
-            Dim returnvalue As Long
-            returnvalue = _valor
-            Return returnvalue
+            Return _valor
         End Get
         Set(ByVal Value As Long)
 
@@ -24,9 +22,7 @@ Public Class ClsResultados
     End Property
     Public Property valordatoficha As Long
         Get
-            Dim returnvalue As Long
-            returnvalue = _valordatoficha
-            Return returnvalue
+            Return _valordatoficha
         End Get
         Set(ByVal Value As Long)
 
