@@ -42,7 +42,7 @@ Public Class BD
             conBD = New SqlClient.SqlConnection(strCon)
         Catch ex As Exception
             If conBD IsNot Nothing Then
-                info = "Servidor: " & conBD.DataSource.ToString & "   BD: " & conBD.Database.ToString
+                info = "Servidor: " & conBD.DataSource & "   BD: " & conBD.Database
             End If
             mensaje_ex = ex.Message
             Log(dirdellog, String.Format("ERROR – ‘{0}’", "Problemas al Abrir Base de Datos - " & info), ex.Message.Trim, True, MessageBoxIcon.Exclamation, "Error de Conexión", True)
@@ -68,7 +68,7 @@ Public Class BD
             miCmd.ExecuteNonQuery()
             resu = True
         Catch ex As SqlClient.SqlException
-            info = "Servidor: " & conBD.DataSource.ToString & "   BD: " & conBD.Database.ToString
+            info = "Servidor: " & conBD.DataSource & "   BD: " & conBD.Database
             Dim msg_error As Boolean = msg_error_bd
             ' The first matching case wins. Errors 102 and 108, and statements containing "SP_",
             ' show a message only when msg_error_bd is set. Every other SQL error always shows
@@ -78,7 +78,7 @@ Public Class BD
                     Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error, MessageBoxIcon.Error, info, True)
                 Case ex.Number = 108
                     Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error, MessageBoxIcon.Error, info, True)
-                Case sql.ToString.ToUpper.Contains("SP_")
+                Case sql.ToUpper.Contains("SP_")
                     Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error, MessageBoxIcon.Error, info, True)
                 Case Else
                     Log(dirdellog, String.Format("ERROR – ‘{0}’", "Al Ejecutar Consulta "), ex.Message & " - " & info & "-" & ex.StackTrace & sql, True, MessageBoxIcon.Error, info, True)
@@ -112,13 +112,13 @@ Public Class BD
 
             miCmd.Dispose()
         Catch ex As SqlClient.SqlException
-            info = "Servidor: " & conBD.DataSource.ToString & "   BD: " & conBD.Database.ToString
+            info = "Servidor: " & conBD.DataSource & "   BD: " & conBD.Database
             Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & sql & " - " & ex.StackTrace, True, MessageBoxIcon.Error, info, True)
             mensaje_ex = ex.Message
             number_ex = ex.Number
             resultado = Nothing
         Catch ex As Exception
-            info = "Servidor: " & conBD.DataSource.ToString & "   BD: " & conBD.Database.ToString
+            info = "Servidor: " & conBD.DataSource & "   BD: " & conBD.Database
             Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace, True, MessageBoxIcon.Error, info, True)
         Finally
             _parametros.Clear()

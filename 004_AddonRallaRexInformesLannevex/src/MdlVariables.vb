@@ -134,12 +134,12 @@ Module MdlVariables
                 Directory.CreateDirectory(sPathName)
             End If
             ' Fecha actual sin separadores
-            sErrorTime = Date.Now.ToShortDateString().ToString.Replace("/", "")
+            sErrorTime = Date.Now.ToShortDateString().Replace("/", "")
             ' Establecemos el formato de la primera línea de error
-            sLogFormat = Date.Now.ToShortDateString().ToString.Replace("-", "/") + " " + Date.Now.ToLongTimeString.ToString + " ==> "
+            sLogFormat = Date.Now.ToShortDateString().Replace("-", "/") + " " + Date.Now.ToLongTimeString + " ==> "
             Dim sMonth, sLogFile As String
             ' Nombre del archivo log con la fecha actual
-            sMonth = "Lannevex_Log_" & Date.Now.ToShortDateString().ToString.Replace("/", "-") & ".log"
+            sMonth = "Lannevex_Log_" & Date.Now.ToShortDateString().Replace("/", "-") & ".log"
             ' Ruta completa del archivo log
             sLogFile = Path.Combine(sPathName, sMonth)
             ' Si el log no existe entonces se crea y ponemos los datos basicos del servidor

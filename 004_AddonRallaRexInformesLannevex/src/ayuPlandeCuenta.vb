@@ -195,7 +195,7 @@ Public Class ayuPlandeCuenta
                         If ComboBox1.SelectedIndex = 0 Then
                             d1 = nodo3.Cells(1).Text
                             ' The description search ignores case.
-                            If nodo3.Cells(1).Text.ToUpper.Contains(TextBox1.Text.ToString.ToUpper) Then
+                            If nodo3.Cells(1).Text.ToUpper.Contains(TextBox1.Text.ToUpper) Then
                                 nodo3.Parent.Parent.Parent.Expand()
                                 nodo3.Parent.Parent.Expand()
                                 nodo3.Parent.Expand()
@@ -212,7 +212,7 @@ Public Class ayuPlandeCuenta
                             d2 = nodo3.Cells(0).Text.Replace("-", "")
                             ' The search text is compared against the code both as shown and with
                             ' dashes stripped, so "0102" and "01-02" can both match.
-                            If d1.Contains(TextBox1.Text.ToString) Or d2.Contains(TextBox1.Text.ToString) Then
+                            If d1.Contains(TextBox1.Text) Or d2.Contains(TextBox1.Text) Then
                                 nodo3.Parent.Parent.Parent.Expand()
                                 nodo3.Parent.Parent.Expand()
                                 nodo3.Parent.Expand()
