@@ -52,10 +52,10 @@ Public Class ClsResultados
     ''' Returns False when no fixed datum exists for that period, month, ficha and concept, or its
     ''' valor is NULL. If several rows match, only the first is used.
     ''' </summary>
-    Function DatoFichoFicha(ByRef periodo As Integer, ByRef mes As Integer, ByRef ficha As Integer, ByRef datoplanilla As Integer) As Boolean
+    Function DatoFijoFicha(ByRef periodo As Integer, ByRef mes As Integer, ByRef ficha As Integer, ByRef datoplanilla As Integer) As Boolean
         Dim sql As String
         Dim dr As SqlClient.SqlDataReader
-        DatoFichoFicha = False
+        DatoFijoFicha = False
         sql = " SELECT valor FROM remDatosFijosFicha"
         sql = sql + " WHERE PERIODO=" & periodo
         sql = sql + " and ficha =" & ficha
@@ -63,7 +63,7 @@ Public Class ClsResultados
         sql = sql + " and idconcepto = " & datoplanilla
         dr = Me._bd.obtenerDatos(sql)
         If dr.Read Then
-            If IsDBNull(dr.Item("valor")) = False Then _valordatoficha = dr.Item("valor") : DatoFichoFicha = True
+            If IsDBNull(dr.Item("valor")) = False Then _valordatoficha = dr.Item("valor") : DatoFijoFicha = True
 
         End If
         dr.Close()

@@ -78,9 +78,9 @@ Public Class BaseDatosTests
         Dim resultados As New ClsResultados(StrCon)
         Assert.True(resultados.LeerResultado(2026, 3, 15, 1))
         Assert.Equal(987654L, resultados.valor)
-        Assert.True(resultados.DatoFichoFicha(2026, 3, 15, 7))
+        Assert.True(resultados.DatoFijoFicha(2026, 3, 15, 7))
         Assert.Equal(45000L, resultados.valordatoficha)
-        Assert.False(resultados.DatoFichoFicha(2026, 3, 15, 8))
+        Assert.False(resultados.DatoFijoFicha(2026, 3, 15, 8))
         ' The same object, for a ficha with no result: False, so the previous ficha's valor is not taken.
         Assert.False(resultados.LeerResultado(2026, 3, 16, 1))
     End Sub
