@@ -23,7 +23,7 @@ Module MdlVariables
     Public logfile As String
     Public number_ex As Integer
     Public show_tray As Integer
-    Private m_AlertOnLoad As Balloon
+    Private m_Aviso As Balloon
     Public msjballoon1 As String
     Public msjballoon2 As String
     Public default_printer As String
@@ -137,11 +137,11 @@ Module MdlVariables
             sErrorTime = Date.Now.ToShortDateString().Replace("/", "")
             ' Establecemos el formato de la primera línea de error
             sLogFormat = Date.Now.ToShortDateString().Replace("-", "/") + " " + Date.Now.ToLongTimeString + " ==> "
-            Dim sMonth, sLogFile As String
+            Dim sNombreLog, sLogFile As String
             ' Nombre del archivo log con la fecha actual
-            sMonth = "Lannevex_Log_" & Date.Now.ToShortDateString().Replace("/", "-") & ".log"
+            sNombreLog = "Lannevex_Log_" & Date.Now.ToShortDateString().Replace("/", "-") & ".log"
             ' Ruta completa del archivo log
-            sLogFile = Path.Combine(sPathName, sMonth)
+            sLogFile = Path.Combine(sPathName, sNombreLog)
             ' Si el log no existe entonces se crea y ponemos los datos basicos del servidor
             If Not File.Exists(sLogFile) Then
                 ' On the first entry of a day the file does not exist yet, so this header of
@@ -244,9 +244,9 @@ Module MdlVariables
         ' This builds its own connection to master from mi_Servidor, usuario and pass instead of
         ' using StrCon. It has a 5 second connect timeout and a 3 second query timeout, so a
         ' missing server is reported within seconds.
-        Dim caden As String = "Data Source=" & mi_Servidor & ";Initial Catalog=Master;Persist Security Info=True;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=5"
+        Dim cadena As String = "Data Source=" & mi_Servidor & ";Initial Catalog=Master;Persist Security Info=True;User ID=" & usuario & ";Password=" & pass & ";Connect Timeout=5"
         Dim OK As Boolean
-        Dim cn As New SqlClient.SqlConnection(caden)
+        Dim cn As New SqlClient.SqlConnection(cadena)
         Try
             cn.Open()
             Dim cadsql As String = "SELECT 1 FROM sysfiles"
@@ -359,49 +359,49 @@ Module MdlVariables
                     ' gets no text directly here.
                     msjballoon1 = "<b>" & mensaje1 & "</b>"
                     msjballoon2 = "<b>" & mensaje2 & "</b>"
-                    m_AlertOnLoad = New BalloonInfo()
+                    m_Aviso = New BalloonInfo()
                     ' The balloon is placed at the bottom right of the working area of the screen
                     ' holding obj, which leaves out the taskbar.
-                    Dim r1 As Rectangle = Screen.GetWorkingArea(obj)
-                    m_AlertOnLoad.Location = New Point(r1.Right - m_AlertOnLoad.Width, r1.Bottom - m_AlertOnLoad.Height)
-                    m_AlertOnLoad.AutoClose = True
-                    m_AlertOnLoad.AutoCloseTimeOut = tiempo
-                    m_AlertOnLoad.AlertAnimation = eAlertAnimation.BottomToTop
-                    m_AlertOnLoad.AlertAnimationDuration = 300
-                    m_AlertOnLoad.Show(False)
+                    Dim area As Rectangle = Screen.GetWorkingArea(obj)
+                    m_Aviso.Location = New Point(area.Right - m_Aviso.Width, area.Bottom - m_Aviso.Height)
+                    m_Aviso.AutoClose = True
+                    m_Aviso.AutoCloseTimeOut = tiempo
+                    m_Aviso.AlertAnimation = eAlertAnimation.BottomToTop
+                    m_Aviso.AlertAnimationDuration = 300
+                    m_Aviso.Show(False)
                 Case 2
                     msjballoon1 = "<b>" & mensaje1 & "</b>"
                     msjballoon2 = "<b>" & mensaje2 & "</b>"
-                    m_AlertOnLoad = New BalloonAlert()
-                    Dim r2 As Rectangle = Screen.GetWorkingArea(obj)
-                    m_AlertOnLoad.Location = New Point(r2.Right - m_AlertOnLoad.Width, r2.Bottom - m_AlertOnLoad.Height)
-                    m_AlertOnLoad.AutoClose = True
-                    m_AlertOnLoad.AutoCloseTimeOut = tiempo
-                    m_AlertOnLoad.AlertAnimation = eAlertAnimation.BottomToTop
-                    m_AlertOnLoad.AlertAnimationDuration = 300
-                    m_AlertOnLoad.Show(False)
+                    m_Aviso = New BalloonAlert()
+                    Dim area As Rectangle = Screen.GetWorkingArea(obj)
+                    m_Aviso.Location = New Point(area.Right - m_Aviso.Width, area.Bottom - m_Aviso.Height)
+                    m_Aviso.AutoClose = True
+                    m_Aviso.AutoCloseTimeOut = tiempo
+                    m_Aviso.AlertAnimation = eAlertAnimation.BottomToTop
+                    m_Aviso.AlertAnimationDuration = 300
+                    m_Aviso.Show(False)
                 Case 3
                     msjballoon1 = "<b>" & mensaje1 & "</b>"
                     msjballoon2 = "<b>" & mensaje2 & "</b>"
-                    m_AlertOnLoad = New BalloonError()
-                    Dim r2 As Rectangle = Screen.GetWorkingArea(obj)
-                    m_AlertOnLoad.Location = New Point(r2.Right - m_AlertOnLoad.Width, r2.Bottom - m_AlertOnLoad.Height)
-                    m_AlertOnLoad.AutoClose = True
-                    m_AlertOnLoad.AutoCloseTimeOut = tiempo
-                    m_AlertOnLoad.AlertAnimation = eAlertAnimation.BottomToTop
-                    m_AlertOnLoad.AlertAnimationDuration = 300
-                    m_AlertOnLoad.Show(False)
+                    m_Aviso = New BalloonError()
+                    Dim area As Rectangle = Screen.GetWorkingArea(obj)
+                    m_Aviso.Location = New Point(area.Right - m_Aviso.Width, area.Bottom - m_Aviso.Height)
+                    m_Aviso.AutoClose = True
+                    m_Aviso.AutoCloseTimeOut = tiempo
+                    m_Aviso.AlertAnimation = eAlertAnimation.BottomToTop
+                    m_Aviso.AlertAnimationDuration = 300
+                    m_Aviso.Show(False)
                 Case 4
                     msjballoon1 = "<b>" & mensaje1 & "</b>"
                     msjballoon2 = "<b>" & mensaje2 & "</b>"
-                    m_AlertOnLoad = New BalloonCierre()
-                    Dim r2 As Rectangle = Screen.GetWorkingArea(obj)
-                    m_AlertOnLoad.Location = New Point(r2.Right - m_AlertOnLoad.Width, r2.Bottom - m_AlertOnLoad.Height)
-                    m_AlertOnLoad.AutoClose = True
-                    m_AlertOnLoad.AutoCloseTimeOut = tiempo
-                    m_AlertOnLoad.AlertAnimation = eAlertAnimation.BottomToTop
-                    m_AlertOnLoad.AlertAnimationDuration = 300
-                    m_AlertOnLoad.Show(False)
+                    m_Aviso = New BalloonCierre()
+                    Dim area As Rectangle = Screen.GetWorkingArea(obj)
+                    m_Aviso.Location = New Point(area.Right - m_Aviso.Width, area.Bottom - m_Aviso.Height)
+                    m_Aviso.AutoClose = True
+                    m_Aviso.AutoCloseTimeOut = tiempo
+                    m_Aviso.AlertAnimation = eAlertAnimation.BottomToTop
+                    m_Aviso.AlertAnimationDuration = 300
+                    m_Aviso.Show(False)
             End Select
         Catch ex As Exception
         End Try
