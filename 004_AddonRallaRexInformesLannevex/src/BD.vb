@@ -69,17 +69,16 @@ Public Class BD
             resu = True
         Catch ex As SqlClient.SqlException
             info = "Servidor: " & conBD.DataSource & "   BD: " & conBD.Database
-            Dim msg_error As Boolean = msg_error_bd
             ' The first matching case wins. Errors 102 and 108, and statements containing "SP_",
             ' show a message only when msg_error_bd is set. Every other SQL error always shows
             ' one.
             Select Case True
                 Case ex.Number = 102
-                    Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error, MessageBoxIcon.Error, info, True)
+                    Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error_bd, MessageBoxIcon.Error, info, True)
                 Case ex.Number = 108
-                    Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error, MessageBoxIcon.Error, info, True)
+                    Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error_bd, MessageBoxIcon.Error, info, True)
                 Case sql.ToUpper.Contains("SP_")
-                    Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error, MessageBoxIcon.Error, info, True)
+                    Log(dirdellog, String.Format("ERROR – ‘{0}’", ex.Message), info & " - " & ex.StackTrace & sql, msg_error_bd, MessageBoxIcon.Error, info, True)
                 Case Else
                     Log(dirdellog, String.Format("ERROR – ‘{0}’", "Al Ejecutar Consulta "), ex.Message & " - " & info & "-" & ex.StackTrace & sql, True, MessageBoxIcon.Error, info, True)
             End Select
@@ -143,9 +142,8 @@ Public Class BD
             Mensaje = "La consulta de datos fue Exitosa"
             Return Ds
         Catch ex As Exception
-            Dim DsOut As New DataSet
             Mensaje = "Se presento el Siguiente Error: " & ex.Message
-            Return DsOut
+            Return New DataSet
         Finally
             ' This closes the connection even if it was open before the call, so any reader from
             ' obtenerDatos on it stops working.
@@ -191,9 +189,8 @@ Public Class BD
             Mensaje = "La consulta de datos fue Exitosa"
             Return Ds
         Catch ex As Exception
-            Dim DsOut As New DataSet
             Mensaje = "Se presento el Siguiente Error: " & ex.Message
-            Return DsOut
+            Return New DataSet
         Finally
             conBD.Close()
         End Try
