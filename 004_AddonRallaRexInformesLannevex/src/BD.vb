@@ -159,16 +159,16 @@ Public Class BD
     Public Function EncriptaQuery(ByVal Pass As String) As String
         Dim Caracter As String
         Dim Acumulado As String
-        Dim Encriptado As Integer
+        Dim posicion As Integer
         Dim Clave As String
         Clave = "CLAVE_PLACEHOLDER"
         Acumulado = ""
-        For Encriptado = 1 To Len(Pass)
-            Caracter = Mid(Pass, Encriptado, 1)
+        For posicion = 1 To Len(Pass)
+            Caracter = Mid(Pass, posicion, 1)
             ' Each character is XORed with the key character at the same position, cycling through
             ' the key. Each result becomes two hex digits; for example, 65 Xor 3 = 66 gives "42".
             ' An empty Pass gives "".
-            Acumulado = Acumulado + Right("0" + Hex(Asc(Mid(Clave, (Encriptado - 1) Mod Len(Clave) + 1, 1)) Xor Asc(Caracter)), 2)
+            Acumulado = Acumulado + Right("0" + Hex(Asc(Mid(Clave, (posicion - 1) Mod Len(Clave) + 1, 1)) Xor Asc(Caracter)), 2)
         Next
         EncriptaQuery = Acumulado
     End Function
