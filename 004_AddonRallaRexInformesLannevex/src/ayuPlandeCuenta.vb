@@ -161,7 +161,7 @@ Public Class ayuPlandeCuenta
     ''' Only level 4 nodes are accounts, under root (0), nature (1), class (2) and subclass (3).
     ''' Double-clicking a group does nothing.
     ''' </summary>
-    Private Sub AdvTree2_NodeDoubleClick(ByVal sender As Object, ByVal e As DevComponents.AdvTree.TreeNodeMouseEventArgs) Handles AdvTree1.NodeDoubleClick
+    Private Sub AdvTree1_NodeDoubleClick(ByVal sender As Object, ByVal e As DevComponents.AdvTree.TreeNodeMouseEventArgs) Handles AdvTree1.NodeDoubleClick
         If e.Node.Level = 4 Then
             ' The caller gets the code without dashes. With lengths 1, 2, 2 and 4, "1-01-02-0003"
             ' becomes "101020003".
@@ -178,50 +178,49 @@ Public Class ayuPlandeCuenta
         ' A blank search still reloads the tree, then stops with nothing highlighted.
         If TextBox1.Text.Trim = "" Then Exit Sub
         Dim contador As Integer
-        Dim arbol As String
-        Dim EstiloBuscadorPadronesGrandeBold As New DevComponents.DotNetBar.ElementStyle
-        EstiloBuscadorPadronesGrandeBold.TextColor = Color.Navy
-        EstiloBuscadorPadronesGrandeBold.Font = New System.Drawing.Font(AdvTree1.Font.FontFamily, AdvTree1.Font.Size, FontStyle.Bold)
-        EstiloBuscadorPadronesGrandeBold.Name = "groupstyle"
+        Dim primera As String
+        Dim EstiloResultado As New DevComponents.DotNetBar.ElementStyle
+        EstiloResultado.TextColor = Color.Navy
+        EstiloResultado.Font = New System.Drawing.Font(AdvTree1.Font.FontFamily, AdvTree1.Font.Size, FontStyle.Bold)
+        EstiloResultado.Name = "groupstyle"
         resultados = New List(Of String)
         resultadosori = New List(Of String)
-        arbol = ""
-        Dim d1, d2 As String
+        primera = ""
+        Dim codigo, codigoSinGuiones As String
 
         For Each nodo As DevComponents.AdvTree.Node In AdvTree1.Nodes(0).Nodes
             For Each nodo1 As DevComponents.AdvTree.Node In nodo.Nodes
                 For Each nodo2 As DevComponents.AdvTree.Node In nodo1.Nodes
                     For Each nodo3 As DevComponents.AdvTree.Node In nodo2.Nodes
                         If ComboBox1.SelectedIndex = 0 Then
-                            d1 = nodo3.Cells(1).Text
                             ' The description search ignores case.
                             If nodo3.Cells(1).Text.ToUpper.Contains(TextBox1.Text.ToUpper) Then
                                 nodo3.Parent.Parent.Parent.Expand()
                                 nodo3.Parent.Parent.Expand()
                                 nodo3.Parent.Expand()
-                                nodo3.Style = EstiloBuscadorPadronesGrandeBold
+                                nodo3.Style = EstiloResultado
                                 resultados.Add(nodo3.Text)
                                 resultadosori.Add(nodo3.Text)
                                 contador += 1
-                                If arbol = "" Then
-                                    arbol = nodo3.Text
+                                If primera = "" Then
+                                    primera = nodo3.Text
                                 End If
                             End If
                         Else
-                            d1 = nodo3.Cells(0).Text
-                            d2 = nodo3.Cells(0).Text.Replace("-", "")
+                            codigo = nodo3.Cells(0).Text
+                            codigoSinGuiones = nodo3.Cells(0).Text.Replace("-", "")
                             ' The search text is compared against the code both as shown and with
                             ' dashes stripped, so "0102" and "01-02" can both match.
-                            If d1.Contains(TextBox1.Text) Or d2.Contains(TextBox1.Text) Then
+                            If codigo.Contains(TextBox1.Text) Or codigoSinGuiones.Contains(TextBox1.Text) Then
                                 nodo3.Parent.Parent.Parent.Expand()
                                 nodo3.Parent.Parent.Expand()
                                 nodo3.Parent.Expand()
-                                nodo3.Style = EstiloBuscadorPadronesGrandeBold
+                                nodo3.Style = EstiloResultado
                                 resultados.Add(nodo3.Text)
                                 resultadosori.Add(nodo3.Text)
                                 contador += 1
-                                If arbol = "" Then
-                                    arbol = nodo3.Text
+                                If primera = "" Then
+                                    primera = nodo3.Text
                                 End If
                             End If
                         End If
@@ -235,7 +234,7 @@ Public Class ayuPlandeCuenta
         ' second match.
         If resultados.Count > 0 Then
             resultados.RemoveAt(0)
-            AdvTree1.SelectedNode = AdvTree1.FindNodeByText(arbol)
+            AdvTree1.SelectedNode = AdvTree1.FindNodeByText(primera)
         End If
         LblInfo.Text = contador.ToString + " Resultados"
 
