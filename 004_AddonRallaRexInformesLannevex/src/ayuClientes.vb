@@ -1,7 +1,7 @@
 Imports System.Data.SqlClient
 
 Public Class ayuClientes
-    Dim colum As String
+    Dim columnaBusqueda As String
     Private Sub FormatGrid()
         Try
             With dgvAyuda
@@ -76,7 +76,6 @@ Public Class ayuClientes
     End Sub
 
     Private Sub dgvAyuda_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs) Handles dgvAyuda.KeyPress
-        Dim Row As DataGridViewRow = dgvAyuda.CurrentRow
         Dim columna As Integer
         Try
             ' With no current cell, columna stays 0, so the search lists all rows.
@@ -87,7 +86,7 @@ Public Class ayuClientes
 
         Select Case e.KeyChar
             Case Chr(32) To Chr(126)
-                colum = columna
+                columnaBusqueda = columna
                 Me.Pn_Buscar.Visible = True
                 Me.txtBuscar.Text = e.KeyChar
                 Me.txtBuscar.Focus()
@@ -111,7 +110,6 @@ Public Class ayuClientes
         End If
     End Sub
     Sub FILTRAR()
-        Dim cls As New ClsConexion
         Dim Cn As New SqlConnection(StrCon)
         Dim SQL As String = ""
 
@@ -134,10 +132,10 @@ Public Class ayuClientes
                     SQL = SQL & "AND (tipo = 2 OR tipo = 9) "
             End Select
 
-            ' Colum holds the index of the grid column where typing began. With the SELECT order
-            ' RUT, rutcte, digcte, nomcte, status, index 1 is rutcte and 3 is nomcte. Any other
+            ' columnaBusqueda holds the index of the grid column where typing began. With the SELECT
+            ' order RUT, rutcte, digcte, nomcte, status, index 1 is rutcte and 3 is nomcte. Any other
             ' value, including Nothing before the first key, lists everything sorted by name.
-            Select Case Me.colum
+            Select Case Me.columnaBusqueda
 
                 Case 1 ''BUSCA POR RUT
                     SQL = SQL & " AND rutcte" &
