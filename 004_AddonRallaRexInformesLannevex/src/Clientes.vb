@@ -1355,11 +1355,9 @@ Public Class Clientes
 
     Public Function Importar_Clientes(ByVal archivo As String, ByVal tipo As Integer, ByVal unidad As String) As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
         Dim mensajes As ArrayList
 
         Dim Resultado As Boolean = False
-        x = 0
         Dim strSQL As String = "exec Contabilidad..sp_Importacion_Clientes "
         strSQL = strSQL & _bd.Parametro(archivo)
         strSQL = strSQL & ", " & tipo
@@ -1384,10 +1382,8 @@ Public Class Clientes
 
     Public Function Exportar_Clientes_CC(ByVal hora As String, ByVal unidad As String) As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
         Dim mensajes As ArrayList
         Dim Resultado As Boolean = False
-        x = 0
         Dim strSQL As String = "exec sp_VenExportacion_Clientes_CC "
         strSQL = strSQL & _bd.Parametro(hora)
         strSQL = strSQL & ", " & _bd.Parametro(unidad)
@@ -1413,10 +1409,8 @@ Public Class Clientes
 
     Public Function Exportar_Clientes_CON(ByVal hora As String, ByVal unidad As String) As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
         Dim mensajes As ArrayList
         Dim Resultado As Boolean = False
-        x = 0
         Dim strSQL As String = "exec sp_VenExportacion_Clientes_CON "
         strSQL = strSQL & _bd.Parametro(hora)
         strSQL = strSQL & ", " & _bd.Parametro(unidad)
@@ -1439,10 +1433,8 @@ Public Class Clientes
 
     Public Function Exportar_Clientes_DES(ByVal hora As String, ByVal unidad As String) As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
         Dim mensajes As ArrayList
         Dim Resultado As Boolean = False
-        x = 0
         Dim strSQL As String = "exec sp_VenExportacion_Clientes_DES "
         strSQL = strSQL & _bd.Parametro(hora)
         strSQL = strSQL & ", " & _bd.Parametro(unidad)
@@ -1465,10 +1457,8 @@ Public Class Clientes
 
     Public Function Exportar_Clientes_SUC(ByVal hora As String, ByVal unidad As String) As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
         Dim mensajes As ArrayList
         Dim Resultado As Boolean = False
-        x = 0
         Dim strSQL As String = "exec sp_venExportacion_Clientes_SUC "
         strSQL = strSQL & _bd.Parametro(hora)
         strSQL = strSQL & ", " & _bd.Parametro(unidad)
@@ -1510,15 +1500,11 @@ Public Class Clientes
     Public Function Buscar_Archivo(ByVal archivo As String, ByVal unidad_busqueda As String) As Boolean
         Dim lector As SqlClient.SqlDataReader
         Dim Resultado As Boolean = True
-        Dim mensajes As ArrayList
-        Dim x As Integer
-        x = 0
         Dim strSQL As String = "exec sp_solBusca_Archivo "
         strSQL = strSQL & _bd.Parametro(archivo)
         strSQL = strSQL & ", " & _bd.Parametro(unidad_busqueda)
 
         lector = _bd.obtenerDatos(strSQL)
-        mensajes = New ArrayList
 
         While lector.Read
             If Not IsDBNull(lector.Item("estado")) Then
@@ -1535,16 +1521,12 @@ Public Class Clientes
 
     Public Function Mover_Archivo(ByVal archivo As String) As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
-        Dim mensajes As ArrayList
         Dim Resultado As Boolean = False
-        x = 0
         Dim strSQL As String = "exec sp_solMover_Archivo "
         strSQL = strSQL & _bd.Parametro(archivo)
         strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.uni_import)
 
         lector = _bd.obtenerDatos(strSQL)
-        mensajes = New ArrayList
 
         While lector.Read
             If Not IsDBNull(lector.Item("output")) Then
@@ -1564,14 +1546,10 @@ Public Class Clientes
 
     Public Function Activar_CMDSHELL() As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
-        Dim mensajes As ArrayList
         Dim Resultado As Boolean = False
-        x = 0
         Dim strSQL As String = "exec sp_solActiva_Cmd_Shell "
 
         lector = _bd.obtenerDatos(strSQL)
-        mensajes = New ArrayList
 
         While lector.Read
             If Not IsDBNull(lector("resultado")) Then
@@ -1594,17 +1572,13 @@ Public Class Clientes
 
     Public Function Crear_Directorio(ByVal directorio As Integer) As Boolean
         Dim lector As SqlClient.SqlDataReader
-        Dim x As Integer
-        Dim mensajes As ArrayList
         Dim Resultado As Boolean = True
-        x = 0
         Dim strSQL As String = "exec sp_solCrear_Directorios "
         strSQL = strSQL & _bd.Parametro(MdlVariables.uni_import)
         strSQL = strSQL & ", " & _bd.Parametro(MdlVariables.uni_export)
         strSQL = strSQL & ", " & directorio
 
         lector = _bd.obtenerDatos(strSQL)
-        mensajes = New ArrayList
 
         While lector.Read
             If Not IsDBNull(lector.Item("output")) Then
