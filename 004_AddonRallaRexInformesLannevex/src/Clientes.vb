@@ -1626,9 +1626,9 @@ Public Class Clientes
         lector = _bd.obtenerDatos(strSQL)
         Resultado = ""
         If lector.HasRows AndAlso lector.Read Then
-            If CInt(lector.Item("TOTVEN")) > 0 Then Resultado = Resultado + "* Sistema de Ventas" & Chr(13) & Chr(10)
-            If CInt(lector.Item("TOTCOT")) > 0 Then Resultado = Resultado + "* Cotizaciones" & Chr(13) & Chr(10)
-            If CInt(lector.Item("TOTINV")) > 0 Then Resultado = Resultado + "* Sistema de Inventario" & Chr(13) & Chr(10)
+            If CInt(lector.Item("TOTVEN")) > 0 Then Resultado = Resultado + "* Sistema de Ventas" & vbCrLf
+            If CInt(lector.Item("TOTCOT")) > 0 Then Resultado = Resultado + "* Cotizaciones" & vbCrLf
+            If CInt(lector.Item("TOTINV")) > 0 Then Resultado = Resultado + "* Sistema de Inventario" & vbCrLf
         End If
         lector.Close()
         Return Resultado
@@ -1648,9 +1648,9 @@ Public Class Clientes
             Return Resultado
         Else
             If lector.HasRows AndAlso lector.Read Then
-                If CInt(lector.Item("TOTVEN")) > 0 Then Resultado = Resultado + "* Sistema de Ventas" & Chr(13) & Chr(10)
-                If CInt(lector.Item("TOTCOT")) > 0 Then Resultado = Resultado + "* Cotizaciones" & Chr(13) & Chr(10)
-                If CInt(lector.Item("TOTINV")) > 0 Then Resultado = Resultado + "* Sistema de Inventario" & Chr(13) & Chr(10)
+                If CInt(lector.Item("TOTVEN")) > 0 Then Resultado = Resultado + "* Sistema de Ventas" & vbCrLf
+                If CInt(lector.Item("TOTCOT")) > 0 Then Resultado = Resultado + "* Cotizaciones" & vbCrLf
+                If CInt(lector.Item("TOTINV")) > 0 Then Resultado = Resultado + "* Sistema de Inventario" & vbCrLf
             End If
             lector.Close()
         End If
@@ -1673,9 +1673,9 @@ Public Class Clientes
             Return Resultado
         Else
             If lector.HasRows AndAlso lector.Read Then
-                If CInt(lector.Item("TOTVEN")) > 0 Then Resultado = Resultado + "* Sistema de Ventas" & Chr(13) & Chr(10)
-                If CInt(lector.Item("TOTCOT")) > 0 Then Resultado = Resultado + "* Cotizaciones" & Chr(13) & Chr(10)
-                If CInt(lector.Item("TOTINV")) > 0 Then Resultado = Resultado + "* Sistema de Inventario" & Chr(13) & Chr(10)
+                If CInt(lector.Item("TOTVEN")) > 0 Then Resultado = Resultado + "* Sistema de Ventas" & vbCrLf
+                If CInt(lector.Item("TOTCOT")) > 0 Then Resultado = Resultado + "* Cotizaciones" & vbCrLf
+                If CInt(lector.Item("TOTINV")) > 0 Then Resultado = Resultado + "* Sistema de Inventario" & vbCrLf
             End If
             lector.Close()
         End If
