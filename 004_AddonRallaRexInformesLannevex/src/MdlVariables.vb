@@ -323,7 +323,6 @@ Module MdlVariables
         direccion = componentes(0)
         Dim pingObj As New System.Net.NetworkInformation.Ping
         Dim dir As System.Net.IPAddress = System.Net.IPAddress.Parse(direccion)
-        Dim timeout As Integer = 1
         Dim resp As System.Net.NetworkInformation.PingReply
         resp = pingObj.Send(dir)
         If resp.Status = System.Net.NetworkInformation.IPStatus.Success Then
