@@ -9,8 +9,7 @@ Imports Addon_RallaRex_Informes_Lannevex
 Public Class RegistroTests
 
     Private Shared Function CarpetaNueva() As String
-        Dim carpeta As String = Path.Combine(Path.GetTempPath(), "lannevex-log-" & Guid.NewGuid().ToString("N"))
-        Return carpeta
+        Return Path.Combine(Path.GetTempPath(), "lannevex-log-" & Guid.NewGuid().ToString("N"))
     End Function
 
     <Fact>
