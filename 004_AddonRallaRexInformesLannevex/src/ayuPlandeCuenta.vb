@@ -274,8 +274,7 @@ Public Class ayuPlandeCuenta
         nat = nat.PadLeft(lnatu, "0")
         clase = clase.PadLeft(lclas, "0")
         subclase = subclase.PadLeft(lsub, "0")
-        Dim cod As String = nat + "-" + clase + "-" + subclase + "-" + cuenta.PadLeft(lcue, "0")
-        Return cod
+        Return nat + "-" + clase + "-" + subclase + "-" + cuenta.PadLeft(lcue, "0")
     End Function
 
     Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox1.KeyPress
