@@ -21,12 +21,13 @@ namespace Reports
         /// </summary>
         public  int Periodo;
         /// <summary>
-        /// Report choice. The value 1 keeps the consolidated account summary page; any other value
-        /// disables it.
+        /// Page to print, set at run time: each page prints only for its own value (1 to 9, and 12
+        /// for both fixed-fund pages) and is disabled for any other.
         /// </summary>
         public  int Informe;
         /// <summary>
-        /// Decimal balance value supplied to the report at run time.
+        /// Running balance of the fixed-fund detail: set to 0 for each group (GroupHeaderBand16) and
+        /// moved by each row of sp_lannevex_13 (DataBand4).
         /// </summary>
         public  decimal Saldo;
         /// <summary>
