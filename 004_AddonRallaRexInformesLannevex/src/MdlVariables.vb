@@ -255,16 +255,15 @@ Module MdlVariables
             Dim contador As Integer = cmd.ExecuteNonQuery()
             If contador > 0 Then
             End If
-            cn.Close()
-            cn.Dispose()
             OK = True
         Catch ex As Exception
-            cn.Dispose()
             ' Failures are logged without a dialog, and the text is kept in mensaje_error for the
             ' caller.
             Log(dirdellog, String.Format("Perdida de Conexión Sensor BD – ‘{0}’", ex.Message), ex.Message, False, MessageBoxIcon.Information, "Cuadro de Mensaje", True)
             mensaje_error = ex.Message
             OK = False
+        Finally
+            cn.Dispose()
         End Try
         Return OK
     End Function

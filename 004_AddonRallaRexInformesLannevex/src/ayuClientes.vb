@@ -165,12 +165,10 @@ Public Class ayuClientes
 
             Me.dgvAyuda.Focus()
 
-            Cn.Close()
-            Cn.Dispose()
-
         Catch ex As Exception
-            Cn.Dispose()
             MsgBox(ex.Message)
+        Finally
+            Cn.Dispose()
         End Try
     End Sub
 
